@@ -1,0 +1,4 @@
+Partial Class Entry01
+    Inherits System.Windows.Forms.Form
+
+End Class

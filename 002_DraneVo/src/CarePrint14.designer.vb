@@ -1,0 +1,62 @@
+Partial Public Class CarePrint14
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents Mask101 As GrapeCity.Win.Input.Mask
+    Friend WithEvents DataView4 As System.Data.DataView
+    Friend WithEvents DataView3 As System.Data.DataView
+    Friend WithEvents DataView2 As System.Data.DataView
+    Friend WithEvents Number110 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number109 As GrapeCity.Win.Input.Number
+    Friend WithEvents CheckBox108 As System.Windows.Forms.CheckBox
+    Friend WithEvents Combo107 As GrapeCity.Win.Input.Combo
+    Friend WithEvents ComboBox106 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox104 As System.Windows.Forms.ComboBox
+    Friend WithEvents Mask102 As GrapeCity.Win.Input.Mask
+    Friend WithEvents GroupBox111 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton111 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton112 As System.Windows.Forms.RadioButton
+    Friend WithEvents odaUser As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnUser As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsUser As DraneVo.dsUser
+    Friend WithEvents Number105 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number103 As GrapeCity.Win.Input.Number
+    Friend WithEvents dsHelper As DraneVo.dsHelper
+    Friend WithEvents odaHelper As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnHelper As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents odaHelperPlan As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnHelperPlan As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsHelperPlan As DraneVo.dsHelperPlan
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ToolBar1 As System.Windows.Forms.ToolBar
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Separator1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Separator2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
+End Class

@@ -1,0 +1,64 @@
+Partial Class Mainte01
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Mask104 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Edit103 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit102 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Number121 As GrapeCity.Win.Input.Number
+    Friend WithEvents DataView101 As System.Data.DataView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Edit106 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit105 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit110 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit108 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit109 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit111 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Number117 As GrapeCity.Win.Input.Number
+    Friend WithEvents Edit119 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit107 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit120 As GrapeCity.Win.Input.Edit
+    Friend WithEvents LabelHakko As System.Windows.Forms.Label
+    Friend WithEvents Mask128 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask122 As GrapeCity.Win.Input.Mask
+    Friend WithEvents ButtonDown6 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDown4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDown3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDown2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDown1 As System.Windows.Forms.Button
+    Friend WithEvents Button111 As System.Windows.Forms.Button
+    Friend WithEvents ListBox302 As System.Windows.Forms.ListBox
+    Friend WithEvents Calendar201 As GrapeCity.Win.Input.Calendar
+    Friend WithEvents odaMail As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnMail As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+
+End Class

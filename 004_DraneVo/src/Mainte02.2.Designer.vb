@@ -1,0 +1,54 @@
+Partial Class Mainte02
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OleDbCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsPayment As DraneVo.dsPayment
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Number141 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number140 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number139 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number138 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number137 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number136 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number135 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number134 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number133 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number132 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number131 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number130 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number129 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number128 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number127 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number126 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number125 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number124 As GrapeCity.Win.Input.Number
+    Friend WithEvents GroupBox120 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton123 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton122 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton121 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton120 As System.Windows.Forms.RadioButton
+    Friend WithEvents Mask114 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask111 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Edit109 As GrapeCity.Win.Input.Edit
+    Friend WithEvents ComboBox110 As System.Windows.Forms.ComboBox
+    Friend WithEvents Number101 As GrapeCity.Win.Input.Number
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnHelper As System.Data.OleDb.OleDbConnection
+    Friend WithEvents RadioButton302 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton301 As System.Windows.Forms.RadioButton
+    Friend WithEvents Number117 As GrapeCity.Win.Input.Number
+    Friend WithEvents dsCategory As dsCategory
+    Friend WithEvents odaCategory As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnCategory As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents Number118 As GrapeCity.Win.Input.Number
+    Friend WithEvents Button115 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+End Class

@@ -1,0 +1,56 @@
+Partial Class Mainte111
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents DataView1 As System.Data.DataView
+    Friend WithEvents Button104 As System.Windows.Forms.Button
+    Friend WithEvents Button103 As System.Windows.Forms.Button
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Edit108 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit110 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Mask103 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Edit105 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit104 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit102 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit107 As GrapeCity.Win.Input.Edit
+    Friend WithEvents Edit106 As GrapeCity.Win.Input.Edit
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonDown1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDown2 As System.Windows.Forms.Button
+    Friend WithEvents LabelMsg4 As System.Windows.Forms.Label
+    Friend WithEvents LabelMsg3 As System.Windows.Forms.Label
+    Friend WithEvents LabelMsg2 As System.Windows.Forms.Label
+    Friend WithEvents LabelMsg1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton132 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton133 As System.Windows.Forms.RadioButton
+    Friend WithEvents Mask128 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Combo131 As GrapeCity.Win.Input.Combo
+    Friend WithEvents Mask117 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask118 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask125 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask126 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask115 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask116 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask123 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask124 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask113 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask114 As GrapeCity.Win.Input.Mask
+    Friend WithEvents Mask121 As GrapeCity.Win.Input.Mask
+End Class
