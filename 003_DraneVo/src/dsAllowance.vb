@@ -1,0 +1,3 @@
+Public Class dsAllowance
+    Inherits System.Data.DataSet
+End Class

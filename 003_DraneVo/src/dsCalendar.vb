@@ -1,0 +1,3 @@
+Public Class dsCalendar
+    Inherits System.Data.DataSet
+End Class

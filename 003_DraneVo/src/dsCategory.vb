@@ -1,0 +1,3 @@
+Public Class dsCategory
+    Inherits System.Data.DataSet
+End Class

@@ -1,0 +1,3 @@
+Public Class dsCompany
+    Inherits System.Data.DataSet
+End Class

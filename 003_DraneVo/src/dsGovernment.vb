@@ -1,0 +1,3 @@
+Public Class dsGovernment
+    Inherits System.Data.DataSet
+End Class

@@ -1,0 +1,3 @@
+Public Class dsHelper
+    Inherits System.Data.DataSet
+End Class

@@ -1,0 +1,3 @@
+Public Class dsHelperPlan
+    Inherits System.Data.DataSet
+End Class

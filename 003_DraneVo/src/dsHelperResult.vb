@@ -1,0 +1,3 @@
+Public Class dsHelperResult
+    Inherits System.Data.DataSet
+End Class

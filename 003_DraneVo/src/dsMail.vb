@@ -1,0 +1,3 @@
+Public Class dsMail
+    Inherits System.Data.DataSet
+End Class

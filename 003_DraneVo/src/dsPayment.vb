@@ -1,0 +1,3 @@
+Public Class dsPayment
+    Inherits System.Data.DataSet
+End Class

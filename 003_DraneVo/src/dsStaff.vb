@@ -1,0 +1,3 @@
+Public Class dsStaff
+    Inherits System.Data.DataSet
+End Class

@@ -1,0 +1,3 @@
+Public Class dsUser
+    Inherits System.Data.DataSet
+End Class

@@ -1,0 +1,3 @@
+Public Class dsUserEntry
+    Inherits System.Data.DataSet
+End Class

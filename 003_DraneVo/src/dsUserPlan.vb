@@ -1,0 +1,3 @@
+Public Class dsUserPlan
+    Inherits System.Data.DataSet
+End Class

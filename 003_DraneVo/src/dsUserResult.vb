@@ -1,0 +1,3 @@
+Public Class dsUserResult
+    Inherits System.Data.DataSet
+End Class
