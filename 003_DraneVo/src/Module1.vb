@@ -251,6 +251,72 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' Reads the settings file written by SysSave, line by line in the same order, and undoes the
+    ''' password conversion.
+    ''' </summary>
+    Public Sub SysLoad()
+        Dim i As Integer
+        Dim j As Integer
+        Dim w() As String
+        Dim pwd As String
+
+        FileOpen(1, SYSFILEPATH, OpenMode.Input)      'システムファイルから設定データを読み込む
+        CurrentYear = CInt(Val(SysLine()))
+        CurrentMonth = CInt(Val(SysLine()))
+        pwd = SysLine()
+        PassWord = ""
+        For i = 1 To Len(pwd)
+            PassWord = PassWord & Chr(Asc(Mid(pwd, i, 1)) - CONVSTR(i - 1))
+        Next
+        Shouhizei = CSng(Val(SysLine()))
+        ShouhizeiSekou = SysLine()
+        OldShouhizei = CSng(Val(SysLine()))
+        KaishaJigyouNum = CInt(Val(SysLine()))
+        KaishaName = SysLine()                               '会社名
+        MailNumber = SysLine()                               '郵便番号
+        KaishaAddress1 = SysLine()                           '住所１
+        KaishaAddress2 = SysLine()                           '住所２
+        KaishaTelephon = SysLine()                           '電話番号
+        KaishaFax = SysLine()                                'FAX番号
+        KaishaShienNum = SysLine()                           '行政独自処理支援番号
+        KaishaTantouNum = CInt(Val(SysLine()))               '会社担当者番号
+        KaishaTantouName = SysLine()                         '会社担当者名
+        CurrentPrinterName = SysLine()                       '現在設定されているプリンター名
+        For i = 0 To 22
+            w = Split(SysLine(), ",")
+            LeftOffset(i) = CSng(Val(w(0)))
+            TopOffset(i) = CSng(Val(w(1)))
+        Next
+        For i = 0 To 1
+            For j = 0 To 3
+                w = Split(SysLine(), ",")
+                WorkTimeTable(i, j, 0) = Trim(w(0))
+                WorkTimeTable(i, j, 1) = Trim(w(1))
+            Next
+        Next
+        TimeCalcUnit = CInt(Val(SysLine()))                  '時間計算の単位
+        TimeCalcRound = CInt(Val(SysLine()))                 '時間計算の端数処理方法
+        w = Split(SysLine(), ",")
+        For i = 0 To 46
+            SelectKenTBL(i) = CInt(Val(w(i)))
+        Next
+        KinmukeitaiOutputFlag = CInt(Val(SysLine()))         '勤務形態出力区分
+        NarabekaeSW = CInt(Val(SysLine()))                   '合計の表示順
+        AddRule = CInt(Val(SysLine()))                       '加算ルール
+        KaishaSMTP = SysLine()                               '会社SMTPサーバー
+        KaishaMailNumber = SysLine()                         ' 会社メールアドレス
+        KaishaMailSubject = SysLine()                        ' 標題
+        KaishaMailHeader = SysLine()                         ' 宛先-敬称
+        KaishaMailFooter = SysLine()                         ' フッター
+        DataBackupPath = SysLine()                           'バックアップ先フォルダーパス
+        FileClose(1)
+    End Sub
+
+    Private Function SysLine() As String
+        SysLine = Trim(LineInput(1))
+    End Function
+
+    ''' <summary>
     ''' Puts the default printer name into prt and returns True. It returns False and clears prt
     ''' only when the name is exactly the literal below. Any other text counts as a printer.
     ''' </summary>

@@ -1,0 +1,72 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test class works in a fresh copy of the program's DATA folder (settings and database
+''' script) as the current directory, as the program does beside DraneVo.exe.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected ReadOnly Folder As String
+    Private ReadOnly OldFolder As String
+
+    Protected Sub New()
+        OldFolder = Environment.CurrentDirectory
+        Folder = Path.Combine(Path.GetTempPath(), "DraneVoTest" & Guid.NewGuid().ToString("N"))
+        CopyFolder(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA"), Path.Combine(Folder, "DATA"))
+        Environment.CurrentDirectory = Folder
+        Environment.SetEnvironmentVariable("HOME", Folder)
+        SysLoad()
+        Messages.Clear()
+        Answers.Clear()
+        Watch.Start()
+    End Sub
+
+    Private Shared Sub CopyFolder(ByVal src As String, ByVal dst As String)
+        Directory.CreateDirectory(dst)
+        For Each f As String In Directory.GetFiles(src)
+            File.Copy(f, Path.Combine(dst, Path.GetFileName(f)))
+        Next
+        For Each d As String In Directory.GetDirectories(src)
+            CopyFolder(d, Path.Combine(dst, Path.GetFileName(d)))
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            f.Dispose()
+        Next
+        Environment.CurrentDirectory = OldFolder
+    End Sub
+
+    ''' <summary>The texts of the message boxes answered so far.</summary>
+    Public Shared Messages As New List(Of String)
+    Private Shared ReadOnly Answers As New Queue(Of DialogResult)
+    Private Shared WithEvents Watch As New Timer With {.Interval = 30}
+
+    ''' <summary>Answers the next message boxes, one result each, in order; any other gets OK.</summary>
+    Public Shared Sub Answer(ParamArray results() As DialogResult)
+        For Each r As DialogResult In results
+            Answers.Enqueue(r)
+        Next
+    End Sub
+
+    Private Shared Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
+        For Each f As Form In Application.OpenForms
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                f.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms handle their pending messages and events.</summary>
+    Public Shared Sub Pump()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
+End Class
