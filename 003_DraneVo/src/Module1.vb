@@ -8,6 +8,7 @@ Module Module1
     ''' folder.
     ''' </summary>
     Public Const SYSFILEPATH As String = "DATA\SYSDATA\SYSDATA.DAT" 'システムファイルパス
+    Public Const DBCONNECT As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=DATA\DraneVo.mdb" 'データベース接続文字列
     Public Const NULSTR As String = ""
     'レジストリテーブル
     Public Const REGISTRY01 As String = "Software\DraneVo"
