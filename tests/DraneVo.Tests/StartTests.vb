@@ -38,7 +38,7 @@ Public Class StartTests
         Dim pw As New InpPW
         pw.Show()
         pw.Edit101.Text = "wrong"
-        pw.Button101.PerformClick()
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pw.Edit101, New Object() {New KeyPressEventArgs(ChrW(13))})
         Assert.Equal(New String() {"パスワードが間違っています！！"}, Messages.ToArray())
         Assert.True(pw.Visible)
 
@@ -47,6 +47,22 @@ Public Class StartTests
         Pump()
         Assert.False(pw.Visible)
         Assert.Equal("secret", InputPassWord)
+    End Sub
+
+    <Fact>
+    Public Sub MenuShowsTheMonthAndOpensEveryScreen()
+        Dim menu As New MainMenu
+        menu.Show()
+        Assert.Contains(menu.Controls.Cast(Of Control)(), Function(c) c.Text = "2026年 12月度")
+        For Each b As Button In menu.Controls.OfType(Of Button)().ToList()
+            b.PerformClick()
+            Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+            Assert.IsType(CType(b.Tag, Type), f)
+            Assert.True(f.Visible, b.Text)
+            f.Close()
+            Pump()
+            Assert.True(menu.Visible)
+        Next
     End Sub
 
 End Class

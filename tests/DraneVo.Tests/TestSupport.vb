@@ -19,6 +19,7 @@ Public MustInherit Class ProgramTest
         SysLoad()
         Messages.Clear()
         Answers.Clear()
+        Watch = New Timer With {.Interval = 30}
         Watch.Start()
     End Sub
 
@@ -33,6 +34,7 @@ Public MustInherit Class ProgramTest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Dispose()
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             f.Dispose()
         Next
@@ -42,7 +44,7 @@ Public MustInherit Class ProgramTest
     ''' <summary>The texts of the message boxes answered so far.</summary>
     Public Shared Messages As New List(Of String)
     Private Shared ReadOnly Answers As New Queue(Of DialogResult)
-    Private Shared WithEvents Watch As New Timer With {.Interval = 30}
+    Private WithEvents Watch As Timer
 
     ''' <summary>Answers the next message boxes, one result each, in order; any other gets OK.</summary>
     Public Shared Sub Answer(ParamArray results() As DialogResult)
@@ -51,7 +53,7 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
-    Private Shared Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
+    Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
