@@ -3,6 +3,360 @@ Partial Public Class MailXfer
 
 #Region " Windows フォーム デザイナで生成されたコード "
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.Label101 = New System.Windows.Forms.Label
+        Me.Label100 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Combo101 = New GrapeCity.Win.Input.Combo
+        Me.Edit102 = New GrapeCity.Win.Input.Edit
+        Me.RadioButton103 = New System.Windows.Forms.RadioButton
+        Me.RadioButton104 = New System.Windows.Forms.RadioButton
+        Me.Button101 = New System.Windows.Forms.Button
+        Me.Button102 = New System.Windows.Forms.Button
+        Me.Button103 = New System.Windows.Forms.Button
+        Me.WorkBook1 = New GrapeCity.Win.ElTabelle.WorkBook
+        Me.Sheet1 = New GrapeCity.Win.ElTabelle.Sheet
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider
+        Me.ocnHelper = New System.Data.OleDb.OleDbConnection
+        Me.ocnUser = New System.Data.OleDb.OleDbConnection
+        Me.ocnHelperPlan = New System.Data.OleDb.OleDbConnection
+        Me.ocnAllowance = New System.Data.OleDb.OleDbConnection
+        Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbSelectCommand2 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbSelectCommand3 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbSelectCommand4 = New System.Data.OleDb.OleDbCommand
+        Me.odaHelper = New System.Data.OleDb.OleDbDataAdapter
+        Me.odaUser = New System.Data.OleDb.OleDbDataAdapter
+        Me.odaHelperPlan = New System.Data.OleDb.OleDbDataAdapter
+        Me.odaAllowance = New System.Data.OleDb.OleDbDataAdapter
+        Me.dsHelper = New DraneVo.dsHelper
+        Me.dsUser = New DraneVo.dsUser
+        Me.dsHelperPlan = New DraneVo.dsHelperPlan
+        Me.dsAllowance = New DraneVo.dsAllowance
+        Me.DataView1 = New System.Data.DataView
+        Me.DataView2 = New System.Data.DataView
+        Me.DataView3 = New System.Data.DataView
+        Me.DataView4 = New System.Data.DataView
+        CType(Me.Combo101, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Edit102, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.WorkBook1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelper, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUser, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelperPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsAllowance, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.WorkBook1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label101
+        '
+        Me.Label101.BackColor = System.Drawing.Color.Teal
+        Me.Label101.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label101.Font = New System.Drawing.Font("MS UI Gothic", 20.25!, System.Drawing.FontStyle.Italic)
+        Me.Label101.ForeColor = System.Drawing.Color.White
+        Me.Label101.Location = New System.Drawing.Point(40, 16)
+        Me.Label101.Name = "Label101"
+        Me.Label101.Size = New System.Drawing.Size(256, 48)
+        Me.Label101.TabIndex = 0
+        Me.Label101.Text = "メール送信"
+        Me.Label101.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label100
+        '
+        Me.Label100.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Label100.Location = New System.Drawing.Point(40, 84)
+        Me.Label100.Name = "Label100"
+        Me.Label100.Size = New System.Drawing.Size(56, 24)
+        Me.Label100.TabIndex = 0
+        Me.Label100.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Label1.Location = New System.Drawing.Point(96, 84)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(32, 24)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "年"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Combo101
+        '
+        Me.Combo101.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Combo101.Location = New System.Drawing.Point(128, 82)
+        Me.Combo101.Name = "Combo101"
+        Me.Combo101.Size = New System.Drawing.Size(56, 27)
+        Me.Combo101.TabIndex = 101
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Label2.Location = New System.Drawing.Point(188, 84)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(32, 24)
+        Me.Label2.TabIndex = 0
+        Me.Label2.Text = "月"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Edit102
+        '
+        Me.Edit102.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Edit102.Location = New System.Drawing.Point(220, 82)
+        Me.Edit102.MaxLength = 2
+        Me.Edit102.Name = "Edit102"
+        Me.Edit102.Size = New System.Drawing.Size(40, 27)
+        Me.Edit102.TabIndex = 102
+        Me.Edit102.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Right
+        '
+        'Label3
+        '
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 14.25!)
+        Me.Label3.Location = New System.Drawing.Point(264, 84)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(32, 24)
+        Me.Label3.TabIndex = 0
+        Me.Label3.Text = "日"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'RadioButton103
+        '
+        Me.RadioButton103.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.RadioButton103.Location = New System.Drawing.Point(672, 84)
+        Me.RadioButton103.Name = "RadioButton103"
+        Me.RadioButton103.Size = New System.Drawing.Size(128, 24)
+        Me.RadioButton103.TabIndex = 103
+        Me.RadioButton103.Text = "あいうえお順"
+        '
+        'RadioButton104
+        '
+        Me.RadioButton104.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.RadioButton104.Location = New System.Drawing.Point(808, 84)
+        Me.RadioButton104.Name = "RadioButton104"
+        Me.RadioButton104.Size = New System.Drawing.Size(96, 24)
+        Me.RadioButton104.TabIndex = 104
+        Me.RadioButton104.Text = "番号順"
+        '
+        'Button101
+        '
+        Me.Button101.BackColor = System.Drawing.SystemColors.Control
+        Me.Button101.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button101.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold)
+        Me.Button101.Location = New System.Drawing.Point(672, 24)
+        Me.Button101.Name = "Button101"
+        Me.Button101.Size = New System.Drawing.Size(72, 32)
+        Me.Button101.TabIndex = 0
+        Me.Button101.TabStop = False
+        Me.Button101.Text = "送信"
+        '
+        'Button103
+        '
+        Me.Button103.BackColor = System.Drawing.SystemColors.Control
+        Me.Button103.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button103.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold)
+        Me.Button103.Location = New System.Drawing.Point(760, 24)
+        Me.Button103.Name = "Button103"
+        Me.Button103.Size = New System.Drawing.Size(72, 32)
+        Me.Button103.TabIndex = 0
+        Me.Button103.TabStop = False
+        Me.Button103.Text = "ヘルプ"
+        '
+        'Button102
+        '
+        Me.Button102.BackColor = System.Drawing.SystemColors.Control
+        Me.Button102.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button102.Font = New System.Drawing.Font("MS UI Gothic", 14.25!, System.Drawing.FontStyle.Bold)
+        Me.Button102.Location = New System.Drawing.Point(848, 24)
+        Me.Button102.Name = "Button102"
+        Me.Button102.Size = New System.Drawing.Size(72, 32)
+        Me.Button102.TabIndex = 0
+        Me.Button102.TabStop = False
+        Me.Button102.Text = "戻る"
+        '
+        'WorkBook1
+        '
+        Me.WorkBook1.Controls.Add(Me.Sheet1)
+        Me.WorkBook1.Location = New System.Drawing.Point(16, 120)
+        Me.WorkBook1.Name = "WorkBook1"
+        Me.WorkBook1.ShowTabs = False
+        Me.WorkBook1.Size = New System.Drawing.Size(928, 472)
+        Me.WorkBook1.TabIndex = 0
+        '
+        'Sheet1
+        '
+        ' Columns: helper number, name, kana, client, time, service, address, and the send tick
+        ' (1 ticked, 0 not), the only one the user changes.
+        Me.Sheet1.ColumnCount = 7
+        Me.Sheet1.Columns.Add(New System.Windows.Forms.DataGridViewCheckBoxColumn)
+        Me.Sheet1.Columns(0).HeaderText = "番号"
+        Me.Sheet1.Columns(0).Width = 48
+        Me.Sheet1.Columns(1).HeaderText = "ヘルパー員名"
+        Me.Sheet1.Columns(1).Width = 112
+        Me.Sheet1.Columns(2).HeaderText = "カナ名"
+        Me.Sheet1.Columns(2).Width = 120
+        Me.Sheet1.Columns(3).HeaderText = "利用者名"
+        Me.Sheet1.Columns(3).Width = 112
+        Me.Sheet1.Columns(4).HeaderText = "時間"
+        Me.Sheet1.Columns(4).Width = 120
+        Me.Sheet1.Columns(5).HeaderText = "サービス内容"
+        Me.Sheet1.Columns(5).Width = 160
+        Me.Sheet1.Columns(6).HeaderText = "メールアドレス"
+        Me.Sheet1.Columns(6).Width = 180
+        Me.Sheet1.Columns(7).HeaderText = "送信"
+        Me.Sheet1.Columns(7).Width = 48
+        CType(Me.Sheet1.Columns(7), System.Windows.Forms.DataGridViewCheckBoxColumn).TrueValue = 1
+        CType(Me.Sheet1.Columns(7), System.Windows.Forms.DataGridViewCheckBoxColumn).FalseValue = 0
+        Me.Sheet1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Sheet1.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Sheet1.MaxRows = 0
+        Me.Sheet1.Name = "Sheet1"
+        Me.Sheet1.RowHeadersVisible = False
+        Me.Sheet1.TabIndex = 0
+        '
+        'HelpProvider1
+        '
+        Me.HelpProvider1.HelpNamespace = "DraneVo.chm"
+        '
+        'ocnHelper
+        '
+        Me.ocnHelper.ConnectionString = DBCONNECT
+        '
+        'ocnUser
+        '
+        Me.ocnUser.ConnectionString = DBCONNECT
+        '
+        'ocnHelperPlan
+        '
+        Me.ocnHelperPlan.ConnectionString = DBCONNECT
+        '
+        'ocnAllowance
+        '
+        Me.ocnAllowance.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand1
+        '
+        Me.OleDbSelectCommand1.CommandText = "SELECT 利用者番号, [利用者名・漢字], [利用者名・カナ], 郵便番号, 住所１, 住所２, 電話番号, 緊急電話１, 緊急電話先１, 緊急電話２, 緊急電話先２, 性別, 生年月日, 保険種類, 本人負担率, 保険者番号, 保険者名, 被保険者番" & _
+    "号, 支給限度基準, 開始年月, 終了年月, 要介護状態, [サービス状況], 発生日付, 負担者番号, 受給者番号, 生活保護介護券, 領収書発行 FROM 利用者 ORDER BY 利用者番号"
+        Me.OleDbSelectCommand1.Connection = Me.ocnUser
+        '
+        'OleDbSelectCommand2
+        '
+        Me.OleDbSelectCommand2.CommandText = "SELECT ID, 年, 月, 利用者番号, 番号, 日, 種類, 項目, [ヘルパー員番号], 開始時間, 終了時間, 予定, 交通費, 休日費, 介護種類 FROM [ヘルパー員予定]"
+        Me.OleDbSelectCommand2.Connection = Me.ocnHelperPlan
+        '
+        'OleDbSelectCommand3
+        '
+        Me.OleDbSelectCommand3.CommandText = "SELECT [ヘルパー員番号], [ヘルパー員漢字], [ヘルパー員カナ名], 郵便番号, 住所１, 住所２, 電話番号, 緊急電話, 性別, 生年月日, 入社日, [ヘルパー級], [職種コード], 勤務形態, [予防・通常], [予防・夜間], [予防・深夜], [生活援助・通常], [生" & _
+    "活援助・夜間], [生活援助・深夜], [身体生活生活・通常], [身体生活生活・夜間], [身体生活生活・深夜], [身体生活同等・通常], [身体生活同等・夜間], [身体生活同等・深夜], [身体生活身体・通常], [身体生活身体・夜間], [身体生活身体・深夜], [身体介護・通常], [身体介護・夜" & _
+    "間], [身体介護・深夜], [メールアドレス] FROM [ヘルパー] ORDER BY [ヘルパー員番号]"
+        Me.OleDbSelectCommand3.Connection = Me.ocnHelper
+        '
+        'OleDbSelectCommand4
+        '
+        Me.OleDbSelectCommand4.CommandText = "SELECT ID, 種類, 項目, 介護サービス内容, 単位数, 要介護有無, 要介護１, 要介護２, 算定区分, 算定単位, 介護種類, 介護時間開始, 介護時間終了, 新順位, 看護介護割合 FROM 介護給付費"
+        Me.OleDbSelectCommand4.Connection = Me.ocnAllowance
+        '
+        'odaHelper
+        '
+        Me.odaHelper.SelectCommand = Me.OleDbSelectCommand3
+        Me.odaHelper.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "ヘルパー")})
+        '
+        'odaUser
+        '
+        Me.odaUser.SelectCommand = Me.OleDbSelectCommand1
+        Me.odaUser.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "利用者")})
+        '
+        'odaHelperPlan
+        '
+        Me.odaHelperPlan.SelectCommand = Me.OleDbSelectCommand2
+        Me.odaHelperPlan.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "ヘルパー員予定")})
+        '
+        'odaAllowance
+        '
+        Me.odaAllowance.SelectCommand = Me.OleDbSelectCommand4
+        Me.odaAllowance.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "介護給付費")})
+        '
+        'dsHelper
+        '
+        Me.dsHelper.DataSetName = "dsHelper"
+        Me.dsHelper.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'dsUser
+        '
+        Me.dsUser.DataSetName = "dsUser"
+        Me.dsUser.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'dsHelperPlan
+        '
+        Me.dsHelperPlan.DataSetName = "dsHelperPlan"
+        Me.dsHelperPlan.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'dsAllowance
+        '
+        Me.dsAllowance.DataSetName = "dsAllowance"
+        Me.dsAllowance.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'DataView1
+        '
+        Me.DataView1.Table = Me.dsHelperPlan.ヘルパー員予定
+        '
+        'DataView2
+        '
+        Me.DataView2.Table = Me.dsHelperPlan.ヘルパー員予定
+        '
+        'DataView3
+        '
+        Me.DataView3.Table = Me.dsHelper.ヘルパー
+        '
+        'DataView4
+        '
+        Me.DataView4.Table = Me.dsAllowance.介護給付費
+        '
+        'MailXfer
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(962, 607)
+        Me.Controls.Add(Me.WorkBook1)
+        Me.Controls.Add(Me.RadioButton104)
+        Me.Controls.Add(Me.RadioButton103)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Edit102)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Combo101)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label100)
+        Me.Controls.Add(Me.Button102)
+        Me.Controls.Add(Me.Button103)
+        Me.Controls.Add(Me.Button101)
+        Me.Controls.Add(Me.Label101)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.Name = "MailXfer"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        CType(Me.Combo101, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Edit102, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WorkBook1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsHelper, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsUser, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsHelperPlan, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsAllowance, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.WorkBook1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
 #End Region
 
     Private Sub MailXfer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -25,6 +25,7 @@ Public Class MainMenu
             Me.Controls.Add(lb)
         Next
         AddScreen(4, "データバックアップ", GetType(Backup))
+        AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))
         AddScreen(5, "ライセンスキー入力", GetType(Mainte114))

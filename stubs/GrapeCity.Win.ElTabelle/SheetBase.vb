@@ -27,14 +27,19 @@ Namespace Global.GrapeCity.Win.ElTabelle
             End Get
         End Property
 
-        ' An empty database field reads as Nothing, as an empty cell does.
+        ' An empty database field reads as Nothing, as an empty cell does. A check box cell holds
+        ' True or False, which the program reads and sets as its column's TrueValue and FalseValue.
         Public Property Value() As Object
             Get
                 Dim v As Object = GridCell.Value
                 If TypeOf v Is DBNull Then Return Nothing
+                Dim cb As DataGridViewCheckBoxCell = TryCast(GridCell, DataGridViewCheckBoxCell)
+                If cb IsNot Nothing AndAlso TypeOf v Is Boolean Then Return If(CBool(v), cb.TrueValue, cb.FalseValue)
                 Return v
             End Get
             Set(ByVal value As Object)
+                Dim cb As DataGridViewCheckBoxCell = TryCast(GridCell, DataGridViewCheckBoxCell)
+                If cb IsNot Nothing AndAlso value IsNot Nothing Then value = Object.Equals(value, cb.TrueValue)
                 If Not Object.Equals(GridCell.Value, value) Then GridCell.Value = value
             End Set
         End Property

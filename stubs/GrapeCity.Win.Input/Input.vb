@@ -242,7 +242,7 @@ Namespace Global.GrapeCity.Win.Input
             Set(ByVal v As String)
                 Dim i As Integer = FindStringExact(v)
                 SelectedIndex = i
-                If i < 0 Then Text = v
+                If Text <> v Then Text = v
             End Set
         End Property
 
