@@ -39,6 +39,7 @@ Public MustInherit Class ProgramTest
             f.Dispose()
         Next
         Environment.CurrentDirectory = OldFolder
+        Directory.Delete(Folder, True)
     End Sub
 
     ''' <summary>The texts of the message boxes answered so far.</summary>
