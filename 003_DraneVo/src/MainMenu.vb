@@ -24,6 +24,10 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(1, "サービス利用票", GetType(CarePrint01))
+        AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
+        AddScreen(1, "サービス提供票", GetType(CarePrint04))
+        AddScreen(1, "事業所別サービス提供票", GetType(CarePrint05))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))

@@ -374,7 +374,7 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        e.Graphics.DrawString(str, ft, sb, x0 + ofs, y0 + hg - ot)
+        e.Graphics.FillPath(sb, TextPath(e.Graphics, str, ft, x0 + ofs, y0 + hg - ot))
     End Sub
 
     ''' <summary>
@@ -404,8 +404,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = e.Graphics.MeasureString(str, ft)
-        e.Graphics.DrawString(str, ft, Sb, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot))
     End Sub
 
     ''' <summary>
@@ -435,8 +435,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = e.Graphics.MeasureString(str, ft)
-        e.Graphics.DrawString(str, ft, Sb, x0 - sz.Width - ofs, y0 + h / 2 - ot)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, x0 - sz.Width - ofs, y0 + h / 2 - ot))
     End Sub
 
     ''' <summary>
@@ -463,10 +463,10 @@ Module Module1
         End If
         ft = New Font(fontName, n, FontStyle.Regular)
         ot = ft.GetHeight(e.Graphics) / 2
-        sz = e.Graphics.MeasureString(str, ft)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
         g = x0 - sz.Width / 2
         Dim h As Single = y0 - ot
-        e.Graphics.DrawString(str, ft, Sb, g, h)
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, g, h))
     End Sub
 
     ''' <summary>
@@ -524,4 +524,19 @@ Module Module1
         s = 270
         e.Graphics.DrawArc(pn, x, y, r, r, s, t)
     End Sub
+
+    ''' <summary>
+    ''' The outline of str in font ft with its layout box at (x, y), in the page units of g. Mono's
+    ''' libgdiplus places DrawString text and measures MeasureString in device units whatever the
+    ''' PageUnit, so the printed pages (in millimetres) draw and measure their text as outlines,
+    ''' which follow the page unit (filled by winding, as glyphs overlap). The em size is the font's
+    ''' in page units, from its line height.
+    ''' </summary>
+    Private Function TextPath(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal x As Single, ByVal y As Single) As Drawing2D.GraphicsPath
+        Dim em As Single = ft.GetHeight(g) * ft.FontFamily.GetEmHeight(ft.Style) / ft.FontFamily.GetLineSpacing(ft.Style)
+        TextPath = New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+        ' Made 100 times larger and scaled down: libgdiplus hints a small outline out of shape.
+        TextPath.AddString(str, ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
+        TextPath.Transform(New Drawing2D.Matrix(0.01, 0, 0, 0.01, 0, 0))
+    End Function
 End Module
