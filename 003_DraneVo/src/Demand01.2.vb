@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class Demand01
     Inherits System.Windows.Forms.Form
     '
-    Private Sub Demand01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Demand01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '運転モードによる操作制限
         If RunMode = -1 Then
@@ -115,27 +115,29 @@ Partial Public Class Demand01
 
     End Sub
 
-    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
         ' 印刷
-        ChgScreen(1)
+        ' The preview pane is shown only after PrintSub has set the counters: a pane shown
+        ' earlier draws its pages while the printer dialog is open, before they are set.
         PrintSub(1)        ' プレビュー
+        ChgScreen(1)
         Combo101.Focus()
     End Sub
-    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button105.Click
         ' 印刷
         PrintSub(2)        ' プリンターへの出力
         Combo101.Focus()
     End Sub
-    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
         ' ヘルプ
         System.Windows.Forms.Help.ShowHelp(New Control, HelpProvider1.HelpNamespace, HelpNavigator.Topic, "html\Demand01.html")
     End Sub
-    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
         ' 終了処理
         QuitSub()
         QuitFlag = True
     End Sub
-    Private Sub Demand01_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Demand01_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' 終了処理
         QuitSub()
     End Sub
@@ -173,7 +175,7 @@ Partial Public Class Demand01
 
     End Sub
 
-    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
 
         ' Only buttons 0, 3 and 4 act. page is zero-based, but the text shows it one-based. For
         ' example, page 0 of 3 shows "1/3".
@@ -201,46 +203,46 @@ Partial Public Class Demand01
         End Select
 
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' プレビュー終了
         ChgScreen(0)
     End Sub
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         PrintPreviewControl1.AutoZoom = True
         SetMenuItem(1)
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 2 / 1
         SetMenuItem(2)
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 3 / 2
         SetMenuItem(3)
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 1 / 1
         SetMenuItem(4)
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 3 / 4
         SetMenuItem(5)
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 1 / 2
         SetMenuItem(6)
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 1 / 4
         SetMenuItem(7)
@@ -347,6 +349,7 @@ Partial Public Class Demand01
         Dim PrinterName As String
         Dim JigyosyoRec As Integer
         Dim wUserMax As Integer
+        Dim wLastUser As Integer
 
         ' At least one group must be checked, or nothing is printed.
         If PrtSW1 = False And PrtSW2 = False Then
@@ -414,16 +417,18 @@ Partial Public Class Demand01
         NowUserCount = 1
         wUserMax = 0
         ' This is a counting pass. DataCheck reads NowUserCount, and only clients with a positive
-        ' result are counted. Example: a range of 5 clients where 3 have data gives PrintUserMax 3
-        ' and pageMax 3.
+        ' result are counted. PrintPage walks the positions up to the last client with data and
+        ' skips the others. Example: a range of 5 clients where the 1st, 2nd and 4th have data
+        ' gives PrintUserMax 4 and pageMax 3.
         Do While NowUserCount <= PrintUserMax
             JigyosyoRec = DataCheck()
             If JigyosyoRec > 0 Then
                 wUserMax = wUserMax + 1
+                wLastUser = NowUserCount
             End If
             NowUserCount = NowUserCount + 1
         Loop
-        PrintUserMax = wUserMax
+        PrintUserMax = wLastUser
         If PrintUserMax = 0 Then
             Exit Sub
         End If
@@ -432,7 +437,7 @@ Partial Public Class Demand01
         ' ツールバーにあるプレビュー用のﾍﾟｰｼﾞ合わせ
         '
         ' ページ数
-        pageMax = PrintUserMax
+        pageMax = wUserMax
         ' ページの初期化
         page = 0
         ' ページテキストボックスの設定
@@ -446,6 +451,10 @@ Partial Public Class Demand01
             ToolBarButton4.Enabled = False
         End If
 
+        ' Mono's printer dialog and preview pane each leave a controller of their own on the
+        ' document: with the plain one back, the preview pane puts in its preview controller and
+        ' Print goes to the printer.
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         ' sw -1 matches no case, so only the margins and page counters are refreshed.
         Select Case sw
             Case 1
@@ -454,12 +463,12 @@ Partial Public Class Demand01
                     NowUserCount = 1
                     NowLineCount = 1
                     PrintSelectFlag = 1
-                    PrintPreviewControl1.Show()
+                    PrintPreviewControl1.InvalidatePreview()
                 ElseIf PrtSW2 = True Then
                     NowUserCount = 1
                     NowLineCount = 1
                     PrintSelectFlag = 2
-                    PrintPreviewControl1.Show()
+                    PrintPreviewControl1.InvalidatePreview()
                 End If
             Case 2
                 Dim Msg As Integer
@@ -493,7 +502,7 @@ Partial Public Class Demand01
     ''' next call resumes at the same client and row. Both must be set before Print or Show starts
     ''' the run.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim Rc As Long
         Dim fistFlag As Integer
 
@@ -594,12 +603,12 @@ Partial Public Class Demand01
 
     End Sub
 
-    Private Sub Combo101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Combo101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo101.SelectedIndexChanged
         ' The list holds 1–12 in order, so index 0 is month 1.
         NowMonth = Combo101.SelectedIndex + 1
     End Sub
 
-    Private Sub Combo101_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Combo101_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo101.ValueChanged
         Dim wMonth As Integer
         ' A non-numeric value raises an error that is dropped here. NowMonth keeps its old value.
         On Error GoTo Combo101Err
@@ -616,7 +625,7 @@ Combo101Err:
 
     End Sub
 
-    Private Sub ComboBox103_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox103_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox103.SelectedIndexChanged
         Dim i As Integer = ComboBox103.SelectedIndex
         StartUser = i
         SetUser1(StartUser)
@@ -634,7 +643,7 @@ Combo101Err:
             Number102.Value = m1
         End If
     End Sub
-    Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number102.KeyPress
         Dim c As Char
         c = e.KeyChar
         If c = vbCr Then
@@ -661,7 +670,7 @@ Combo101Err:
         ' Only the shown name is set here. StartUser still follows the list selection.
         ComboBox103.Text = str
     End Sub
-    Private Sub ComboBox105_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox105_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox105.SelectedIndexChanged
         Dim i As Integer = ComboBox105.SelectedIndex
         EndUser = i
         SetUser2(EndUser)
@@ -678,7 +687,7 @@ Combo101Err:
             Number104.Value = m1
         End If
     End Sub
-    Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number104.KeyPress
         Dim c As Char
         c = e.KeyChar
         If c = vbCr Then
@@ -701,7 +710,7 @@ Combo101Err:
         End If
         ComboBox105.Text = str
     End Sub
-    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
         ' ｶﾚﾝﾀﾞｰ表示
         If CalFlag = False Then
             ' The same button shows and hides the calendar. CalFlag tracks which state it is in.
@@ -715,7 +724,7 @@ Combo101Err:
             CalFlag = False
         End If
     End Sub
-    Private Sub MonthCalendar1_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs)
+    Private Sub MonthCalendar1_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
         ' 日付の選択
         MakeYear = MonthCalendar1.SelectionStart.Year
         MakeMonth = MonthCalendar1.SelectionStart.Month
@@ -726,7 +735,7 @@ Combo101Err:
         MonthCalendar1.Visible = False
         CalFlag = False
     End Sub
-    Private Sub mask106_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mask106_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Mask106.ValueChanged
         Dim Flag As Integer
         ' Typing a date closes any open calendar.
         CalFlag = False
@@ -762,29 +771,29 @@ Combo101Err:
         MakeMonth = wDate1M
         MakeDay = wDate1D
     End Sub
-    Private Sub Number109_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Number109_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number109.ValueChanged
         ' 左オフセット設定
         wLeftOffset = Number109.Value
     End Sub
-    Private Sub Number110_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Number110_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number110.ValueChanged
         ' 上オフセット設定
         wTopOffset = Number110.Value
     End Sub
-    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox107.CheckedChanged
         If CheckBox107.Checked = True Then
             PrtSW1 = True
         Else
             PrtSW1 = False
         End If
     End Sub
-    Private Sub CheckBox108_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox108_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox108.CheckedChanged
         If CheckBox108.Checked = True Then
             PrtSW2 = True
         Else
             PrtSW2 = False
         End If
     End Sub
-    Private Sub CheckBox111_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox111_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox111.CheckedChanged
         If CheckBox111.Checked = True Then
             OtherPrintFlag = True
         Else
@@ -795,7 +804,7 @@ Combo101Err:
     ''' The combo indices refer to rows in sorted order, so changing the sort resets the range to
     ''' the whole list.
     ''' </summary>
-    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton112.CheckedChanged, RadioButton113.CheckedChanged
         If RadioButton112.Checked = True Then
             ' This sets wNarabekaeSW, not NarabekaeSW. The sort used when the form loads is not
             ' changed here.

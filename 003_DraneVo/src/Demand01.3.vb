@@ -539,7 +539,7 @@ Partial Public Class Demand01
         Module1.DayMax = Cal.getdaysinMonth(yy, mm)
     End Sub
 
-    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo101.KeyPress, ComboBox103.KeyPress, ComboBox105.KeyPress, Mask106.KeyPress, CheckBox107.KeyPress, CheckBox108.KeyPress, Number109.KeyPress, Number110.KeyPress, CheckBox111.KeyPress
         ' Enter moves focus to the next control, and marking the key handled stops it being
         ' processed as ordinary input.
         If e.KeyChar = vbCr Then
@@ -551,7 +551,7 @@ Partial Public Class Demand01
     ''' <summary>
     ''' A click on any control wired to this handler hides the month calendar and clears CalFlag.
     ''' </summary>
-    Private Sub MixedControl_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel1.Click, Combo101.Click, Number102.Click, ComboBox103.Click, Number104.Click, ComboBox105.Click, Mask106.Click
         CalFlag = False
         MonthCalendar1.Visible = False
     End Sub

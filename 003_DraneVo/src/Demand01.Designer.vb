@@ -1,6 +1,103 @@
 Partial Class Demand01
     Inherits System.Windows.Forms.Form
 
+    <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+        MyBase.New()
+        'この呼び出しは、Windows フォーム デザイナで必要です。
+        InitializeComponent()
+    End Sub
+
+    'Form は、コンポーネント一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button107 As System.Windows.Forms.Button
+    Friend WithEvents Button106 As System.Windows.Forms.Button
+    Friend WithEvents Button104 As System.Windows.Forms.Button
+    Friend WithEvents Button105 As System.Windows.Forms.Button
+    Friend WithEvents dsUser As DraneVo.dsUser
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Number104 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number102 As GrapeCity.Win.Input.Number
+    Friend WithEvents GroupBox112 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton112 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton113 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBox105 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataView2 As System.Data.DataView
+    Friend WithEvents ComboBox103 As System.Windows.Forms.ComboBox
+    Friend WithEvents Mask106 As GrapeCity.Win.Input.Mask
+    Friend WithEvents CheckBox107 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox108 As System.Windows.Forms.CheckBox
+    Friend WithEvents Combo101 As GrapeCity.Win.Input.Combo
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LabelYear As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Button103 As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Number109 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number110 As GrapeCity.Win.Input.Number
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox111 As System.Windows.Forms.CheckBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents odaUser As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnUser As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents dsUserEntry As DraneVo.dsUserEntry
+    Friend WithEvents odaUserEntry As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnUserEntry As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents odaUserResult As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnUserResult As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsUserResult As DraneVo.dsUserResult
+    Friend WithEvents odaAllowance As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbDeleteCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents ocnAllowance As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbInsertCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsAllowance As DraneVo.dsAllowance
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ToolBar1 As System.Windows.Forms.ToolBar
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Separator1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+
     'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
@@ -668,6 +765,286 @@ Partial Class Demand01
         InitializeComponentPart2()
         InitializeComponentPart3()
         InitializeComponentPart4()
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+        '
+        'ocnUser
+        '
+        Me.ocnUser.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand1
+        '
+        Me.OleDbSelectCommand1.CommandText = "SELECT 利用者番号, [利用者名・漢字], [利用者名・カナ], 郵便番号, 住所１, 住所２, 電話番号, 緊急電話１, 緊急電話先１, 緊急電話２, 緊急電話先２, 性別, 生年月日, 保険種類, 本人負担率, 保険者番号, 保険者名, 被保険者番" & _
+            "号, 支給限度基準, 開始年月, 終了年月, 要介護状態, [サービス状況], 発生日付, 負担者番号, 受給者番号, 生活保護介護券, 領収書発行 FROM 利用者 ORDER BY 利用者番号"
+        Me.OleDbSelectCommand1.Connection = Me.ocnUser
+        '
+        'HelpProvider1
+        '
+        Me.HelpProvider1.HelpNamespace = "DraneVo.chm"
+        '
+        'DataView3
+        '
+        Me.DataView3.Table = Me.dsUserEntry.利用者予定データ
+        '
+        'dsUserEntry
+        '
+        Me.dsUserEntry.DataSetName = "dsUserEntry"
+        Me.dsUserEntry.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'odaUserEntry
+        '
+        Me.odaUserEntry.SelectCommand = Me.OleDbSelectCommand2
+        Me.odaUserEntry.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "利用者予定データ")})
+        '
+        'ocnUserEntry
+        '
+        Me.ocnUserEntry.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand2
+        '
+        Me.OleDbSelectCommand2.CommandText = "SELECT ID, 年, 月, 利用者番号, 番号, 種類, 項目, 単位数, 開始時間, 終了時間, [サービス事業所番号] FROM 利用者予定データ ORDER BY 年, 月, 利用者番号, 番号"
+        Me.OleDbSelectCommand2.Connection = Me.ocnUserEntry
+        '
+        'odaUserResult
+        '
+        Me.odaUserResult.SelectCommand = Me.OleDbSelectCommand3
+        Me.odaUserResult.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "利用者実績")})
+        '
+        'ocnUserResult
+        '
+        Me.ocnUserResult.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand3
+        '
+        Me.OleDbSelectCommand3.CommandText = "SELECT ID, 年, 月, 利用者番号, 番号, [サービス事業所番号], 実績1, 実績2, 実績3, 実績4, 実績5, 実績6, 実績" & _
+            "7, 実績8, 実績9, 実績10, 実績11, 実績12, 実績13, 実績14, 実績15, 実績16, 実績17, 実績18, 実績19, 実績20" & _
+            ", 実績21, 実績22, 実績23, 実績24, 実績25, 実績26, 実績27, 実績28, 実績29, 実績30, 実績31, 実績" & _
+            "合計 FROM 利用者実績 ORDER BY 年, 月, 利用者番号, 番号"
+        Me.OleDbSelectCommand3.Connection = Me.ocnUserResult
+        '
+        'dsUserResult
+        '
+        Me.dsUserResult.DataSetName = "dsUserResult"
+        Me.dsUserResult.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'DataView4
+        '
+        Me.DataView4.Table = Me.dsUserResult.利用者実績
+        '
+        'odaAllowance
+        '
+        Me.odaAllowance.SelectCommand = Me.OleDbSelectCommand4
+        Me.odaAllowance.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "介護給付費")})
+        '
+        'ocnAllowance
+        '
+        Me.ocnAllowance.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand4
+        '
+        Me.OleDbSelectCommand4.CommandText = "SELECT ID, 種類, 項目, 介護サービス内容, 単位数, 要介護有無, 要介護１, 要介護２, 算定区分, 算定単位, 介護種類, 介護時間開始, 介護時間終了, 新順位, 看護介護割合 FROM 介護給付費 ORDER BY 種類, 項目"
+        Me.OleDbSelectCommand4.Connection = Me.ocnAllowance
+        '
+        'dsAllowance
+        '
+        Me.dsAllowance.DataSetName = "dsAllowance"
+        Me.dsAllowance.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'DataView5
+        '
+        Me.DataView5.Table = Me.dsAllowance.介護給付費
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Demand01))
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'ContextMenu1
+        '
+        Me.ContextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem2, Me.MenuItem3, Me.MenuItem4, Me.MenuItem5, Me.MenuItem6, Me.MenuItem7})
+        Me.ContextMenu1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        '
+        'MenuItem1
+        '
+        Me.MenuItem1.Index = 0
+        Me.MenuItem1.Text = "自動"
+        '
+        'MenuItem2
+        '
+        Me.MenuItem2.Index = 1
+        Me.MenuItem2.Text = "200%"
+        '
+        'MenuItem3
+        '
+        Me.MenuItem3.Index = 2
+        Me.MenuItem3.Text = "150%"
+        '
+        'MenuItem4
+        '
+        Me.MenuItem4.Index = 3
+        Me.MenuItem4.Text = "100%"
+        '
+        'MenuItem5
+        '
+        Me.MenuItem5.Index = 4
+        Me.MenuItem5.Text = "75%"
+        '
+        'MenuItem6
+        '
+        Me.MenuItem6.Index = 5
+        Me.MenuItem6.Text = "50%"
+        '
+        'MenuItem7
+        '
+        Me.MenuItem7.Index = 6
+        Me.MenuItem7.Text = "25%"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label11.Location = New System.Drawing.Point(198, 7)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(41, 16)
+        Me.Label11.TabIndex = 0
+        Me.Label11.Text = "ページ:"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.BackColor = System.Drawing.Color.White
+        Me.TextBox1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.TextBox1.Location = New System.Drawing.Point(238, 5)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.Size = New System.Drawing.Size(45, 19)
+        Me.TextBox1.TabIndex = 0
+        Me.TextBox1.TabStop = False
+        Me.TextBox1.Text = ""
+        Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Button1
+        '
+        Me.Button1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Button1.Location = New System.Drawing.Point(119, 4)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(48, 22)
+        Me.Button1.TabIndex = 0
+        Me.Button1.TabStop = False
+        Me.Button1.Text = "閉じる"
+        '
+        'ToolBar1
+        '
+        Me.ToolBar1.Appearance = System.Windows.Forms.ToolBarAppearance.Flat
+        Me.ToolBar1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ToolBar1.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.ToolBarButton1, Me.ToolBarButton2, Me.Separator1, Me.ToolBarButton3, Me.ToolBarButton4, Me.Separator2})
+        Me.ToolBar1.ButtonSize = New System.Drawing.Size(23, 22)
+        Me.ToolBar1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ToolBar1.Dock = System.Windows.Forms.DockStyle.None
+        Me.ToolBar1.DropDownArrows = True
+        Me.ToolBar1.ImageList = Me.ImageList1
+        Me.ToolBar1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolBar1.Name = "ToolBar1"
+        Me.ToolBar1.ShowToolTips = True
+        Me.ToolBar1.Size = New System.Drawing.Size(173, 29)
+        Me.ToolBar1.TabIndex = 0
+        '
+        'ToolBarButton1
+        '
+        Me.ToolBarButton1.ImageIndex = 0
+        Me.ToolBarButton1.ToolTipText = "印刷"
+        '
+        'ToolBarButton2
+        '
+        Me.ToolBarButton2.DropDownMenu = Me.ContextMenu1
+        Me.ToolBarButton2.ImageIndex = 1
+        Me.ToolBarButton2.Style = System.Windows.Forms.ToolBarButtonStyle.DropDownButton
+        Me.ToolBarButton2.ToolTipText = "ズーム"
+        '
+        'Separator1
+        '
+        Me.Separator1.Style = System.Windows.Forms.ToolBarButtonStyle.Separator
+        '
+        'ToolBarButton3
+        '
+        Me.ToolBarButton3.ImageIndex = 2
+        Me.ToolBarButton3.ToolTipText = "前ページ"
+        '
+        'ToolBarButton4
+        '
+        Me.ToolBarButton4.ImageIndex = 3
+        Me.ToolBarButton4.ToolTipText = "次ページ"
+        '
+        'Separator2
+        '
+        Me.Separator2.Style = System.Windows.Forms.ToolBarButtonStyle.Separator
+        '
+        'PrintPreviewControl1
+        '
+        Me.PrintPreviewControl1.AutoZoom = False
+        Me.PrintPreviewControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PrintPreviewControl1.Document = Me.PrintDocument1
+        Me.PrintPreviewControl1.Location = New System.Drawing.Point(0, 29)
+        Me.PrintPreviewControl1.Name = "PrintPreviewControl1"
+        Me.PrintPreviewControl1.Size = New System.Drawing.Size(962, 578)
+        Me.PrintPreviewControl1.TabIndex = 0
+        Me.PrintPreviewControl1.TabStop = False
+        Me.PrintPreviewControl1.UseAntiAlias = True
+        Me.PrintPreviewControl1.Zoom = 0.49
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Demand01))
+        '
+        'Demand01
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(962, 607)
+        Me.Controls.Add(Me.PrintPreviewControl1)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ToolBar1)
+        Me.Controls.Add(Me.MonthCalendar1)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Button107)
+        Me.Controls.Add(Me.Button106)
+        Me.Controls.Add(Me.Button104)
+        Me.Controls.Add(Me.Button105)
+        Me.DockPadding.Top = 29
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpProvider1.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.HelpProvider1.SetHelpString(Me, "DraneVo.chm")
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.Name = "Demand01"
+        Me.HelpProvider1.SetShowHelp(Me, True)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        CType(Me.DataView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsUser, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.Number104, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Number102, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox112.ResumeLayout(False)
+        CType(Me.DataView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Mask106, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Combo101, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Number109, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Number110, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsUserEntry, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsUserResult, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsAllowance, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataView5, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
     End Sub
 
 End Class

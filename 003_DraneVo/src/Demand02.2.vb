@@ -608,7 +608,7 @@ Partial Public Class Demand02
     '----------------
     ' テキストボックスのキー処理
     '----------------
-    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo101.KeyPress, ComboBox103.KeyPress, ComboBox105.KeyPress, CheckBox106.KeyPress, CheckBox107.KeyPress, Number108.KeyPress, Number109.KeyPress, CheckBox110.KeyPress
 
         '入力されたキーがリターンキーか調べる
         If e.KeyChar = vbCr Then

@@ -73,7 +73,7 @@ Partial Public Class Demand02
     Friend WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
 #End Region
 
-    Private Sub Demand02_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Demand02_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If RunMode = -1 Then
             Button104.Enabled = False
             Button105.Enabled = False
@@ -175,26 +175,28 @@ Partial Public Class Demand02
     End Sub
 
     '印刷プレビューの実行
-    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call ChgScreen(1)
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
+        ' The preview pane is shown only after PrintSub has set the counters: a pane shown
+        ' earlier draws its pages while the printer dialog is open, before they are set.
         Call PrintSub(1)
+        Call ChgScreen(1)
         Combo101.Focus()
     End Sub
 
     '印刷実行
-    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button105.Click
         Call PrintSub(2)
         Combo101.Focus()
     End Sub
 
     'マニュアル表示
-    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
         '「bin」などの環境によって変化する文字列は使わない様にします
         System.Windows.Forms.Help.ShowHelp(New Control, HelpProvider1.HelpNamespace, HelpNavigator.Topic, "html\Demand02.html")
     End Sub
 
     '終了
-    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
         Call QuitSub()
         ' QuitFlag is set after QuitSub so any later call returns at once.
         QuitFlag = True
@@ -202,7 +204,7 @@ Partial Public Class Demand02
 
 
     ' フォームインスタンスに対するすべての参照を削除する
-    Private Sub Demand02_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Demand02_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         Call QuitSub()
     End Sub
 
@@ -238,7 +240,7 @@ Partial Public Class Demand02
         Me.Dispose()
     End Sub
 
-    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
         Select Case ToolBar1.Buttons.IndexOf(e.Button)
             Case 0 ' Printer
                 PreviewFlag = True
@@ -268,47 +270,47 @@ Partial Public Class Demand02
         End Select
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call ChgScreen(0)
         Exit Sub
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         PrintPreviewControl1.AutoZoom = True
         Call SetMenuItem(1)
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 2.0
         Call SetMenuItem(2)
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 1.5
         Call SetMenuItem(3)
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 1.0
         Call SetMenuItem(4)
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 0.75
         Call SetMenuItem(5)
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 0.5
         Call SetMenuItem(6)
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         PrintPreviewControl1.AutoZoom = False
         PrintPreviewControl1.Zoom = 0.25
         Call SetMenuItem(7)
@@ -422,6 +424,7 @@ Partial Public Class Demand02
 
         Dim i As Integer
         Dim x As Integer
+        Dim wLast As Integer
         Dim strDefPrint As String = ""
 
         Dim wMax As Integer
@@ -480,17 +483,19 @@ Partial Public Class Demand02
         x = 0
 
         ' Counts the users in the range for whom DataCheck returns a positive value. DataCheck is
-        ' called once per position as NowUserCount advances.
+        ' called once per position as NowUserCount advances. wLast keeps the last such position.
         While NowUserCount <= PrintUserMax
             i = DataCheck()
             If i > 0 Then
                 x = x + 1
+                wLast = NowUserCount
             End If
             NowUserCount = NowUserCount + 1
         End While
 
-        ' From here on PrintUserMax is that count, not the size of the range.
-        PrintUserMax = x
+        ' From here on PrintUserMax is the position of the last user with data: PrintPage walks
+        ' the positions up to it and skips the users without data.
+        PrintUserMax = wLast
 
         '印刷データがなければ終了
         If PrintUserMax = 0 Then
@@ -498,7 +503,7 @@ Partial Public Class Demand02
         End If
 
         '最大ページ数
-        pageMax = PrintUserMax
+        pageMax = x
 
         ' page is zero-based while the text shows it one-based, so page 0 of 5 reads "1/5".
         page = 0
@@ -512,6 +517,10 @@ Partial Public Class Demand02
             ToolBarButton4.Enabled = False
         End If
 
+        ' Mono's printer dialog and preview pane each leave a controller of their own on the
+        ' document: with the plain one back, the preview pane puts in its preview controller and
+        ' Print goes to the printer.
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         Select Case sw
             Case 1
                 ' The preview shows one copy only, the first one checked.
@@ -520,13 +529,13 @@ Partial Public Class Demand02
                     NowLineCount = 1
 
                     PrintSelectFlag = 1
-                    PrintPreviewControl1.Show()
+                    PrintPreviewControl1.InvalidatePreview()
                 ElseIf PrtSW2 = True Then
                     NowUserCount = 1
                     NowLineCount = 1
 
                     PrintSelectFlag = 2
-                    PrintPreviewControl1.Show()
+                    PrintPreviewControl1.InvalidatePreview()
                 End If
 
 
@@ -536,7 +545,6 @@ Partial Public Class Demand02
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-
 
                 ' Each checked copy is a separate print job. The counters are reset before each
                 ' job because PrintPage advances them, and PrintSelectFlag picks the header
@@ -565,7 +573,7 @@ Partial Public Class Demand02
 
     End Sub
 
-    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim i As Integer
         Dim hMargin As Single
         Dim vMargin As Single
@@ -677,14 +685,14 @@ Partial Public Class Demand02
 
     End Sub
 
-    Private Sub Combo101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Combo101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo101.SelectedIndexChanged
         '対象年月
         NowMonth = Combo101.SelectedIndex + 1
 
     End Sub
 
 
-    Private Sub Combo101_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Combo101_ValueChanged(sender As Object, e As EventArgs) Handles Combo101.ValueChanged
         ' Any error, such as a value that cannot become an Integer, leaves NowMonth unchanged.
         On Error GoTo Err_Renamed
         Dim wNowMonth As Integer
@@ -704,7 +712,7 @@ Err_Renamed:
     End Sub
 
     '利用開始者IDコンボボックス
-    Private Sub ComboBox103_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox103_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox103.SelectedIndexChanged
         Dim sIndex As Integer
         sIndex = Me.ComboBox103.SelectedIndex
         StartUser = sIndex
@@ -732,7 +740,7 @@ Err_Renamed:
         End If
     End Sub
 
-    Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number102.KeyPress
         Select Case e.KeyChar
             Case Chr(13)
                 ' Enter with 0 is ignored, so no lookup runs for an empty number.
@@ -763,7 +771,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub ComboBox105_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox105_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox105.SelectedIndexChanged
         Dim sIndex As Integer
         sIndex = Me.ComboBox105.SelectedIndex
         EndUser = sIndex
@@ -787,7 +795,7 @@ Err_Renamed:
         End If
     End Sub
 
-    Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number104.KeyPress
         Select Case e.KeyChar
             Case Chr(13)
                 If Number104.Value <> 0 Then
@@ -815,15 +823,15 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub Number108_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Number108_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number108.ValueChanged
         wLeftOffset = Number108.Value
     End Sub
 
-    Private Sub Number109_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Number109_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number109.ValueChanged
         wTopOffset = Number109.Value
     End Sub
 
-    Private Sub CheckBox106_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox106_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox106.CheckedChanged
         If CheckBox106.Checked = True Then
             PrtSW1 = True
         Else
@@ -831,7 +839,7 @@ Err_Renamed:
         End If
     End Sub
 
-    Private Sub CheckBox107_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox107_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox107.CheckedChanged
         If CheckBox107.Checked = True Then
             PrtSW2 = True
         Else
@@ -840,7 +848,7 @@ Err_Renamed:
     End Sub
 
 
-    Private Sub CheckBox110_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox110_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox110.CheckedChanged
         If CheckBox110.Checked = True Then
             OtherPrintFlag = True
         Else
@@ -852,7 +860,7 @@ Err_Renamed:
     ''' A new sort order moves users to new positions, so the range is reset to the whole list
     ''' rather than keeping indexes that would now point at other users.
     ''' </summary>
-    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton111.CheckedChanged, RadioButton112.CheckedChanged
         If RadioButton111.Checked = True Then
             wNarabekaeSW = 0
         Else
