@@ -26,6 +26,7 @@ Public Class MainMenu
         Next
         AddScreen(2, "請求処理", GetType(Demand))
         AddScreen(4, "データバックアップ", GetType(Backup))
+        AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))
         AddScreen(5, "ライセンスキー入力", GetType(Mainte114))
