@@ -66,16 +66,6 @@ Public Class MailXferTests
         End Sub
     End Class
 
-    Private Shared Sub Sql(ByVal text As String)
-        Dim made As Boolean = Not File.Exists("DATA/DraneVo.mdb")
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(If(made, File.ReadAllText("DATA/DraneVo.sql"), "") & text, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     ''' <summary>
     ''' Helpers 1 (two visits today), 2 (no valid address, one visit today) and 3 (one visit
     ''' today), a visit of helper 1 on another day and one not planned (予定 0); the mail

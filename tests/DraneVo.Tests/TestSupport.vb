@@ -65,6 +65,17 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
+    ''' <summary>Runs SQL on the working database, made from DATA/DraneVo.sql when it is missing.</summary>
+    Protected Shared Sub Sql(ByVal text As String)
+        Dim made As Boolean = Not File.Exists("DATA/DraneVo.mdb")
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
+            cn.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(If(made, File.ReadAllText("DATA/DraneVo.sql"), "") & text, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Lets the forms handle their pending messages and events.</summary>
     Public Shared Sub Pump()
         For i As Integer = 1 To 5

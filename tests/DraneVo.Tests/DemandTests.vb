@@ -1,0 +1,111 @@
+''' <summary>
+''' The billing screens: the menu, bills (Demand01) and receipts (Demand02), on three clients of
+''' 2026/11: 山田 (limit 4000, two services), 鈴木 (one service) and 佐藤 (no data), whose kana
+''' order is 佐藤, 鈴木, 山田.
+''' </summary>
+Public MustInherit Class BillingTest
+    Inherits ProgramTest
+
+    ''' <summary>One line a printed page: header kind (1 original, 2 copy), client, services, total/covered.</summary>
+    Protected ReadOnly Pages As New List(Of String)
+
+    Protected Sub New()
+        RunMode = 0
+        CurrentPrinterName = New Drawing.Printing.PrinterSettings().PrinterName
+        Sql("INSERT INTO 利用者 (利用者番号, 利用者名・漢字, 利用者名・カナ, 支給限度基準, 開始年月, 終了年月) VALUES " &
+            "(1, '山田太郎', 'ヤマダタロウ', 4000, '202604', '202703'), (2, '鈴木花子', 'スズキハナコ', 16765, '202604', '202703'), " &
+            "(3, '佐藤次郎', 'サトウジロウ', 16765, '202604', '202703');" &
+            "INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES " &
+            "(2026, 11, 1, 1, 11, 1211, 387), (2026, 11, 1, 2, 11, 2211, 179), (2026, 11, 2, 1, 11, 1111, 244);" &
+            "INSERT INTO 利用者実績 (年, 月, 利用者番号, 番号, 実績3, 実績10, 実績合計) VALUES " &
+            "(2026, 11, 1, 1, 4, 4, 8), (2026, 11, 1, 2, 5, 5, 10), (2026, 11, 2, 1, 6, 6, 12);")
+    End Sub
+
+    ''' <summary>Shows the form on November and notes each page it prints or previews.</summary>
+    Protected Function Open(Of T As Form)(ByVal f As T, ByVal doc As Drawing.Printing.PrintDocument, ByVal month As ComboBox) As T
+        f.Show()
+        month.SelectedIndex = 10
+        AddHandler doc.PrintPage, Sub(s, e) Pages.Add(Page(f))
+        Return f
+    End Function
+
+    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Object
+        Return f.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Private Shared Function Page(ByVal f As Form) As String
+        Dim names() As String = CType(Field(f, "ServiceName"), String())
+        Dim lines As New List(Of String)
+        For i As Integer = 0 To names.Length - 1
+            If CLng(CType(Field(f, "ServiceKingaku"), Long())(i)) <> 0 Then lines.Add(names(i) & " " & CType(Field(f, "ServiceTanka"), Integer())(i) & "x" & CType(Field(f, "ServiceKaisu"), Integer())(i) & "=" & CType(Field(f, "ServiceKingaku"), Long())(i))
+        Next
+        Return Field(f, "PrintSelectFlag") & " " & Field(f, "prtUserName") & " " & String.Join(", ", lines) & " " & Field(f, "SeikyuKingaku") & "/" & Field(f, "KoujhoKingaku")
+    End Function
+
+    ''' <summary>Presses the preview button and waits until the preview pane has drawn its pages.</summary>
+    Protected Sub Preview(ByVal button As Button)
+        Pages.Clear()
+        button.PerformClick()
+        Dim limit As Date = Now.AddSeconds(10)
+        Do While Pages.Count = 0 AndAlso Now < limit
+            Application.DoEvents()
+        Loop
+        Pump()
+    End Sub
+
+    ''' <summary>Presses the OK button of the next printer dialog.</summary>
+    Protected Shared Sub AcceptPrinterDialog()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms
+                                   If d.GetType().Name = "DialogForm" AndAlso d.Visible AndAlso d.AcceptButton IsNot Nothing Then
+                                       t.Stop()
+                                       CType(d.AcceptButton, Button).PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Protected Shared Sub ClickToolBar(ByVal bar As ToolBar, ByVal b As ToolBarButton)
+        bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(b)})
+    End Sub
+
+    Protected Const Suzuki As String = "鈴木花子 身体介護１ 244x12=2928 2928/2928"
+    Protected Const Yamada As String = "山田太郎 身体介護２ 387x8=3096, 生活援助２ 179x10=1790 4886/4000"
+
+End Class
+
+Public Class DemandTests
+    Inherits BillingTest
+
+    <Fact>
+    Public Sub MenuOpensTheBillingMenuAndItsBillsAndReceipts()
+        Dim m As New MainMenu
+        m.Show()
+        For Each c As Control In m.Controls
+            If c.Text = "請求処理" Then CType(c, Button).PerformClick()
+        Next
+        Dim d As Demand = Application.OpenForms.OfType(Of Demand)().Single()
+        Assert.Equal("2026年 12月度", d.Label1.Text)
+        d.Button101.PerformClick()
+        d.Button102.PerformClick()
+        Assert.Equal("請求書作成", Application.OpenForms.OfType(Of Demand01)().Single().Text)
+        Assert.Equal("領収書作成", Application.OpenForms.OfType(Of Demand02)().Single().Text)
+        d.Button104.PerformClick()
+        Assert.True(d.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewAndPrintAreOffWhenTheProgramIsLocked()
+        RunMode = -1
+        Dim b As New Demand01
+        b.Show()
+        Dim r As New Demand02
+        r.Show()
+        Assert.False(b.Button104.Enabled Or b.Button105.Enabled Or r.Button104.Enabled Or r.Button105.Enabled)
+        Assert.True(b.Button107.Enabled And r.Button107.Enabled)
+    End Sub
+
+End Class
