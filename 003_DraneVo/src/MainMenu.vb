@@ -28,6 +28,7 @@ Public Class MainMenu
         AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
         AddScreen(1, "サービス提供票", GetType(CarePrint04))
         AddScreen(1, "事業所別サービス提供票", GetType(CarePrint05))
+        AddScreen(2, "請求処理", GetType(Demand))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
