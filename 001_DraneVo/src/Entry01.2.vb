@@ -214,8 +214,8 @@ Partial Public Class Entry01
         '利用者予定---------------------------------------------------------------------------
         rv = DataView1.AddNew()
 
-        rv.Item("年") = CurrentYear                 '項目
-        rv.Item("月") = CurrentMonth                '項目
+        rv.Item("年") = NowYear                 '項目
+        rv.Item("月") = NowMonth                '項目
         rv.Item("利用者番号") = UserNum                '項目
         rv.Item("番号") = wEntryNum             '項目
         rv.Item("種類") = 0            '項目
@@ -248,11 +248,11 @@ Partial Public Class Entry01
         rv = DataView2.AddNew()
 
         Dim row As Integer '行の数取得
-        ' Read after AddNew, so row - 1 indexes the new line in Plan and wPlan.
-        row = DataView2.Count
+        ' The grid's line count, so row - 1 indexes the new line in Plan and wPlan.
+        row = count
 
-        rv.Item("年") = CurrentYear     '項目
-        rv.Item("月") = CurrentMonth    '項目
+        rv.Item("年") = NowYear     '項目
+        rv.Item("月") = NowMonth    '項目
         rv.Item("利用者番号") = UserNum     '項目
         rv.Item("番号") = wEntryNum           '項目
         rv.Item("サービス事業所番号") = KaishaJigyouNum '項目
@@ -304,8 +304,8 @@ Partial Public Class Entry01
         '利用者実績---------------------------------------------------------------------------
         rv = DataView3.AddNew()
 
-        rv.Item("年") = CurrentYear     '項目
-        rv.Item("月") = CurrentMonth    '項目
+        rv.Item("年") = NowYear     '項目
+        rv.Item("月") = NowMonth    '項目
         rv.Item("利用者番号") = UserNum     '項目
         rv.Item("番号") = wEntryNum           '項目
         rv.Item("サービス事業所番号") = KaishaJigyouNum '項目
@@ -357,7 +357,7 @@ Partial Public Class Entry01
         'セルの活性化
         If DayMax < 31 Then
             For i = DayMax + 1 To 31
-                mrs101(count - 1, i + 9, 1).Enabled = False
+                mrs101(count - 1, i + 8, 1).Enabled = False
 
             Next i
         End If
@@ -847,7 +847,7 @@ Partial Public Class Entry01
             wJyoukyou = DataView8.Item(idx).Item("要介護状態")
         End If
         '要介護(配列オフセット)---------------------------------------------------------------
-        Jykindex = Array.IndexOf(Jyoukyou, wJyoukyou)
+        Jykindex = wJyoukyou - 1
         '要介護状態の取得
         KaigoCond = Jykindex + 1
 

@@ -122,10 +122,10 @@ Partial Public Class Entry01
         Dim xRow As Integer
         Dim MainNum As Integer
 
-        Dim jc As Object = New System.Globalization.JapaneseCalendar()
+        Dim jc As Object = New System.Globalization.GregorianCalendar()
         Cursor.Current = Cursors.WaitCursor
 
-        DayMax = jc.getdaysinMonth(CurrentYear, CurrentMonth)
+        DayMax = jc.getdaysinMonth(NowYear, NowMonth)
 
         sFilter = "年 = " & CStr(NowYear) & " And " & "月 = " & CStr(NowMonth) & " And " & "利用者番号 = " & CStr(UserNum)
         DataView1.RowFilter = sFilter
@@ -194,7 +194,7 @@ Partial Public Class Entry01
         If DayMax < 31 And rCount > 0 Then
             For MainRow = 0 To rCount - 1
                 For xpos = DayMax + 1 To 31
-                    mrs101(MainRow, xpos + 9, 1).Enabled = False
+                    mrs101(MainRow, xpos + 8, 1).Enabled = False
                 Next
             Next
         End If
@@ -548,7 +548,7 @@ Partial Public Class Entry01
             Else
                 mrs101(ym, 19, 0).Enabled = False
                 mrs101(ym, 19, 0).ForeColor = Color.Black
-                For j = 9 To DayMax + 9
+                For j = 9 To DayMax + 8
                     mrs101(ym, j, 1).Enabled = True
                 Next
                 UnitCalcAll()

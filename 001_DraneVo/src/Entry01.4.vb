@@ -242,7 +242,7 @@ Partial Public Class Entry01
         ListBox101Flag = False '区分選択 未選択
         ListBox102Flag = False
 
-        ListBox102Flag = False
+        ListBox103Flag = False
         ListBox101.Visible = False
         ListBox102.Visible = False
         ListBox103.Visible = False

@@ -171,8 +171,11 @@ Namespace Global.GrapeCity.Win.ElTabelle
             End Set
         End Property
 
+        ' A reset (a new filter or sort) makes the records afresh, with the cells' settings cleared.
         Private Sub SourceChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs)
-            If Not mLoading Then LoadSource()
+            If mLoading Then Return
+            If e.ListChangedType = System.ComponentModel.ListChangedType.Reset Then MaxMRows = 0
+            LoadSource()
         End Sub
 
         Private Sub LoadSource()
