@@ -24,6 +24,7 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(0, "利用者予定入力", GetType(Entry01))
         AddScreen(1, "サービス利用票", GetType(CarePrint01))
         AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
         AddScreen(1, "サービス提供票", GetType(CarePrint04))
