@@ -34,7 +34,7 @@ Partial Public Class Entry02
         'データ検索キー作成
         Dim FindString As String
         Dim s As Integer = mrs101.Item(ym, 0, 0).Value
-        FindString = "年 = " & NowYear & " And 月 = " & NowMonth & " And 日 = " & (x - 7) & _
+        FindString = "年 = " & NowYear & " And 月 = " & NowMonth & " And 日 = " & (x - 6) & _
                      " And 番号 = " & s
 
         Dim i As Integer
@@ -74,7 +74,7 @@ Partial Public Class Entry02
 
         'データ検索キー作成
         FindString = "年 = " & NowYear & " And 月 = " & NowMonth & " And 日 = " _
-                         & (x - 7)
+                         & (x - 6) & " And ヘルパー員番号 = " & HelperNum
         DataView3.RowFilter = FindString
         MaxDataFind = DataView3.Count
 
@@ -138,6 +138,7 @@ Partial Public Class Entry02
         Dim MaxDataFind As Integer          '該当数格納用
         Dim m As Integer
         Dim q, t As Integer
+        Dim dr As DataRow
 
         For i = 0 To MaxMrow - 1
             s = mrs101.Item(i, 0, 0).Value
@@ -153,22 +154,23 @@ Partial Public Class Entry02
                             Find = "年 = " & NowYear & " And 月 = " & NowMonth & _
                          " And 利用者番号 = " & UserNum & _
                          " And 番号 = " & s & _
-                         " And 日 = " & (j + 1) '検索キー作製
+                         " And 日 = " & (j + 1) & " And ヘルパー員番号 = " & wPlanHelperNum(i, j, cnt) & " And 開始時間 = '" & wPlanStartTime(i, j, cnt) & "'" '検索キー作製
                             DataView3.RowFilter = Find  '検索実行
                             MaxDataFind = DataView3.Count              '該当数取得
                             If MaxDataFind > 0 Then
                                 For q = 0 To MaxDataFind - 1
                                     ' Each Delete drops the row from the filtered view, so index 0
-                                    ' always holds the next match. This removes every entry for
-                                    ' this 利用者, 番号 and day.
+                                    ' always holds the next match. This removes every entry of
+                                    ' this slot: 利用者, 番号, day, helper and start time.
                                     DataView3.Delete(0)
                                 Next
                             End If
                         ElseIf m = 2 Then   'データを作る
                             'NewRowにセットする
                             Me.BindingContext(Me.dsHelperPlan.ヘルパー員予定).AddNew()
-                            ' The values below go to the table's last row, so this relies on that
-                            ' being the row just added.
+                            ' The new row is ended at once so that it is the table's last row, the
+                            ' one the values below go to.
+                            Me.BindingContext(Me.dsHelperPlan.ヘルパー員予定).EndCurrentEdit()
                             Me.BindingContext(Me.dsHelperPlan.ヘルパー員予定).Position = Me.BindingContext(Me.dsHelperPlan.ヘルパー員予定).Count - 1
                             t = Me.dsHelperPlan.ヘルパー員予定.Count
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("年") = NowYear
@@ -192,18 +194,17 @@ Partial Public Class Entry02
                             Find = "年 = " & NowYear & " And 月 = " & NowMonth & _
                          " And 利用者番号 = " & UserNum & _
                          " And 番号 = " & s & _
-                         " And 日 = " & (j + 1) '検索キー作製
+                         " And 日 = " & (j + 1) & " And ヘルパー員番号 = " & wPlanHelperNum(i, j, cnt) & " And 開始時間 = '" & wPlanStartTime(i, j, cnt) & "'" '検索キー作製
                             DataView3.RowFilter = Find  '検索実行
                             MaxDataFind = DataView3.Count              '該当数取得
                             If MaxDataFind > 0 Then
-                                ' Every entry that matches this row and day gets the values of the
-                                ' slot being processed.
-                                For q = 0 To MaxDataFind - 1
-                                    DataView3.Item(q).Item("開始時間") = PlanStartTime(i, j, cnt)
-                                    DataView3.Item(q).Item("終了時間") = PlanEndTime(i, j, cnt)
-                                    DataView3.Item(q).Item("ヘルパー員番号") = PlanHelperNum(i, j, cnt)
-                                    DataView3.Item(q).Item("予定") = Plan(i, j, cnt)
-                                Next
+                                ' The slot's own entry gets its new values. It is held as a row, as
+                                ' the view drops it once its helper or start time changes.
+                                dr = DataView3.Item(0).Row
+                                dr.Item("開始時間") = PlanStartTime(i, j, cnt)
+                                dr.Item("終了時間") = PlanEndTime(i, j, cnt)
+                                dr.Item("ヘルパー員番号") = PlanHelperNum(i, j, cnt)
+                                dr.Item("予定") = Plan(i, j, cnt)
                             End If
                         End If
                     End If
@@ -300,7 +301,7 @@ Partial Public Class Entry02
 
         Dim FindCount As Integer
         Dim j As Integer
-        Dim jc As Object = New JapaneseCalendar
+        Dim jc As Object = New GregorianCalendar
         Dim ld As Date
         ld = DateSerial(NowYear, NowMonth, 1)
         ' Weekday gives 1 for Sunday, so Youbi(youbi1 - 1) expects Sunday first. The value wraps
@@ -354,7 +355,7 @@ Partial Public Class Entry02
     '=============================================================================
     '機能：月別の日数を取得する
     Private Function GetDayMax() As Integer
-        Dim jc As Object = New JapaneseCalendar
+        Dim jc As Object = New GregorianCalendar
         Dim day, youbi1 As Integer
         Dim ld As Date
         ld = DateSerial(NowYear, NowMonth, 1)
@@ -368,12 +369,236 @@ Partial Public Class Entry02
     '  　：e        -> イベント
     '=============================================================================
     Private Sub MixedControl_Click(ByVal sender As Object, _
-                         ByVal e As System.EventArgs)
+                         ByVal e As System.EventArgs) Handles MyBase.Click, mrs101.Click
         ' Any click elsewhere closes both pick lists and clears their in-selection flags.
         ListBox101Flag = False
         ListBox102Flag = False
         ListBox101.Visible = False
         ListBox102.Visible = False
+    End Sub
+
+    '=============================================================================
+    '機能：フォームのロード（利用者予定・ヘルパー員予定の読込と最初の利用者の表示）
+    '=============================================================================
+    Private Sub Entry02_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim i As Integer
+
+        Me.Text = "ヘルパー員予定入力"
+        Me.Location = New Point(CurrentPositionX, CurrentPositionY)
+
+        ToolTip1.SetToolTip(Button101, "利用者の一覧表選択")
+        ToolTip1.SetToolTip(Button102, "ヘルパーの一覧表選択")
+        ToolTip1.SetToolTip(Button104, "日常データ管理メニュー画面に戻る")
+        ToolTip1.SetToolTip(Button105, "ヘルプ画面の表示")
+        ToolTip1.SetToolTip(Button106, "ヘルパー予定の行を１行追加する")
+        ToolTip1.SetToolTip(Button107, "ヘルパー予定の行を削除する")
+
+        Youbi = New String() {"日", "月", "火", "水", "木", "金", "土"}
+        For i = 1 To 12
+            Combo201.Items.Add(i)
+        Next
+
+        NowYear = CurrentYear
+        NowMonth = CurrentMonth
+        UserNum = 0
+        UserName = ""
+
+        odaUserEntry.Fill(Me.dsUserEntry, "利用者予定データ")
+        odaUserPlan.Fill(Me.dsUserPlan, "利用者予定")
+        odaHelperPlan.Fill(Me.dsHelperPlan, "ヘルパー員予定")
+        odaCalendar.Fill(Me.dsCalendar, "カレンダー")
+        odaUser.Fill(Me.dsUser, "利用者")
+        odaHelper.Fill(Me.dsHelper, "ヘルパー")
+        odaCompany.Fill(Me.dsCompany, "介護事業所")
+        odaAllowance.Fill(Me.dsAllowance, "介護給付費")
+
+        If NarabekaeSW = 0 Then
+            RadioButton301.Checked = True
+        Else
+            RadioButton302.Checked = True
+        End If
+
+        Label100.Text = NowYear
+        Combo201.Value = NowMonth
+        mrs101.RowHeaders.Visible = False
+
+        If DataView5.Count > 0 Then
+            Call SetUserSub(0)
+        End If
+    End Sub
+
+    '利用者の設定（変わった場合は前の利用者を保存して再描画）
+    Private Sub SetUserSub(ByVal idx As Integer)
+        If IsDBNull(DataView5(idx)("利用者番号")) Then Exit Sub
+        SetUser(DataView5(idx)("利用者番号"))
+    End Sub
+
+    Private Sub SetUser(ByVal num As Integer)
+        Dim row As DataRow = dsUser.利用者.Rows.Find(num)
+        If num <> UserNum Then
+            Call DataUpdate()
+            UserNum = num
+            mrs101.Redraw = False
+            Call SetGrid()
+            Call SetCal()
+            mrs101.Redraw = True
+        End If
+        If row Is Nothing Then
+            UserName = ""
+        Else
+            UserName = CStr(row("利用者名・漢字"))
+        End If
+        Number101.Value = UserNum
+        Label101.Text = UserName
+    End Sub
+
+    'ヘルパー（既定のヘルパー員）の設定
+    Private Sub SetHelper(ByVal num As Integer)
+        Dim row As DataRow = dsHelper.ヘルパー.Rows.Find(num)
+        HelperNum = num
+        Number202.Value = num
+        If row Is Nothing Then
+            Label202.Text = ""
+        Else
+            Label202.Text = CStr(row("ヘルパー員漢字"))
+        End If
+    End Sub
+
+    '=============================================================================
+    '機能：変更されたヘルパー員予定の書込み（確認あり）
+    '=============================================================================
+    Private Sub DataUpdate()
+        If CheckChange() = False Then
+            If MsgBox("データが変更されています。データベースを更新しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "データ更新") = MsgBoxResult.Yes Then
+                Call DataBaseUpdate()
+                odaHelperPlan.Update(Me.dsHelperPlan, "ヘルパー員予定")
+                Exit Sub
+            End If
+        End If
+        dsHelperPlan.RejectChanges()
+    End Sub
+
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If ListBox101Flag = False Then
+            ListBox101.Left = Number101.Left
+            ListBox101.Top = Number101.Top + Number101.Height
+            ListBox101.BringToFront()
+            ListBox101.Visible = True
+            ListBox101Flag = True
+        Else
+            ListBox101.Visible = False
+            ListBox101Flag = False
+        End If
+    End Sub
+
+    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        If ListBox102Flag = False Then
+            ListBox102.Left = Number202.Left
+            ListBox102.Top = Number202.Top + Number202.Height
+            ListBox102.BringToFront()
+            ListBox102.Visible = True
+            ListBox102Flag = True
+        Else
+            ListBox102.Visible = False
+            ListBox102Flag = False
+        End If
+    End Sub
+
+    Private Sub ListBox101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox101.SelectedIndexChanged
+        If ListBox101Flag = False Then Exit Sub
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        Call SetUserSub(ListBox101.SelectedIndex)
+        mrs101.Focus()
+    End Sub
+
+    Private Sub ListBox102_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox102.SelectedIndexChanged
+        If ListBox102Flag = False Then Exit Sub
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If Not IsDBNull(DataView6(ListBox102.SelectedIndex)("ヘルパー員番号")) Then SetHelper(DataView6(ListBox102.SelectedIndex)("ヘルパー員番号"))
+        mrs101.Focus()
+    End Sub
+
+    Private Sub Number101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number101.KeyPress
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        If e.KeyChar = CChar(ChrW(Keys.Enter)) Then
+            If CInt(Number101.Value) <> 0 Then SetUser(CInt(Number101.Value))
+            mrs101.Focus()
+        End If
+    End Sub
+
+    Private Sub Number202_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number202.KeyPress
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If e.KeyChar = CChar(ChrW(Keys.Enter)) Then
+            SetHelper(CInt(Number202.Value))
+            mrs101.Focus()
+        End If
+    End Sub
+
+    '月の変更（前の月を保存して再描画）
+    Private Sub SetMonth(ByVal ww As Integer)
+        If ww <> NowMonth And UserNum <> 0 Then
+            Call DataUpdate()
+            NowMonth = ww
+            mrs101.Redraw = False
+            Call SetGrid()
+            Call SetCal()
+            mrs101.Redraw = True
+        Else
+            NowMonth = ww
+        End If
+    End Sub
+
+    Private Sub Combo201_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo201.SelectedIndexChanged
+        If Combo201.SelectedIndex >= 0 Then SetMonth(Combo201.SelectedIndex + 1)
+    End Sub
+
+    Private Sub Combo201_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo201.KeyPress
+        Dim ww As Integer
+        If e.KeyChar = CChar(ChrW(Keys.Enter)) Then
+            ww = CInt(Val(Combo201.Value))
+            If ww > 0 And ww < 13 Then
+                SetMonth(ww)
+            Else
+                Combo201.Value = NowMonth
+            End If
+            Number101.Focus()
+        End If
+    End Sub
+
+    '一覧表のならべ変え
+    Private Sub MixedControl_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged, RadioButton302.CheckedChanged
+        If RadioButton301.Checked = True Then
+            wNarabekaeSW = 0
+            DataView5.Sort = "利用者名・カナ ASC"
+            DataView6.Sort = "ヘルパー員カナ名 ASC"
+        Else
+            wNarabekaeSW = 1
+            DataView5.Sort = "利用者番号 ASC"
+            DataView6.Sort = "ヘルパー員番号 ASC"
+        End If
+    End Sub
+
+    'ヘルプボタン
+    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button105.Click
+        Help.ShowHelp(New Control, Me.HelpProvider1.HelpNamespace, HelpNavigator.Topic, "html\Entry02.html")
+    End Sub
+
+    '終了ボタン
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
+        Me.Close()
+    End Sub
+
+    'フォームの終了処理（変更の保存）
+    Private Sub Entry02_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Call DataUpdate()
     End Sub
 
 End Class

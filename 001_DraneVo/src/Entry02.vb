@@ -377,7 +377,7 @@ Partial Public Class Entry02
 		
 	End Sub
 	
-	Private Sub mrs101_CellValueChanged(ByVal sender As Object, ByVal e As GrapeCity.Win.ElTabelle.MCellValueChangedEventArgs)
+	Private Sub mrs101_CellValueChanged(ByVal sender As Object, ByVal e As GrapeCity.Win.ElTabelle.MCellValueChangedEventArgs) Handles mrs101.CellValueChanged
 		
 		Dim ActivePos As New MPosition
 		
@@ -446,7 +446,7 @@ Partial Public Class Entry02
 		
 	End Sub
 	
-	Private Sub mrs101_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub mrs101_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles mrs101.DoubleClick
 		
 		Dim ActivePos As New MPosition
 		Dim Column As Integer
@@ -472,7 +472,7 @@ Partial Public Class Entry02
 		
 	End Sub
 	
-	Private Sub mrs101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub mrs101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles mrs101.KeyPress
 		
 		Dim ActivePos As New MPosition
 		Dim Column As Integer
@@ -503,7 +503,7 @@ Partial Public Class Entry02
 		
 	End Sub
 	
-	Private Sub mrs101_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+	Private Sub mrs101_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mrs101.KeyDown
 		
 		Dim ActivePos As New MPosition
 		Dim dSQL As String
@@ -536,7 +536,7 @@ Partial Public Class Entry02
 			If Column > 6 Then
 				If Plan(MRow, Column - 7, Row - 2) <> 0 Then
 					' Column - 6 is the day number of the cell.
-					dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & TukinomatourakuPlan & " And 日 = " & Column - 6
+					dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & TukinomatourakuPlan & " And 日 = " & Column - 6 & " And ヘルパー員番号 = " & PlanHelperNum(MRow, Column - 7, Row - 2) & " And 開始時間 = '" & PlanStartTime(MRow, Column - 7, Row - 2) & "'"
 					DataView3.RowFilter = dSQL
 					MaxMrow = DataView3.Count
 					If MaxMrow > 0 Then
@@ -552,13 +552,13 @@ Partial Public Class Entry02
 		End If
 	End Sub
 	
-	Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
 		
 		LineInsert()
 		
 	End Sub
 	
-	Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 		
 		LineInsert()
 		
@@ -592,13 +592,13 @@ Partial Public Class Entry02
 		
 	End Sub
 	
-	Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
 		
 		LineDelete()
 		
 	End Sub
 	
-	Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
 		
 		LineDelete()
 		

@@ -518,7 +518,7 @@ Partial Public Class Entry03
     '・機能    : SHEETのCELLCHANGE
     '            ・実績をセットし、単位数を計算する
     '****************************************************************************
-    Private Sub mrs101_CellValueChanged(ByVal sender As Object, ByVal e As GrapeCity.Win.ElTabelle.MCellValueChangedEventArgs)
+    Private Sub mrs101_CellValueChanged(ByVal sender As Object, ByVal e As GrapeCity.Win.ElTabelle.MCellValueChangedEventArgs) Handles mrs101.CellValueChanged
         ' The edited cell is taken from ActivePosition, not from e, so the edited cell must be the
         ' active cell.
         Dim ActivePosition As GrapeCity.Win.ElTabelle.MPosition = New GrapeCity.Win.ElTabelle.MPosition()
@@ -615,7 +615,7 @@ Partial Public Class Entry03
     '・機能    : 選択されたセルのDoubleCilck                                    
     '            ・実績入力画面を起動する                                        
     '****************************************************************************
-    Private Sub mrs101_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mrs101_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles mrs101.DoubleClick
         Dim ActivePosition As GrapeCity.Win.ElTabelle.MPosition = New GrapeCity.Win.ElTabelle.MPosition()
         Dim nCol As Integer
         Dim Vrow As Integer
@@ -636,7 +636,7 @@ Partial Public Class Entry03
     '****************************************************************************
     '・機能    : Enterキーが押された場合の処理                                  
     '****************************************************************************
-    Private Sub mrs101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub mrs101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles mrs101.KeyPress
         '１．ENTERキー
         Dim ActivePosition As GrapeCity.Win.ElTabelle.MPosition = New GrapeCity.Win.ElTabelle.MPosition()
         Dim nCol As Integer
@@ -672,7 +672,7 @@ Partial Public Class Entry03
     '            ・実績をクリアする                                              
     '            ・小計を計算する                                                
     '****************************************************************************
-    Private Sub mrs101_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub mrs101_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mrs101.KeyDown
         '１．Deleteキーの場合
         Dim ActivePosition As GrapeCity.Win.ElTabelle.MPosition = New GrapeCity.Win.ElTabelle.MPosition()
         Dim c As Integer

@@ -39,7 +39,7 @@ Partial Public Class Entry03
         ReDim ws(32, 1)
 
         '暦ハンドルの生成
-        Dim jc As Object = New System.Globalization.JapaneseCalendar()
+        Dim jc As Object = New System.Globalization.GregorianCalendar()
 
         '初期化完了フラグ
         If InitFlag = True Then Exit Sub
@@ -373,7 +373,7 @@ Partial Public Class Entry03
 
 
         '暦ハンドルの生成
-        Dim jc As Object = New System.Globalization.JapaneseCalendar()
+        Dim jc As Object = New System.Globalization.GregorianCalendar()
         '1日の曜日を取得
         sp1 = Weekday(DateSerial(NowYear, NowMonth, 1)) '1 :日曜日　7:土曜日
         '月日取得
@@ -435,7 +435,7 @@ Partial Public Class Entry03
     Private Function GetDayMax() As Integer
         Dim sp1 As Integer
         '暦ハンドルの生成
-        Dim jc As Object = New System.Globalization.JapaneseCalendar()
+        Dim jc As Object = New System.Globalization.GregorianCalendar()
         '1日の曜日を取得
         sp1 = Weekday(DateSerial(NowYear, NowMonth, 1)) '1 :日曜日　7:土曜日
         '月日取得
@@ -445,7 +445,7 @@ Partial Public Class Entry03
     ''' <summary>
     ''' Flags and visibility are reset together so both list boxes stay closed and unflagged.
     ''' </summary>
-    Private Sub MixedControl_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click, mrs101.Click
         '各種コントロール
         ListBox101Flag = False
         ListBox102Flag = False
@@ -454,5 +454,366 @@ Partial Public Class Entry03
         ListBox102.Visible = False
     End Sub
 
+    '****************************************************************************
+    '・機能    : フォームのロード（当月の予定・実績の読込と最初の利用者の表示）
+    '****************************************************************************
+    Private Sub Entry03_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "ヘルパー員実績入力"
+        Me.Location = New Point(CurrentPositionX, CurrentPositionY)
+
+        ToolTip1.SetToolTip(Button101, "利用者の一覧表選択")
+        ToolTip1.SetToolTip(Button102, "ヘルパーの一覧表選択")
+        ToolTip1.SetToolTip(Button104, "日常データ管理メニュー画面に戻る")
+        ToolTip1.SetToolTip(Button105, "実績の行を１行追加する")
+        ToolTip1.SetToolTip(Button106, "実績の行を削除する")
+
+        Youbi = New String() {"日", "月", "火", "水", "木", "金", "土"}
+        NowYear = CurrentYear
+        NowMonth = CurrentMonth
+        UserNum = 0
+        '実績表示スイッチ（1:全ての種類）
+        CommonResultSW = 1
+        Label201.Text = NowYear & "年 " & NowMonth & "月度"
+
+        odaUserEntry.Fill(Me.dsUserEntry, "利用者予定データ")
+        odaUserPlan.Fill(Me.dsUserPlan, "利用者予定")
+        odaUserResult.Fill(Me.dsUserResult, "利用者実績")
+        odaHelperPlan.Fill(Me.dsHelperPlan, "ヘルパー員予定")
+        odaHelperResult.Fill(Me.dsHelperResult, "ヘルパー員実績")
+        odaCalendar.Fill(Me.dsCalendar, "カレンダー")
+        odaUser.Fill(Me.dsUser, "利用者")
+        odaHelper.Fill(Me.dsHelper, "ヘルパー")
+        odaCompany.Fill(Me.dsCompany, "介護事業所")
+        odaAllowance.Fill(Me.dsAllowance, "介護給付費")
+
+        If NarabekaeSW = 0 Then
+            RadioButton301.Checked = True
+        Else
+            RadioButton302.Checked = True
+        End If
+        mrs101.RowHeaders.Visible = False
+
+        If DataView7.Count > 0 Then
+            Call SetUserSub(0)
+        End If
+    End Sub
+
+    '利用者の設定（変わった場合は前の利用者を保存して再描画）
+    Private Sub SetUserSub(ByVal idx As Integer)
+        If IsDBNull(DataView7(idx)("利用者番号")) Then Exit Sub
+        SetUser(DataView7(idx)("利用者番号"))
+    End Sub
+
+    Private Sub SetUser(ByVal num As Integer)
+        Dim row As DataRow = dsUser.利用者.Rows.Find(num)
+        If num <> UserNum Then
+            Call DataUpdate()
+            UserNum = num
+            mrs101.Redraw = False
+            Call SetGrid()
+            Call SetCal()
+            mrs101.Redraw = True
+        End If
+        Number101.Value = UserNum
+        If row Is Nothing Then
+            Label101.Text = ""
+        Else
+            Label101.Text = CStr(row("利用者名・漢字"))
+        End If
+    End Sub
+
+    'ヘルパー（既定のヘルパー員）の設定
+    Private Sub SetHelper(ByVal num As Integer)
+        Dim row As DataRow = dsHelper.ヘルパー.Rows.Find(num)
+        HelperNum = num
+        Number202.Value = num
+        If row Is Nothing Then
+            Label202.Text = ""
+        Else
+            Label202.Text = CStr(row("ヘルパー員漢字"))
+        End If
+    End Sub
+
+    '****************************************************************************
+    '・機能    : 変更された実績の書込み（確認あり）
+    '****************************************************************************
+    Private Sub DataUpdate()
+        Dim i, j As Integer
+        Dim chg As Boolean = Not CheckChange()
+        For i = 0 To MaxMrow - 1
+            For j = 0 To 31
+                If Jisseki(i, j) <> wJisseki(i, j) Then chg = True
+            Next
+        Next
+        If chg Then
+            If MsgBox("データが変更されています。データベースを更新しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "データ更新") = MsgBoxResult.Yes Then
+                Call DataBaseUpdate()
+                odaHelperResult.Update(Me.dsHelperResult, "ヘルパー員実績")
+                odaUserResult.Update(Me.dsUserResult, "利用者実績")
+                Exit Sub
+            End If
+        End If
+        dsHelperResult.RejectChanges()
+        dsUserResult.RejectChanges()
+    End Sub
+
+    ' ヘルパー員実績：追加・変更・削除を行単位（番号・日・ヘルパー員・開始時間）で反映する
+    ' 利用者実績：日別回数と月合計（Jisseki）を書き込む
+    Private Sub DataBaseUpdate()
+        Dim i, j, cnt, m, s As Integer
+        Dim rv As DataRowView
+        Dim Find As String
+        For i = 0 To MaxMrow - 1
+            s = mrs101(i, 0, 0).Value
+            Find = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & s
+            For j = 0 To 30
+                For cnt = 0 To 4
+                    m = CheckDayDataChanged(i, j, cnt)
+                    If m = 2 Then
+                        rv = DataView5.AddNew()
+                        rv("年") = NowYear : rv("月") = NowMonth : rv("利用者番号") = UserNum : rv("番号") = s : rv("日") = j + 1
+                        rv("種類") = mrs101(i, 4, 0).Value : rv("項目") = mrs101(i, 5, 0).Value
+                    ElseIf m <> 0 Then
+                        DataView5.RowFilter = Find & " And 日 = " & (j + 1) & " And ヘルパー員番号 = " & wResultHelperNum(i, j, cnt) & " And 開始時間 = '" & wResultStartTime(i, j, cnt) & "'"
+                        If DataView5.Count = 0 Then Continue For
+                        rv = DataView5(0)
+                        If m = 3 Then
+                            rv.Delete()
+                            Continue For
+                        End If
+                    Else
+                        Continue For
+                    End If
+                    rv("ヘルパー員番号") = ResultHelperNum(i, j, cnt) : rv("開始時間") = ResultStartTime(i, j, cnt) : rv("終了時間") = ResultEndTime(i, j, cnt)
+                    rv("実績") = Result(i, j, cnt) : rv("交通費") = Kotsuhi(i, j, cnt) : rv("休日費") = Kyujitsuhi(i, j, cnt) : rv("介護種類") = KaigoShurui(i, j, cnt)
+                    rv.EndEdit()
+                Next
+            Next
+            DataView3.RowFilter = Find
+            If DataView3.Count > 0 Then
+                For j = 0 To 31
+                    If DataView3(0).Row(j + 6) <> Jisseki(i, j) Then DataView3(0).Row(j + 6) = Jisseki(i, j)
+                Next
+            End If
+        Next
+    End Sub
+
+    '****************************************************************************
+    '・機能    : 実績入力画面（InputPlan）を開き、確定した実績をセルにセットする
+    '****************************************************************************
+    Private Sub InputResultSub(ByVal ym As Integer, ByVal x As Integer, ByVal y As Integer)
+        Dim sChk As String = ""
+        Dim i, c As Integer
+        Dim InputForm As InputPlan
+
+        CurrentDay = x - 6
+        CommonKind = mrs101(ym, 4, 0).Value
+        CommonItem = mrs101(ym, 5, 0).Value
+        CommonService = mrs101(ym, 6, 0).Value
+        CommonUserNum = UserNum
+        CommonUserName = Label101.Text
+        CommonUserStartTime = mrs101(ym, 4, 1).Value
+        CommonUserEndTime = mrs101(ym, 5, 1).Value
+        CommonUserPlan = mrs101(ym, x, 1).Value
+        ' 空の枠には利用者予定の時間・既定のヘルパー員・予定回数を出す
+        CommonPlanStartTime = ResultStartTime(ym, x - 7, y - 2)
+        If CommonPlanStartTime = "0000" Then CommonPlanStartTime = CommonUserStartTime
+        CommonPlanEndTime = ResultEndTime(ym, x - 7, y - 2)
+        If CommonPlanEndTime = "0000" Then CommonPlanEndTime = CommonUserEndTime
+        CommonPlanHelperNum = ResultHelperNum(ym, x - 7, y - 2)
+        If CommonPlanHelperNum = 0 Then CommonPlanHelperNum = HelperNum
+        CommonPlan = Result(ym, x - 7, y - 2)
+        If CommonPlan = 0 Then CommonPlan = CommonUserPlan
+
+        InputForm = New InputPlan()
+        InputForm.Text = "ヘルパー員実績入力"
+        InputForm.ShowDialog()
+
+        If CommonChangeFlag = True Then
+            If CheckHelperDouble(ym, x, CommonPlanHelperNum, CommonPlanStartTime, CommonPlanEndTime, sChk) = False Then
+                If MsgBox(sChk + "さんの実績と同じ時間帯で重なっていますがＯＫですか？", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "エラー") = MsgBoxResult.Cancel Then
+                    Exit Sub
+                End If
+            End If
+            ResultStartTime(ym, x - 7, y - 2) = CommonPlanStartTime : ResultEndTime(ym, x - 7, y - 2) = CommonPlanEndTime : ResultHelperNum(ym, x - 7, y - 2) = CommonPlanHelperNum : Result(ym, x - 7, y - 2) = CommonPlan
+            InitFlag = True
+            mrs101(ym, x, y).Value = CommonPlan
+            InitFlag = False
+            '予実
+            c = 0
+            For i = 0 To 4
+                If Result(ym, x - 7, i) > c Then c = Result(ym, x - 7, i)
+            Next i
+            Jisseki(ym, x - 7) = c
+            UnitCalcAll()
+        End If
+        ' 右のセルへ（31日の次は1日）
+        If x = 37 Then
+            mrs101.ActivePosition = New MPosition(ym, 7, y)
+        Else
+            mrs101.ActivePosition = New MPosition(ym, x + 1, y)
+        End If
+    End Sub
+
+    '=============================================================================
+    '機能：ヘルパー員の実績が他の利用者の実績と同じ時間帯で重なっていないか
+    '引数：ym, x -> 対象行・列　hn -> ヘルパー員番号　st, et -> 開始・終了時間
+    '   ：hnm    -> 重なった利用者の氏名を格納
+    '戻値：True -> 重なりなし　False -> 重なりあり
+    '=============================================================================
+    Private Function CheckHelperDouble(ByVal ym As Integer, ByVal x As Integer, ByVal hn As Integer, _
+                                       ByVal st As String, ByVal et As String, ByRef hnm As String) As Boolean
+        Dim i As Integer
+        Dim MinTime, MaxTime, stm1, etm1 As Integer
+        Dim row As DataRow
+
+        CheckHelperDouble = True
+        MinTime = CInt(Microsoft.VisualBasic.Left(st, 2)) * 100 + CInt(Microsoft.VisualBasic.Right(st, 2))
+        MaxTime = CInt(Microsoft.VisualBasic.Left(et, 2)) * 100 + CInt(Microsoft.VisualBasic.Right(et, 2))
+        DataView5.RowFilter = "年 = " & NowYear & " And 月 = " & NowMonth & " And 日 = " & (x - 6) & _
+                              " And ヘルパー員番号 = " & hn & " And 利用者番号 <> " & UserNum
+        For i = 0 To DataView5.Count - 1
+            If IsDBNull(DataView5(i)("開始時間")) Or IsDBNull(DataView5(i)("終了時間")) Then Continue For
+            stm1 = CInt(Microsoft.VisualBasic.Left(DataView5(i)("開始時間"), 2)) * 100 + CInt(Microsoft.VisualBasic.Right(DataView5(i)("開始時間"), 2))
+            etm1 = CInt(Microsoft.VisualBasic.Left(DataView5(i)("終了時間"), 2)) * 100 + CInt(Microsoft.VisualBasic.Right(DataView5(i)("終了時間"), 2))
+            If stm1 < MaxTime And etm1 > MinTime Then
+                row = dsUser.利用者.Rows.Find(DataView5(i)("利用者番号"))
+                If row Is Nothing Then
+                    hnm = ""
+                Else
+                    hnm = CStr(row("利用者名・漢字"))
+                End If
+                Return False
+            End If
+        Next
+    End Function
+
+    '行の追加（隠れている実績の行を１行表示する）
+    Private Sub LineInsert()
+        Dim i As Integer
+        Dim MRow As Integer = mrs101.ActivePosition.MRow
+        For i = 3 To 6
+            If mrs101.GetMRow(MRow).GetRowHeight(i) = 0 Then
+                mrs101.GetMRow(MRow).SetRowHeight(i, 24)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    '行の削除（実績の行を隠し、その行の実績を全日クリアする）
+    Private Sub LineDelete()
+        Dim i, j, c As Integer
+        Dim ActivePosition As MPosition = mrs101.ActivePosition
+        Dim MRow As Integer = ActivePosition.MRow
+        Dim Row As Integer = ActivePosition.Row
+        If Row < 2 Then Exit Sub
+        If MsgBox("この行のデータを削除します。", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "行削除") = MsgBoxResult.Cancel Then Exit Sub
+        mrs101.GetMRow(MRow).SetRowHeight(Row, 0)
+        InitFlag = True
+        For i = 0 To 30
+            ResultStartTime(MRow, i, Row - 2) = "0000" : ResultEndTime(MRow, i, Row - 2) = "0000" : ResultHelperNum(MRow, i, Row - 2) = 0 : Result(MRow, i, Row - 2) = 0
+            mrs101(MRow, i + 7, Row).Value = 0
+            c = 0
+            For j = 0 To 4
+                If Result(MRow, i, j) > c Then c = Result(MRow, i, j)
+            Next j
+            Jisseki(MRow, i) = c
+        Next
+        InitFlag = False
+        UnitCalcAll()
+    End Sub
+
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
+        LineDelete()
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        LineDelete()
+    End Sub
+
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If ListBox101Flag = False Then
+            ListBox101.Left = Number101.Left
+            ListBox101.Top = Number101.Top + Number101.Height
+            ListBox101.BringToFront()
+            ListBox101.Visible = True
+            ListBox101Flag = True
+        Else
+            ListBox101.Visible = False
+            ListBox101Flag = False
+        End If
+    End Sub
+
+    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        If ListBox102Flag = False Then
+            ListBox102.Left = Number202.Left
+            ListBox102.Top = Number202.Top + Number202.Height
+            ListBox102.BringToFront()
+            ListBox102.Visible = True
+            ListBox102Flag = True
+        Else
+            ListBox102.Visible = False
+            ListBox102Flag = False
+        End If
+    End Sub
+
+    Private Sub ListBox101_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox101.SelectedIndexChanged
+        If ListBox101Flag = False Then Exit Sub
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        Call SetUserSub(ListBox101.SelectedIndex)
+        mrs101.Focus()
+    End Sub
+
+    Private Sub ListBox102_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox102.SelectedIndexChanged
+        If ListBox102Flag = False Then Exit Sub
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If Not IsDBNull(DataView8(ListBox102.SelectedIndex)("ヘルパー員番号")) Then SetHelper(DataView8(ListBox102.SelectedIndex)("ヘルパー員番号"))
+        mrs101.Focus()
+    End Sub
+
+    Private Sub Number101_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number101.KeyPress
+        ListBox101.Visible = False
+        ListBox101Flag = False
+        If e.KeyChar = CChar(ChrW(Keys.Enter)) Then
+            If CInt(Number101.Value) <> 0 Then SetUser(CInt(Number101.Value))
+            mrs101.Focus()
+        End If
+    End Sub
+
+    Private Sub Number202_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number202.KeyPress
+        ListBox102.Visible = False
+        ListBox102Flag = False
+        If e.KeyChar = CChar(ChrW(Keys.Enter)) Then
+            SetHelper(CInt(Number202.Value))
+            mrs101.Focus()
+        End If
+    End Sub
+
+    '一覧表のならべ変え
+    Private Sub MixedControl_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged, RadioButton302.CheckedChanged
+        If RadioButton301.Checked = True Then
+            DataView7.Sort = "利用者名・カナ ASC"
+            DataView8.Sort = "ヘルパー員カナ名 ASC"
+        Else
+            DataView7.Sort = "利用者番号 ASC"
+            DataView8.Sort = "ヘルパー員番号 ASC"
+        End If
+    End Sub
+
+    '終了ボタン
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
+        Me.Close()
+    End Sub
+
+    'フォームの終了処理（変更の保存）
+    Private Sub Entry03_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Call DataUpdate()
+    End Sub
 
 End Class

@@ -3,6 +3,201 @@ Partial Public Class Entry10
 
 #Region "コンポーネント デザイナで生成されたコード"
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Combo201 As GrapeCity.Win.Input.Combo
+    Friend WithEvents Combo202 As GrapeCity.Win.Input.Combo
+    Friend WithEvents RadioButton301 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton302 As System.Windows.Forms.RadioButton
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Button101 As System.Windows.Forms.Button
+    Friend WithEvents Button102 As System.Windows.Forms.Button
+    Friend WithEvents Button103 As System.Windows.Forms.Button
+    Friend WithEvents WorkBook1 As GrapeCity.Win.ElTabelle.WorkBook
+    Friend WithEvents Sheet1 As GrapeCity.Win.ElTabelle.Sheet
+    Friend WithEvents DataView1 As System.Data.DataView
+    Friend WithEvents DataView2 As System.Data.DataView
+    Friend WithEvents DataView3 As System.Data.DataView
+    Friend WithEvents DataView4 As System.Data.DataView
+    Friend WithEvents dsUser As DraneVo.dsUser
+    Friend WithEvents dsUserEntry As DraneVo.dsUserEntry
+    Friend WithEvents dsHelperPlan As DraneVo.dsHelperPlan
+    Friend WithEvents dsHelperResult As DraneVo.dsHelperResult
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label100 = New System.Windows.Forms.Label
+        Me.Label101 = New System.Windows.Forms.Label
+        Me.Combo201 = New GrapeCity.Win.Input.Combo
+        Me.Combo202 = New GrapeCity.Win.Input.Combo
+        Me.RadioButton301 = New System.Windows.Forms.RadioButton
+        Me.RadioButton302 = New System.Windows.Forms.RadioButton
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
+        Me.Button101 = New System.Windows.Forms.Button
+        Me.Button102 = New System.Windows.Forms.Button
+        Me.Button103 = New System.Windows.Forms.Button
+        Me.WorkBook1 = New GrapeCity.Win.ElTabelle.WorkBook
+        Me.Sheet1 = New GrapeCity.Win.ElTabelle.Sheet
+        Me.DataView1 = New System.Data.DataView
+        Me.DataView2 = New System.Data.DataView
+        Me.DataView3 = New System.Data.DataView
+        Me.DataView4 = New System.Data.DataView
+        Me.DataView5 = New System.Data.DataView
+        Me.DataView6 = New System.Data.DataView
+        Me.DataView7 = New System.Data.DataView
+        Me.dsUser = New DraneVo.dsUser
+        Me.dsUserEntry = New DraneVo.dsUserEntry
+        Me.dsUserPlan = New DraneVo.dsUserPlan
+        Me.dsUserResult = New DraneVo.dsUserResult
+        Me.dsHelperPlan = New DraneVo.dsHelperPlan
+        Me.dsHelperResult = New DraneVo.dsHelperResult
+        Me.ocnUserPlan = New System.Data.OleDb.OleDbConnection
+        Me.ocnUserResult = New System.Data.OleDb.OleDbConnection
+        Me.odaUserPlan = New System.Data.OleDb.OleDbDataAdapter
+        Me.odaUserResult = New System.Data.OleDb.OleDbDataAdapter
+        Me.odaHelperPlan = New System.Data.OleDb.OleDbDataAdapter
+        Me.OleDbSelectCommand2 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbInsertCommand2 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbUpdateCommand2 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbDeleteCommand2 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbSelectCommand8 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbInsertCommand8 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbUpdateCommand8 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbDeleteCommand8 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbSelectCommand10 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbInsertCommand10 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbUpdateCommand10 = New System.Data.OleDb.OleDbCommand
+        Me.OleDbDeleteCommand10 = New System.Data.OleDb.OleDbCommand
+        CType(Me.Combo201, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUser, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserEntry, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.WorkBook1.SuspendLayout()
+        CType(Me.Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Combo202, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelperPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelperResult, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserResult, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView7, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label100, Label2, Combo201, Label3, Combo202, Label101
+        '
+        Me.Label100.Location = New System.Drawing.Point(16, 16)
+        Me.Label100.Name = "Label100"
+        Me.Label100.Size = New System.Drawing.Size(48, 24)
+        Me.Label2.Location = New System.Drawing.Point(64, 16)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(24, 24)
+        Me.Combo201.Location = New System.Drawing.Point(88, 16)
+        Me.Combo201.Name = "Combo201"
+        Me.Combo201.Size = New System.Drawing.Size(48, 24)
+        Me.Combo201.TabIndex = 201
+        Me.Label3.Location = New System.Drawing.Point(136, 16)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(24, 24)
+        Me.Combo202.Location = New System.Drawing.Point(160, 16)
+        Me.Combo202.Name = "Combo202"
+        Me.Combo202.Size = New System.Drawing.Size(48, 24)
+        Me.Combo202.TabIndex = 202
+        Me.Label101.Location = New System.Drawing.Point(216, 16)
+        Me.Label101.Name = "Label101"
+        Me.Label101.Size = New System.Drawing.Size(160, 24)
+        '
+        'RadioButton301, RadioButton302, ProgressBar1
+        '
+        Me.RadioButton301.Location = New System.Drawing.Point(392, 16)
+        Me.RadioButton301.Name = "RadioButton301"
+        Me.RadioButton301.Size = New System.Drawing.Size(24, 24)
+        Me.RadioButton301.TabIndex = 301
+        Me.RadioButton302.Location = New System.Drawing.Point(424, 16)
+        Me.RadioButton302.Name = "RadioButton302"
+        Me.RadioButton302.Size = New System.Drawing.Size(24, 24)
+        Me.RadioButton302.TabIndex = 302
+        Me.ProgressBar1.Location = New System.Drawing.Point(16, 56)
+        Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Size = New System.Drawing.Size(928, 16)
+        '
+        'Button101, Button102, Button103
+        '
+        Me.Button101.Location = New System.Drawing.Point(712, 12)
+        Me.Button101.Name = "Button101"
+        Me.Button101.Size = New System.Drawing.Size(72, 32)
+        Me.Button101.TabIndex = 101
+        Me.Button102.Location = New System.Drawing.Point(792, 12)
+        Me.Button102.Name = "Button102"
+        Me.Button102.Size = New System.Drawing.Size(72, 32)
+        Me.Button102.TabIndex = 102
+        Me.Button103.Location = New System.Drawing.Point(872, 12)
+        Me.Button103.Name = "Button103"
+        Me.Button103.Size = New System.Drawing.Size(72, 32)
+        Me.Button103.TabIndex = 103
+        '
+        'WorkBook1
+        '
+        Me.WorkBook1.Controls.Add(Me.Sheet1)
+        Me.WorkBook1.Location = New System.Drawing.Point(16, 88)
+        Me.WorkBook1.Name = "WorkBook1"
+        Me.WorkBook1.ShowTabs = False
+        Me.WorkBook1.Size = New System.Drawing.Size(928, 504)
+        Me.Sheet1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Sheet1.Name = "Sheet1"
+        '
+        'ocnUserPlan, ocnUserResult
+        '
+        Me.ocnUserPlan.ConnectionString = DBCONNECT
+        Me.ocnUserResult.ConnectionString = DBCONNECT
+        '
+        'odaUserPlan, odaHelperPlan
+        '
+        Me.odaUserPlan.DeleteCommand = Me.OleDbDeleteCommand2
+        Me.odaUserPlan.InsertCommand = Me.OleDbInsertCommand2
+        Me.odaUserPlan.SelectCommand = Me.OleDbSelectCommand2
+        Me.odaUserPlan.UpdateCommand = Me.OleDbUpdateCommand2
+        Me.odaUserPlan.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "利用者予定")})
+        Me.odaHelperPlan.DeleteCommand = Me.OleDbDeleteCommand8
+        Me.odaHelperPlan.InsertCommand = Me.OleDbInsertCommand8
+        Me.odaHelperPlan.SelectCommand = Me.OleDbSelectCommand8
+        Me.odaHelperPlan.UpdateCommand = Me.OleDbUpdateCommand8
+        '
+        'Entry10
+        '
+        Me.Font = New System.Drawing.Font("MS UI Gothic", 9.0!)
+        Me.Text = "Entry10"
+        InitializeComponentPart6()
+        InitializeComponentPart5()
+
+    End Sub
+
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Entry10))
         Me.OleDbInsertCommand10.Parameters.Add(New System.Data.OleDb.OleDbParameter("実績30", System.Data.OleDb.OleDbType.SmallInt, 0, "実績30"))

@@ -24,6 +24,9 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(0, "ヘルパー員予定入力", GetType(Entry02))
+        AddScreen(0, "ヘルパー員実績入力", GetType(Entry03))
+        AddScreen(0, "Entry10", GetType(Entry10))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))

@@ -1,4 +1,4 @@
-Partial Public Class Entry03
+Partial Public Class Entry10
     Inherits System.Windows.Forms.Form
 
     '注意: 以下のプロシージャは Windows フォーム デザイナで必要です。
