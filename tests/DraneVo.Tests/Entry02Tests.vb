@@ -33,13 +33,17 @@ Public MustInherit Class VisitTest
         For Each r As String In rows
             sql &= "INSERT INTO " & visits & " (年, 月, 利用者番号, 番号, 日, 種類, 項目, ヘルパー員番号, 開始時間, 終了時間, " & If(visits = "ヘルパー員予定", "予定", "実績") & ", 交通費, 休日費, 介護種類) VALUES (2026, 12, " & r & ", 0, 0, 0);"
         Next
+        Execute(File.ReadAllText("DATA/DraneVo.sql") & sql)
+        DialogWatch.Start()
+    End Sub
+
+    Protected Shared Sub Execute(ByVal sql As String)
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
             cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(File.ReadAllText("DATA/DraneVo.sql") & sql, cn)
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
-        DialogWatch.Start()
     End Sub
 
     Private Sub DialogWatch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DialogWatch.Tick
