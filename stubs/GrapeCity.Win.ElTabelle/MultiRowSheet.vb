@@ -266,6 +266,12 @@ Namespace Global.GrapeCity.Win.ElTabelle
             Loop
         End Function
 
+        ' A click takes the focus, so that keys typed next (Enter, Delete) come to the sheet.
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If Not Focused Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
+
         ' Enter does not move the active cell: it ends the edit and comes to KeyPress as a carriage
         ' return, and the forms move the cell themselves.
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
