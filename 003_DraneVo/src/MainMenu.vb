@@ -25,6 +25,9 @@ Public Class MainMenu
             Me.Controls.Add(lb)
         Next
         AddScreen(0, "利用者予定入力", GetType(Entry01))
+        AddScreen(0, "ヘルパー員予定入力", GetType(Entry02))
+        AddScreen(0, "ヘルパー員実績入力", GetType(Entry03))
+        AddScreen(0, "Entry10", GetType(Entry10))
         AddScreen(1, "サービス利用票", GetType(CarePrint01))
         AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
         AddScreen(1, "サービス提供票", GetType(CarePrint04))
