@@ -181,9 +181,9 @@ Partial Public Class Demand01
         ' example, page 0 of 3 shows "1/3".
         Select Case ToolBar1.Buttons.IndexOf(e.Button)
             Case 0
-                ' プレビュー
+                ' 印刷
                 PreviewFlag = True
-                PrintSub(-1)
+                PrintSub(2)
             Case 3
                 ' 前のﾍﾟｰｼﾞ
                 If page > 0 Then

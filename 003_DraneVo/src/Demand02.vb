@@ -244,7 +244,7 @@ Partial Public Class Demand02
         Select Case ToolBar1.Buttons.IndexOf(e.Button)
             Case 0 ' Printer
                 PreviewFlag = True
-                Call PrintSub(-1)
+                Call PrintSub(2)
                 Exit Sub
 
             Case 3 ' Back

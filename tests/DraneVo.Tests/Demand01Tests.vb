@@ -37,10 +37,10 @@ Public Class Demand01Tests
         Assert.Equal({"2 " & Suzuki, "2 " & Yamada}, Pages)
         f.Button1.PerformClick()
 
-        ' Printing after a preview: bills and copies go to the printer.
+        ' Printing from the preview: bills and copies go to the printer.
         f.CheckBox107.Checked = True
         Pages.Clear()
-        f.Button105.PerformClick()
+        ClickToolBar(f.ToolBar1, f.ToolBarButton1)
         Assert.Equal({"プリンターで印刷します。"}, Messages)
         Assert.Equal({"1 " & Suzuki, "1 " & Yamada, "2 " & Suzuki, "2 " & Yamada}, Pages)
         Assert.IsType(Of Drawing.Printing.StandardPrintController)(f.PrintDocument1.PrintController)
