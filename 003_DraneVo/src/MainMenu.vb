@@ -24,6 +24,8 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(3, "居宅介護支援事業所", GetType(Mainte03))
+        AddScreen(3, "会社情報・システム設定", GetType(Mainte111))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))

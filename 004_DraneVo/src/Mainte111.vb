@@ -382,7 +382,7 @@ Partial Public Class Mainte111
     ''' Hides both pick lists and clears both flags, so a selection change on a hidden list does not
     ''' fill in fields.
     ''' </summary>
-    Private Sub MixedControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click, GroupBox2.Click, GroupBox3.Click, GroupBox4.Click
         List1Flag = False
         List2Flag = False
         ListBox1.Visible = False
