@@ -33,6 +33,8 @@ Public Class MainMenu
         AddScreen(1, "サービス提供票", GetType(CarePrint04))
         AddScreen(1, "事業所別サービス提供票", GetType(CarePrint05))
         AddScreen(2, "請求処理", GetType(Demand))
+        AddScreen(3, "居宅介護支援事業所", GetType(Mainte03))
+        AddScreen(3, "会社情報・システム設定", GetType(Mainte111))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
