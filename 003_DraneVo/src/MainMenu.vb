@@ -24,6 +24,7 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(3, "利用者", GetType(Mainte01))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))

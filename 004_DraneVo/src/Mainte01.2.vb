@@ -309,7 +309,10 @@ Partial Public Class Mainte01
         End If
         ' The new number is taken before AddNew, while the view still holds only saved rows.
         NewNo = MakeNumber()
-        newRow = DataView101.AddNew
+        ' Added through the binding manager, so that the blank row is current before the combos
+        ' are cleared: clearing ComboBox127 selects its blank item, and its handler writes the
+        ' current row.
+        Me.BindingContext.Item(DataView101).AddNew()
         ' These are cleared so the previous record's choices do not show on the blank row.
         ComboBox112.Text = ""
         ComboBox116.Text = ""
@@ -748,6 +751,8 @@ ErrorHandler:
                 Resume Next
 
             Case Else
+                ' The file is closed here too, or every later FileOpen(1) finds it still open.
+                FileClose(1)
                 ans = MsgBox("データに問題があり変換ができません！！", 16, "エラー！")
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 Exit Sub

@@ -442,6 +442,9 @@ ECode:
     Private Sub ListBox301_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox301.SelectedIndexChanged
         Dim nm As String
         Dim anum As Integer = ListBox301.SelectedIndex
+        ' The bound list also moves its selection while odaGovernment.Fill fills it: only a pick
+        ' from the open list fills the insurer fields.
+        If Not ListFlag Then Exit Sub
         ' The list index is used directly as a row index into 保険者, so the list must be filled in
         ' the table's row order.
         If IsDBNull(dsGovernment.保険者(anum).Item("保険者番号")) Then

@@ -28,9 +28,10 @@ Partial Public Class Mainte01
 
         d1 = CDate("#" & m & "/" & d & "/" & y & "#")
         d2 = CDate(Now)
-        ' DateDiff by year counts year boundaries crossed, not birthdays passed, so a birth date
-        ' of 19501231 gives 74 on 20240101.
+        ' DateDiff by year counts year boundaries crossed, so a year whose birthday has not come
+        ' yet is taken off again: a birth date of 19501231 gives 73 on 20240101.
         ret = DateDiff(DateInterval.Year, d1, d2)
+        If d1.AddYears(CInt(ret)) > d2 Then ret = ret - 1
         Return ret
 L0:
         Return 0
