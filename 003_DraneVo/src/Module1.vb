@@ -532,11 +532,11 @@ Module Module1
     ''' which follow the page unit (filled by winding, as glyphs overlap). The em size is the font's
     ''' in page units, from its line height.
     ''' </summary>
-    Private Function TextPath(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal x As Single, ByVal y As Single) As Drawing2D.GraphicsPath
+    Public Function TextPath(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal x As Single, ByVal y As Single) As Drawing2D.GraphicsPath
         Dim em As Single = ft.GetHeight(g) * ft.FontFamily.GetEmHeight(ft.Style) / ft.FontFamily.GetLineSpacing(ft.Style)
         TextPath = New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
         ' Made 100 times larger and scaled down: libgdiplus hints a small outline out of shape.
-        TextPath.AddString(str, ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
+        TextPath.AddString(str & "", ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
         TextPath.Transform(New Drawing2D.Matrix(0.01, 0, 0, 0.01, 0, 0))
     End Function
 End Module

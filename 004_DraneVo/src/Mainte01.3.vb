@@ -149,6 +149,8 @@ ErrorHandle:
             Dim prntyn As Integer = MsgBox("プリンターで印刷します。", 1 + 64, "印刷")
             If prntyn = 2 Then Exit Sub
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            ' A preview leaves its own print controller on the document under Mono.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 

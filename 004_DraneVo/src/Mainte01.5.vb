@@ -291,212 +291,212 @@ Partial Public Class Mainte01
     ' row after it.
     wy1 = wy + 15
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
     ' The number is turned into text implicitly, so a missing user number prints "0" rather than
     ' blank like the text fields.
     wstr = PrtUserNum
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
 
     wstr = "利用者名・漢字"
     wy1 = wy + 22
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtUserName, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtUserName, pFont, wx1, wy1))
 
     wstr = "利用者名・カナ"
     wy1 = wy + 29
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtUserKana, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtUserKana, pFont, wx1, wy1))
 
     wstr = "郵便番号"
     wy1 = wy + 36
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtMail, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtMail, pFont, wx1, wy1))
 
     wstr = "住所１"
     wy1 = wy + 43
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtAddress1, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtAddress1, pFont, wx1, wy1))
 
     wstr = "住所２"
     wy1 = wy + 50
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtAddress2, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtAddress2, pFont, wx1, wy1))
 
     wstr = "電話番号"
     wy1 = wy + 57
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtTel, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtTel, pFont, wx1, wy1))
 
     wstr = "緊急電話先１"
     wy1 = wy + 64
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtKinkyuTel1, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtKinkyuTel1, pFont, wx1, wy1))
     ' The name of the emergency contact goes in the second column, beside its number.
     wx1 = wx + 88
-    e.Graphics.DrawString(PrtKinkyu1, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtKinkyu1, pFont, wx1, wy1))
 
     wstr = "緊急電話先２"
     wy1 = wy + 71
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtKinkyuTel2, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtKinkyuTel2, pFont, wx1, wy1))
     wx1 = wx + 88
-    e.Graphics.DrawString(PrtKinkyu2, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtKinkyu2, pFont, wx1, wy1))
 
     wstr = "性別"
     wy1 = wy + 78
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtSex, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtSex, pFont, wx1, wy1))
 
     wstr = "生年月日"
     wy1 = wy + 85
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtBirthDay, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtBirthDay, pFont, wx1, wy1))
     wx1 = wx + 88
-    e.Graphics.DrawString(PrtWareki, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtWareki, pFont, wx1, wy1))
     wx1 = wx + 129
-    e.Graphics.DrawString(PrtAge, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtAge, pFont, wx1, wy1))
 
     wstr = "保険種類"
     wy1 = wy + 92
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHokenKind, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHokenKind, pFont, wx1, wy1))
 
     wstr = "本人負担率"
     wy1 = wy + 99
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHutan, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHutan, pFont, wx1, wy1))
 
     wstr = "保険者番号"
     wy1 = wy + 106
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHokenNum, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHokenNum, pFont, wx1, wy1))
 
     wstr = "保険者名"
     wy1 = wy + 113
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHokensha, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHokensha, pFont, wx1, wy1))
 
     wstr = "被保険者番号"
     wy1 = wy + 120
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHiHokensha, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHiHokensha, pFont, wx1, wy1))
 
     wstr = "支給限度基準"
     wy1 = wy + 127
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtGendo, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtGendo, pFont, wx1, wy1))
 
     wstr = "開始年月"
     wy1 = wy + 134
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtStart, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtStart, pFont, wx1, wy1))
 
     wstr = "終了年月"
     wy1 = wy + 141
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtEnd, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtEnd, pFont, wx1, wy1))
 
     wstr = "要介護状態"
     wy1 = wy + 148
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtYouKaigo, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtYouKaigo, pFont, wx1, wy1))
 
     wstr = "サービス状況"
     wy1 = wy + 155
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtService, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtService, pFont, wx1, wy1))
 
     wstr = "領収書発行"
     wy1 = wy + 162
     wx1 = wx + 16
-    e.Graphics.DrawString(wstr, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, wstr, pFont, wx1, wy1))
     wx1 = wx + 48
-    e.Graphics.DrawString(con, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, con, pFont, wx1, wy1))
     wx1 = wx + 52
-    e.Graphics.DrawString(PrtHakko, pFont, PrtBrush, wx1, wy1)
+    e.Graphics.FillPath(PrtBrush, TextPath(e.Graphics, PrtHakko, pFont, wx1, wy1))
   End Sub
 
   '印刷ページフッター部作成

@@ -319,6 +319,11 @@ Public Class Mainte01Tests
         f.Button115.PerformClick()
         Assert.Equal(New String() {"佐藤花子 2", "鈴木一郎 3", "山田太郎 4"}, Pages.ToArray())
         Assert.Equal(New Integer() {15, 13}, New Integer() {f.PrintDocument1.DefaultPageSettings.Margins.Left, f.PrintDocument1.DefaultPageSettings.Margins.Top})
+        ' Printing after the preview goes to the printer.
+        Pages.Clear()
+        f.Button109.PerformClick()
+        Assert.Equal(3, Pages.Count)
+        Assert.IsType(Of Drawing.Printing.StandardPrintController)(f.PrintDocument1.PrintController)
 
         Answer(DialogResult.No)
         f.Button110.PerformClick()

@@ -16,6 +16,8 @@ Public MustInherit Class ProgramTest
         CopyFolder(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA"), Path.Combine(Folder, "DATA"))
         Environment.CurrentDirectory = Folder
         Environment.SetEnvironmentVariable("HOME", Folder)
+        ' Mono's file dialogs open on the desktop folder and stop with a message where it is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         SysLoad()
         Messages.Clear()
         Answers.Clear()
