@@ -71,7 +71,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(1, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(1, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -80,7 +80,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(0, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(0, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -108,7 +108,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(2, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(2, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -116,7 +116,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(0, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(0, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -144,7 +144,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(2, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(2, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -152,7 +152,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(0, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(0, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -180,7 +180,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(2, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(2, kind - 1))
                     Else
                         value4 = 0
                     End If
@@ -188,7 +188,7 @@ Partial Public Class Entry09
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
-                        value4 = CLng(kaisu * value3 * Jikyu(1, kind - 1))
+                        value4 += CLng(kaisu * value3 * Jikyu(1, kind - 1))
                     Else
                         value4 = 0
                     End If

@@ -48,7 +48,7 @@ Partial Public Class Entry09
     Friend WithEvents odaHelperResult As System.Data.OleDb.OleDbDataAdapter
     Friend WithEvents dsHelperResult As DraneVo.dsHelperResult
 
-    Private Sub Entry09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Entry09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If RunMode = -1 Then                  '閲覧モード
             Button102.Enabled = False
@@ -119,13 +119,13 @@ Partial Public Class Entry09
 
     End Sub
 
-    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
 
         Call SetGrid()
 
     End Sub
 
-    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
 
         Dim LeftMgn As Single, PrinterName As String, Ret As Boolean, TopMgn As Single
 
@@ -176,7 +176,7 @@ Partial Public Class Entry09
 
     End Sub
 
-    Private Sub Sheet1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub Sheet1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Sheet1.PrintPage
 
         Dim Font10 As New System.Drawing.Font("MS UI Gothinc", 10)
         Dim Font12 As New System.Drawing.Font("MS UI Gothinc", 12)
@@ -220,19 +220,19 @@ Partial Public Class Entry09
 
     End Sub
 
-    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
 
         System.Windows.Forms.Help.ShowHelp(New System.Windows.Forms.Control(), HelpProvider1.HelpNamespace, System.Windows.Forms.HelpNavigator.Topic, "html\Entry09.html")
     End Sub
 
-    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
 
         Call QuitSub()
         ' Set after QuitSub returns. From here on QuitSub exits at once.
         QuitFlag = True
     End Sub
 
-    Private Sub Entry09_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Entry09_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
         Call QuitSub()
 
@@ -262,7 +262,7 @@ Partial Public Class Entry09
 
     End Sub
 
-    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged, RadioButton302.CheckedChanged
 
         If RadioButton301.Checked = True Then
             wNarabekaeSW = 0
@@ -281,7 +281,7 @@ Partial Public Class Entry09
         End If
     End Sub
 
-    Private Sub Combo201_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Combo201_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo201.SelectedIndexChanged
 
         NowMonth = Combo201.Value
         StartMonth = NowMonth
@@ -294,7 +294,7 @@ Partial Public Class Entry09
 
     End Sub
 
-    Private Sub Combo201_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Combo201_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo201.KeyPress
 
         Dim CtlValueM As Integer
 
@@ -397,7 +397,7 @@ Partial Public Class Entry09
                     Riyousha = DataView4(j).Item("利用者番号")
                 End If
 
-                If IsDBNull(DataView4(j).Item("本人負担率")) Then
+                If IsDBNull(DataView4(j).Item("本人負担率")) OrElse DataView4(j).Item("本人負担率") = 0 Then
                     Wariai = 1.0
                 Else
                     ' 本人負担率 is held as a percentage, so 10 becomes 0.1.
@@ -497,7 +497,7 @@ Partial Public Class Entry09
                         End If
 
                         ' Units are grossed up by the co-payment fraction. For example, 単位数 100 at
-                        ' 本人負担率 10 gives 100 / 0.1 = 1000. With no rate the fraction is 1.0 and
+                        ' 本人負担率 10 gives 100 / 0.1 = 1000. With no rate or 0 the fraction is 1.0 and
                         ' the units pass through unchanged. CInt rounds the quotient to a whole
                         ' number.
                         Suuryou = CInt(Tannisuu / Wariai)                    'ヘルパー員給与計算用に

@@ -38,7 +38,126 @@ Partial Public Class Entry13
     Friend WithEvents Mask201 As Global.GrapeCity.Win.Input.Mask
     Friend WithEvents dsUser As dsUser
 
-    Private Sub Mask201_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Entry13_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim i As Integer
+
+        If RunMode = -1 Then                  '閲覧モード
+            Button104.Enabled = False
+        End If
+        Me.Text = "ヘルパー員別予定表"
+        Label1.Text = "ヘルパー員別予定表"
+        Me.Location = New System.Drawing.Point(CurrentPositionX, CurrentPositionY)
+
+        Call odaUser.Fill(Me.dsUser, "利用者")
+        Call odaHelper.Fill(Me.dsHelper, "ヘルパー")
+        Call odaHelperPlan.Fill(Me.dsHelperPlan, "ヘルパー員予定")
+        Call odaCalendar.Fill(Me.dsCalendar, "カレンダー")
+
+        Youbi = Module1.Youbi
+        TileCol = Module1.TileCol
+        ' One colour entry for each client a range can show, and one for visits without a client.
+        ReDim ColorUser(dsUser.利用者.Count)
+        ReDim ColorNumber(dsUser.利用者.Count)
+        Call SetHourColumns(Sheet1, sheet2)
+
+        For i = 0 To dsHelper.ヘルパー.Count - 1
+            Call Combo301.Items.Add(dsHelper.ヘルパー(i).Item("ヘルパー員漢字"))
+        Next
+
+        ' The month of the settings comes first.
+        StartYear = CurrentYear
+        StartMonth = CurrentMonth
+        StartDay = 1
+        Label4.Text = Format(DateSerial(StartYear, StartMonth, StartDay), "yyyy/MM/dd")
+        Mask201.Text = Format(DateSerial(StartYear, StartMonth + 1, 0), "yyyy/MM/dd")
+
+        InitialFlag = True
+        WorkBook1.Visible = False
+        If Combo301.Items.Count > 0 Then
+            Combo301.SelectedIndex = 0
+            HelperNum = dsHelper.ヘルパー(0).Item("ヘルパー員番号")
+            RadioButton301.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 表示: the chosen helper's visits in the period, in the chosen view.
+    ''' </summary>
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
+        MonthCalendar1.Visible = False
+        CalFlag = 0
+        If Combo301.SelectedIndex < 0 Then Exit Sub
+        HelperNum = dsHelper.ヘルパー(DMode).Item("ヘルパー員番号")
+        If RadioButton301.Checked = True Then
+            Call SetGrid()
+        Else
+            Call SetGridAll()
+        End If
+    End Sub
+
+    Private Sub RadioButton301_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged
+        '6時～22時の表示
+        If RadioButton301.Checked = True Then
+            Call SetGrid()
+        End If
+    End Sub
+
+    Private Sub RadioButton302_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton302.CheckedChanged
+        '24時間の表示
+        If RadioButton302.Checked = True Then
+            Call SetGridAll()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A click on the end date opens the calendar: the first day picked starts the period, the
+    ''' second ends it.
+    ''' </summary>
+    Private Sub Mask201_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mask201.Click
+        MonthCalendar1.SetDate(DateSerial(StartYear, StartMonth, StartDay))
+        MonthCalendar1.Visible = True
+        MonthCalendar1.BringToFront()
+        CalFlag = 1
+    End Sub
+
+    Private Sub MonthCalendar1_DateSelected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
+        If CalFlag = 1 Then
+            StartYear = e.Start.Year
+            StartMonth = e.Start.Month
+            StartDay = e.Start.Day
+            Label4.Text = Format(e.Start, "yyyy/MM/dd")
+            Button104.Enabled = False
+            CalFlag = 2
+        Else
+            Mask201.Text = Format(e.Start, "yyyy/MM/dd")
+            MonthCalendar1.Visible = False
+            CalFlag = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 印刷: the sheet shown.
+    ''' </summary>
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
+        Call PrintSheet(WorkBook1.ActiveSheet)
+    End Sub
+
+    ''' <summary>
+    ''' The helper and the period above the printed sheet.
+    ''' </summary>
+    Private Sub Sheet_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Sheet1.PrintPage, sheet2.PrintPage
+        Call DrawLeftStr(e, Combo301.Text & "　" & Label4.Text & " ～ " & Mask201.Text, e.MarginBounds.Left, e.MarginBounds.Top - 40, 0, 0, 12, 0, 0)
+    End Sub
+
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
+        System.Windows.Forms.Help.ShowHelp(New System.Windows.Forms.Control(), HelpProvider1.HelpNamespace, System.Windows.Forms.HelpNavigator.Topic, "html\Entry13.html")
+    End Sub
+
+    Private Sub Mask201_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mask201.ValueChanged
         MonthCalendar1.Visible = False
         Dim x As Integer
         Dim y4 As Integer
@@ -74,7 +193,7 @@ Partial Public Class Entry13
         End If
     End Sub
 
-    Private Sub Combo301_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Combo301_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo301.SelectedIndexChanged
         DMode = Combo301.SelectedIndex
         ' Changing the mode disables Button104 until a grid build re-enables it.
         Button104.Enabled = False
@@ -357,10 +476,10 @@ Partial Public Class Entry13
                     End If
                 Next jj
             End If
-            ' The calendar day is stepped by hand alongside the row index. DayMax is the length of
-            ' the month that GetCal was called with.
+            ' The calendar day is stepped by hand alongside the row index, to the next month after
+            ' the last day of each month.
             dd = dd + 1
-            If dd > DayMax Then
+            If dd > Date.DaysInMonth(yy, mm) Then
                 dd = 1
                 mm = mm + 1
                 If mm > 12 Then
@@ -648,7 +767,7 @@ Partial Public Class Entry13
                 Next jj
             End If
             dd = dd + 1
-            If dd > DayMax Then
+            If dd > Date.DaysInMonth(yy, mm) Then
                 dd = 1
                 mm = mm + 1
                 If mm > 12 Then
@@ -695,7 +814,7 @@ Partial Public Class Entry13
     ''' <summary>
     ''' Hides the popup calendar and resets CalFlag.
     ''' </summary>
-    Private Sub MixedControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MixedControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click, Sheet1.Click, sheet2.Click
         MonthCalendar1.Visible = False
         CalFlag = 0
     End Sub

@@ -8,6 +8,111 @@ Partial Public Class Entry14
     Friend WithEvents MonthCalendar1 As System.Windows.Forms.MonthCalendar
     Friend WithEvents Sheet2 As GrapeCity.Win.ElTabelle.Sheet
 
+    Private Sub Entry14_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Module1.RunMode = -1 Then          '閲覧モード
+            Button103.Enabled = False
+        End If
+        Me.Text = "日別ヘルパー員予定表"
+        Label1.Text = "日別ヘルパー員予定表"
+        Me.Location = New System.Drawing.Point(CurrentPositionX, CurrentPositionY)
+
+        Call odaUser.Fill(Me.dsUser, "利用者")
+        Call odaHelper.Fill(Me.dsHelper, "ヘルパー")
+        Call odaHelperPlan.Fill(Me.dsHelperPlan, "ヘルパー員予定")
+        Call odaCalendar.Fill(Me.dsCalendar, "カレンダー")
+
+        Youbi = Module1.Youbi
+        TileCol = Module1.TileCol
+        ' One colour entry for each helper, and one for visits without a helper.
+        ReDim ColorHelper(dsHelper.ヘルパー.Count)
+        ReDim ColorNumber(dsHelper.ヘルパー.Count)
+        Call SetHourColumns(Sheet1, Sheet2)
+
+        ' The first week of the month of the settings comes first.
+        StartYear = CurrentYear
+        StartMonth = CurrentMonth
+        StartDay = 1
+        EndYear = CurrentYear
+        EndMonth = CurrentMonth
+        EndDay = 7
+        Label4.Text = Format(DateSerial(StartYear, StartMonth, StartDay), "yyyy/MM/dd")
+        Label6.Text = Format(DateSerial(EndYear, EndMonth, EndDay), "yyyy/MM/dd")
+
+        InitialFlag = True
+        WorkBook1.Visible = False
+        RadioButton301.Checked = True
+    End Sub
+
+    Private Sub RadioButton301_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged
+        '6時～22時の表示
+        If RadioButton301.Checked = True Then
+            Call SetGrid()
+        End If
+    End Sub
+
+    Private Sub RadioButton302_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton302.CheckedChanged
+        '24時間の表示
+        If RadioButton302.Checked = True Then
+            Call SetGridAll()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 期間指定: the first day picked in the calendar starts the period, the second ends it and
+    ''' shows the chart.
+    ''' </summary>
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
+        MonthCalendar1.SetDate(DateSerial(StartYear, StartMonth, StartDay))
+        MonthCalendar1.Visible = True
+        MonthCalendar1.BringToFront()
+        CalFlag = True
+    End Sub
+
+    Private Sub MonthCalendar1_DateSelected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
+        If CalFlag = True Then
+            StartYear = e.Start.Year
+            StartMonth = e.Start.Month
+            StartDay = e.Start.Day
+            Label4.Text = Format(e.Start, "yyyy/MM/dd")
+            Label6.Text = ""
+            Button103.Enabled = False
+            CalFlag = False
+        Else
+            EndYear = e.Start.Year
+            EndMonth = e.Start.Month
+            EndDay = e.Start.Day
+            Label6.Text = Format(e.Start, "yyyy/MM/dd")
+            MonthCalendar1.Visible = False
+            If RadioButton301.Checked = True Then
+                Call SetGrid()
+            Else
+                Call SetGridAll()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 印刷: the sheet shown.
+    ''' </summary>
+    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
+        Call PrintSheet(WorkBook1.ActiveSheet)
+    End Sub
+
+    ''' <summary>
+    ''' The period above the printed sheet.
+    ''' </summary>
+    Private Sub Sheet_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Sheet1.PrintPage, Sheet2.PrintPage
+        Call DrawLeftStr(e, Label1.Text & "　" & Label4.Text & " ～ " & Label6.Text, e.MarginBounds.Left, e.MarginBounds.Top - 40, 0, 0, 12, 0, 0)
+    End Sub
+
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
+        System.Windows.Forms.Help.ShowHelp(New System.Windows.Forms.Control(), HelpProvider1.HelpNamespace, System.Windows.Forms.HelpNavigator.Topic, "html\Entry14.html")
+    End Sub
+
     Private Sub SetGridAll()
         ' Index 0 to 20 allows at most 21 lanes per day and 21 visits per lane. More than that
         ' throws IndexOutOfRangeException.
@@ -471,12 +576,12 @@ Partial Public Class Entry14
     ''' <summary>
     ''' A click on the form or the sheet closes the open month calendar.
     ''' </summary>
-    Private Sub Entry14_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Entry14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
         MonthCalendar1.Visible = False
         CalFlag = False
     End Sub
 
-    Private Sub Sheet1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Sheet1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Sheet1.Click, Sheet2.Click
         MonthCalendar1.Visible = False
         CalFlag = False
     End Sub

@@ -92,7 +92,7 @@ Partial Public Class Entry14
             jRec = DataView1.Count
             iRec = iRec + jRec
             CalDay = CalDay + 1
-            If CalDay > DayMax Then
+            If CalDay > Date.DaysInMonth(CalYear, CalMonth) Then
                 CalDay = 1
                 CalMonth = CalMonth + 1
                 If CalMonth > 12 Then
@@ -376,7 +376,7 @@ Partial Public Class Entry14
             End If
 
             CalDay = CalDay + 1
-            If CalDay > DayMax Then
+            If CalDay > Date.DaysInMonth(CalYear, CalMonth) Then
                 CalDay = 1
                 CalMonth = CalMonth + 1
                 If CalMonth > 12 Then

@@ -12,6 +12,61 @@ Partial Public Class Entry15
     Private arrayUN() As Integer
     Private DayMax As Integer
 
+    Private Sub Entry15_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "予定・実績合計の再計算"
+        Label1.Text = CurrentYear & "年" & CurrentMonth & "月度　予定・実績合計の再計算"
+        Me.Location = New System.Drawing.Point(CurrentPositionX, CurrentPositionY)
+        Call odaUserEntry.Fill(Me.dsUserEntry, "利用者予定データ")
+        Call odaUserPlan.Fill(Me.dsUserPlan, "利用者予定")
+        Call odaUserResult.Fill(Me.dsUserResult, "利用者実績")
+        Call odaAllowance.Fill(Me.dsAllowance, "介護給付費")
+    End Sub
+
+    ''' <summary>
+    ''' 実行: recomputes 予定合計 and 実績合計 of every client with service lines in the month of the
+    ''' settings and writes them to the database.
+    ''' </summary>
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
+        Dim i As Integer, n As Integer
+
+        DataView1.RowFilter = "年 = " & CurrentYear & " And 月 = " & CurrentMonth
+        DataView1.Sort = "利用者番号 ASC"
+        ReDim arrayYY(DataView1.Count)
+        ReDim arrayMM(DataView1.Count)
+        ReDim arrayUN(DataView1.Count)
+        n = 0
+        For i = 0 To DataView1.Count - 1
+            If n = 0 OrElse arrayUN(n - 1) <> DataView1(i).Item("利用者番号") Then
+                arrayYY(n) = CurrentYear
+                arrayMM(n) = CurrentMonth
+                arrayUN(n) = DataView1(i).Item("利用者番号")
+                n = n + 1
+            End If
+        Next
+        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+        ProgressBar1.Maximum = n
+        ProgressBar1.Value = 0
+        ProgressBar1.Visible = True
+        For i = 0 To n - 1
+            Call UnitCalcY(i)
+            Call UnitCalcJ(i)
+            ProgressBar1.Value = i + 1
+        Next
+        Call odaUserPlan.Update(dsUserPlan, "利用者予定")
+        Call odaUserResult.Update(dsUserResult, "利用者実績")
+        ProgressBar1.Visible = False
+        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        MsgBox(n & "人の予定合計・実績合計を再計算しました。", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
+        System.Windows.Forms.Help.ShowHelp(New System.Windows.Forms.Control(), HelpProvider1.HelpNamespace, System.Windows.Forms.HelpNavigator.Topic, "html\Entry15.html")
+    End Sub
+
     ''' <summary>
     ''' Recalculates 予定合計 for the planned records of entry ss. Year, month and recipient come
     ''' from the parallel arrays arrayYY, arrayMM and arrayUN, so ss must be a valid index in

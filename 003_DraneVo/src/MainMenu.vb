@@ -24,6 +24,10 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(0, "介護売上集計表", GetType(Entry09))
+        AddScreen(0, "ヘルパー員別予定表", GetType(Entry13))
+        AddScreen(0, "日別ヘルパー員予定表", GetType(Entry14))
+        AddScreen(0, "予定・実績合計の再計算", GetType(Entry15))
         AddScreen(1, "サービス利用票", GetType(CarePrint01))
         AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
         AddScreen(1, "サービス提供票", GetType(CarePrint04))

@@ -29,7 +29,11 @@ Namespace Global.GrapeCity.Win.ElTabelle
             Set(ByVal value As Integer)
                 If DataSource IsNot Nothing Then Return
                 EnsureColumns(0)
+                Dim fewer As Boolean = value < RowCount
                 RowCount = value
+                ' Mono keeps its first row shown when rows go, which can leave the rows out of view:
+                ' the current cell goes back to the top, which scrolls there.
+                If fewer AndAlso value > 0 Then CurrentCell = Rows(0).Cells(0)
                 Merges.RemoveAll(Function(m) m.Row2 >= value)
             End Set
         End Property
@@ -117,7 +121,7 @@ Namespace Global.GrapeCity.Win.ElTabelle
                         Dim rc As New Rectangle(xs(c), 0, xs(c + 1) - xs(c) - 1, ColumnHeadersHeight - 1)
                         g.FillRectangle(SystemBrushes.Control, rc)
                         g.DrawRectangle(Pens.Gray, rc)
-                        g.DrawString(Columns(c).HeaderText, ColumnHeadersDefaultCellStyle.Font, Brushes.Black, rc, sf)
+                        PageString(g, Columns(c).HeaderText, ColumnHeadersDefaultCellStyle.Font, Brushes.Black, rc, sf)
                     Next
                 End Using
             End If
@@ -164,6 +168,17 @@ Namespace Global.GrapeCity.Win.ElTabelle
             Dim h As Integer = If(ps.Landscape, ps.PaperSize.Width, ps.PaperSize.Height)
             Dim area As New Rectangle(0, 0, w - ps.Margins.Left - ps.Margins.Right, h - ps.Margins.Top - ps.Margins.Bottom)
             PrinterSettings.MaximumPage = Pages(area, 1.0F).Count
+        End Sub
+
+        ' Mono's preview draws each page on the paper as it stands, portrait, even when Landscape is
+        ' set; a landscape page in a preview takes the paper turned round instead.
+        Protected Overrides Sub OnQueryPageSettings(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+            MyBase.OnQueryPageSettings(e)
+            Dim ps As System.Drawing.Printing.PageSettings = e.PageSettings
+            If ps.Landscape AndAlso PrintController IsNot Nothing AndAlso PrintController.IsPreview Then
+                ps.PaperSize = New System.Drawing.Printing.PaperSize(ps.PaperSize.PaperName, ps.PaperSize.Height, ps.PaperSize.Width)
+                ps.Landscape = False
+            End If
         End Sub
 
         Protected Overrides Sub OnPrintPage(ByVal e As System.Drawing.Printing.PrintPageEventArgs)

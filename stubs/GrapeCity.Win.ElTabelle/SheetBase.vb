@@ -215,13 +215,11 @@ Namespace Global.GrapeCity.Win.ElTabelle
             g.SetClip(Rectangle.FromLTRB(left, 0, right, bottom))
             PaintColumnHeaders(g, xs)
             g.SetClip(Rectangle.FromLTRB(left, top, right, bottom))
-            ' The rows scrolled up out of view are passed over.
-            Dim y0 As Integer = top - VerticalScrollingOffset
-            Dim r0 As Integer = 0
-            Do While r0 < RowCount - 1 AndAlso y0 + RowHeight(r0) <= top
-                y0 += RowHeight(r0)
-                r0 += 1
-            Loop
+            ' The rows scrolled up out of view are passed over: the grid scrolls by whole rows, and
+            ' the first one shown is the one at the top left (Mono's VerticalScrollingOffset and
+            ' FirstDisplayedScrollingRowIndex do not follow its scrolling).
+            Dim y0 As Integer = top
+            Dim r0 As Integer = Math.Max(0, HitTest(left + 1, top + 1).RowIndex)
             If RowCount > 0 Then
                 Dim r1 As Integer = r0
                 Dim y As Integer = y0 + RowHeight(r0)
@@ -287,7 +285,7 @@ Namespace Global.GrapeCity.Win.ElTabelle
                 Next
             End Using
             For Each t As Tuple(Of DataGridViewCell, Rectangle, Color, Boolean) In texts
-                DrawText(g, t.Item1, t.Item2, t.Item3, t.Item4, xs)
+                DrawText(g, t.Item1, t.Item2, t.Item3, t.Item4, xs, screen)
             Next
             For r As Integer = r0 To r1
                 For c As Integer = 0 To ColumnCount - 1
@@ -317,7 +315,7 @@ Namespace Global.GrapeCity.Win.ElTabelle
         End Function
 
         ' alone: the cell is not merged, so its text may run on to the right.
-        Private Sub DrawText(ByVal g As Graphics, ByVal cell As DataGridViewCell, ByVal rc As Rectangle, ByVal fore As Color, ByVal alone As Boolean, ByVal xs() As Integer)
+        Private Sub DrawText(ByVal g As Graphics, ByVal cell As DataGridViewCell, ByVal rc As Rectangle, ByVal fore As Color, ByVal alone As Boolean, ByVal xs() As Integer, ByVal screen As Boolean)
             Dim text As String = Convert.ToString(cell.FormattedValue)
             Dim style As DataGridViewCellStyle = cell.InheritedStyle
             Dim align As Integer = CInt(style.Alignment)
@@ -336,7 +334,24 @@ Namespace Global.GrapeCity.Win.ElTabelle
                         c += 1
                     Loop
                 End If
-                g.DrawString(text, style.Font, b, New RectangleF(rc.X + 2, rc.Y, rc.Width - 4, rc.Height), sf)
+                If screen Then
+                    g.DrawString(text, style.Font, b, New RectangleF(rc.X + 2, rc.Y, rc.Width - 4, rc.Height), sf)
+                Else
+                    PageString(g, text, style.Font, b, New RectangleF(rc.X + 2, rc.Y, rc.Width - 4, rc.Height), sf)
+                End If
+            End Using
+        End Sub
+
+        ' Text on a page. On a printer's page libgdiplus places DrawString text in device units
+        ' whatever the page unit, so the text goes on as outlines, which follow the page unit and
+        ' the transforms; made 100 times larger and scaled down, as libgdiplus hints small outlines
+        ' out of shape.
+        Friend Shared Sub PageString(ByVal g As Graphics, ByVal text As String, ByVal font As Font, ByVal b As Brush, ByVal layout As RectangleF, ByVal sf As StringFormat)
+            Dim em As Single = font.GetHeight(g) * font.FontFamily.GetEmHeight(font.Style) / font.FontFamily.GetLineSpacing(font.Style)
+            Using p As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+                p.AddString(text, font.FontFamily, font.Style, em * 100, New RectangleF(layout.X * 100, layout.Y * 100, layout.Width * 100, layout.Height * 100), sf)
+                p.Transform(New Drawing2D.Matrix(0.01, 0, 0, 0.01, 0, 0))
+                g.FillPath(b, p)
             End Using
         End Sub
 
