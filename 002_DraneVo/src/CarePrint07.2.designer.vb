@@ -587,4 +587,123 @@ Partial Class CarePrint07
         InitializeComponentPart5()
     End Sub
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+        '
+        'ocnHelper
+        '
+        Me.ocnHelper.ConnectionString = DBCONNECT
+        '
+        'OleDbSelectCommand2
+        '
+        Me.OleDbSelectCommand2.CommandText = "SELECT * FROM ヘルパー ORDER BY ヘルパー員番号"
+        Me.OleDbSelectCommand2.Connection = Me.ocnHelper
+        '
+        'dsHelper
+        '
+        Me.dsHelper.DataSetName = "dsHelper"
+        Me.dsHelper.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'DataView3
+        '
+        Me.DataView3.Table = Me.dsHelperPlan.ヘルパー員予定
+        '
+        'dsHelperPlan
+        '
+        Me.dsHelperPlan.DataSetName = "dsHelperPlan"
+        Me.dsHelperPlan.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'DataView5
+        '
+        Me.DataView5.Table = Me.dsCalendar.カレンダー
+        '
+        'HelpProvider1
+        '
+        Me.HelpProvider1.HelpNamespace = "DraneVo.chm"
+        '
+        'odaUser
+        '
+        Me.odaUser.SelectCommand = Me.OleDbSelectCommand1
+        '
+        'OleDbSelectCommand1
+        '
+        Me.OleDbSelectCommand1.CommandText = "SELECT * FROM 利用者 ORDER BY 利用者番号"
+        Me.OleDbSelectCommand1.Connection = Me.ocnUser
+        '
+        'ocnUser
+        '
+        Me.ocnUser.ConnectionString = DBCONNECT
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+        '
+        'DataView4
+        '
+        Me.DataView4.Table = Me.dsHelperResult.ヘルパー員実績
+        '
+        'dsHelperResult
+        '
+        Me.dsHelperResult.DataSetName = "dsHelperResult"
+        Me.dsHelperResult.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'odaHelperPlan
+        '
+        Me.odaHelperPlan.SelectCommand = Me.OleDbSelectCommand3
+        '
+        'OleDbSelectCommand3
+        '
+        Me.OleDbSelectCommand3.CommandText = "SELECT * FROM ヘルパー員予定 ORDER BY 年, 月, 利用者番号, 番号"
+        Me.OleDbSelectCommand3.Connection = Me.ocnHelperPlan
+        '
+        'ocnHelperPlan
+        '
+        Me.ocnHelperPlan.ConnectionString = DBCONNECT
+        '
+        'odaHelperResult
+        '
+        Me.odaHelperResult.SelectCommand = Me.OleDbSelectCommand4
+        '
+        'OleDbSelectCommand4
+        '
+        Me.OleDbSelectCommand4.CommandText = "SELECT * FROM ヘルパー員実績 ORDER BY 年, 月, 利用者番号, 番号"
+        Me.OleDbSelectCommand4.Connection = Me.ocnHelperResult
+        '
+        'ocnHelperResult
+        '
+        Me.ocnHelperResult.ConnectionString = DBCONNECT
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+        '
+        'dsCalendar
+        '
+        Me.dsCalendar.DataSetName = "dsCalendar"
+        Me.dsCalendar.Locale = New System.Globalization.CultureInfo("ja-JP")
+        '
+        'odaCalendar
+        '
+        Me.odaCalendar.SelectCommand = Me.OleDbCommand3
+        '
+        'OleDbCommand3
+        '
+        Me.OleDbCommand3.CommandText = "SELECT * FROM カレンダー ORDER BY 年度, 月, 日"
+        Me.OleDbCommand3.Connection = Me.ocnCalendar
+        '
+        'ocnCalendar
+        '
+        Me.ocnCalendar.ConnectionString = DBCONNECT
+        '
+        'odaAllowance
+        '
+        Me.odaAllowance.SelectCommand = Me.OleDbSelectCommand5
+        '
+        'OleDbSelectCommand5
+        '
+        Me.OleDbSelectCommand5.CommandText = "SELECT * FROM 介護給付費 ORDER BY 種類, 項目"
+        Me.OleDbSelectCommand5.Connection = Me.ocnAllowance
+        '
+        'ocnAllowance
+        '
+        Me.ocnAllowance.ConnectionString = DBCONNECT
+    End Sub
+
 End Class

@@ -304,9 +304,9 @@ Partial Public Class CarePrint07
         e.Graphics.DrawLine( _
                         myPen2, _
                         x, _
-                        y + (82.8 + 0), _
+                        y + (82.8! + 0), _
                         x + Xrange, _
-                        y + (82.8 + 0))
+                        y + (82.8! + 0))
 
         ' 罫線（２段目のヘッダ部分）
         For j As Integer = 1 To 4
@@ -316,9 +316,9 @@ Partial Public Class CarePrint07
             e.Graphics.DrawLine( _
                         myPen, _
                         x, _
-                        y + (j * Ystep * 3) + (82.8 + 0), _
+                        y + (j * Ystep * 3) + (82.8! + 0), _
                         x + Xrange, _
-                        y + (j * Ystep * 3) + (82.8 + 0))
+                        y + (j * Ystep * 3) + (82.8! + 0))
         Next j
 
         ' 罫線（一行目）
@@ -333,9 +333,9 @@ Partial Public Class CarePrint07
         e.Graphics.DrawLine( _
                         myPen2, _
                         x, _
-                        y + (82.8 - 4.6), _
+                        y + (82.8! - 4.6!), _
                         x + Xrange, _
-                        y + (82.8 - 4.6))
+                        y + (82.8! - 4.6!))
 
         ' 罫線（二行目）
         e.Graphics.DrawLine( _
@@ -768,7 +768,7 @@ Partial Public Class CarePrint07
         Dim MyValue As Object
         ' myCalendar is typed Object, so getdaysinMonth is resolved by name at run time. This
         ' call, and the implicit conversions used throughout, need Option Strict to stay off.
-        Dim myCalendar As Object = New JapaneseCalendar()
+        Dim myCalendar As Object = New GregorianCalendar()
         Dim FirstDay As Date
 
         ' ****************************
@@ -817,7 +817,7 @@ Partial Public Class CarePrint07
     '　引数：なし
     ' 戻値：なし
     '*********************************************************************
-    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo101.KeyPress, ComboBox103.KeyPress, ComboBox105.KeyPress, Number106.KeyPress, Number107.KeyPress
 
         If e.KeyChar = vbCr Then     'Enterｷｰが押されたか調べる
 

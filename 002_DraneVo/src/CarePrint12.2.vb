@@ -328,16 +328,16 @@ Partial Public Class CarePrint12
                 msx = NowMonth & "月度・ヘルパー員月間実績表"
         End Select
 
-        MS = e.Graphics.MeasureString(msx, d2)
+        MS = PageMeasureString(e.Graphics, msx, d2)
         ' The title is centred over the table width and drawn 15 units above the table's top edge.
         x1 = x + (Xrange / 2) - (MS.Width / 2)
         y1 = y - 15
-        e.Graphics.DrawString(msx, d2, b1, x1, y1)
+        PageDrawString(e.Graphics, msx, d2, b1, x1, y1)
 
         '曜日表記
         For i = 0 To 6
             msx = Youbi(i)
-            MS = e.Graphics.MeasureString(msx, d1)
+            MS = PageMeasureString(e.Graphics, msx, d1)
             ' Columns are 34 wide, so each label is centred 17 units into its column. Index 0 is
             ' drawn red and index 6 blue, matching column 1 as Sunday.
             x1 = x + (i * 34) + 17 - (MS.Width / 2)
@@ -345,11 +345,11 @@ Partial Public Class CarePrint12
             youbicode = i
             Select Case youbicode
                 Case 0
-                    e.Graphics.DrawString(msx, d1, b3, x1, y1)
+                    PageDrawString(e.Graphics, msx, d1, b3, x1, y1)
                 Case 6
-                    e.Graphics.DrawString(msx, d1, b4, x1, y1)
+                    PageDrawString(e.Graphics, msx, d1, b4, x1, y1)
                 Case Else
-                    e.Graphics.DrawString(msx, d1, b1, x1, y1)
+                    PageDrawString(e.Graphics, msx, d1, b1, x1, y1)
             End Select
         Next i
 
@@ -672,7 +672,7 @@ Partial Public Class CarePrint12
         Dim gw As Object
         Dim d1 As DateTime
 
-        gw = New System.Globalization.JapaneseCalendar()
+        gw = New System.Globalization.GregorianCalendar()
         d1 = DateSerial(yy, mm, 1)
         ' vbSunday makes Sunday 1 and Saturday 7, matching the column numbers used in DrawDay and
         ' GetMaxRow.
@@ -702,7 +702,7 @@ Partial Public Class CarePrint12
 
     End Sub
 
-    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo101.KeyPress, ComboBox103.KeyPress, ComboBox105.KeyPress, Number106.KeyPress, Number107.KeyPress
 
         ' Enter moves focus to the next control the way Tab does. Marking the key handled keeps it
         ' from reaching the current control.

@@ -24,6 +24,10 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(1, "利用者月間予定表", GetType(CarePrint07), 1)
+        AddScreen(1, "利用者月間実績表", GetType(CarePrint07), 2)
+        AddScreen(1, "ヘルパー員月間予定表", GetType(CarePrint12), 1)
+        AddScreen(1, "ヘルパー員月間実績表", GetType(CarePrint12), 2)
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))
@@ -35,14 +39,16 @@ Public Class MainMenu
     End Sub
 
     ''' <summary>
-    ''' Adds the button that opens a new form of the class screen, under group col.
+    ''' Adds the button that opens a new form of the class screen, under group col; a button with
+    ''' sw sets CommonScheduleSW (1 予定, 2 実績) before the screen opens.
     ''' </summary>
-    Private Sub AddScreen(ByVal col As Integer, ByVal caption As String, ByVal screen As Type)
+    Private Sub AddScreen(ByVal col As Integer, ByVal caption As String, ByVal screen As Type, Optional ByVal sw As Integer = 0)
         Dim b As New Button
         b.Text = caption
         b.Tag = screen
         b.SetBounds(16 + col * 210, 68 + Rows(col) * 40, 200, 34)
         Rows(col) += 1
+        If sw <> 0 Then AddHandler b.Click, Sub() CommonScheduleSW = sw
         AddHandler b.Click, AddressOf MenuButton_Click
         Me.Controls.Add(b)
     End Sub
