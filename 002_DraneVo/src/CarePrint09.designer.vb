@@ -270,4 +270,317 @@ Partial Public Class CarePrint09
         Me.OleDbCommand5.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_種類", System.Data.OleDb.OleDbType.SmallInt, 0, System.Data.ParameterDirection.Input, False, (CType(0, Byte)), (CType(0, Byte)), "種類", System.Data.DataRowVersion.Original, Nothing))
     End Sub
 
+    Public Sub New()
+        MyBase.New()
+
+        'この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+    End Sub
+
+    'Form は、コンポーネント一覧に後処理を実行するために dispose をオーバーライドします。
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Combo101 As GrapeCity.Win.Input.Combo
+    Friend WithEvents Number102 As GrapeCity.Win.Input.Number
+    Friend WithEvents Number103 As GrapeCity.Win.Input.Number
+    Friend WithEvents GroupBox104 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button101 As System.Windows.Forms.Button
+    Friend WithEvents Button102 As System.Windows.Forms.Button
+    Friend WithEvents Button103 As System.Windows.Forms.Button
+    Friend WithEvents Button104 As System.Windows.Forms.Button
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents odaUserResult As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents ocnUserResult As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbDeleteCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents odaHelperPlan As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents ocnHelperPlan As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand6 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand7 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand8 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents dsUser As DraneVo.dsUser
+    Friend WithEvents dsUserEntry As DraneVo.dsUserEntry
+    Friend WithEvents dsUserPlan As DraneVo.dsUserPlan
+    Friend WithEvents dsHelper As DraneVo.dsHelper
+    Friend WithEvents dsUserResult As DraneVo.dsUserResult
+    Friend WithEvents dsHelperPlan As DraneVo.dsHelperPlan
+    Friend WithEvents dsHelperResult As DraneVo.dsHelperResult
+    Friend WithEvents dsAllowance As DraneVo.dsAllowance
+    Friend WithEvents DataView1 As System.Data.DataView
+    Friend WithEvents DataView2 As System.Data.DataView
+    Friend WithEvents DataView3 As System.Data.DataView
+    Friend WithEvents DataView4 As System.Data.DataView
+    Friend WithEvents DataView5 As System.Data.DataView
+    Friend WithEvents DataView6 As System.Data.DataView
+    Friend WithEvents DataView7 As System.Data.DataView
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ToolBar1 As System.Windows.Forms.ToolBar
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Separator1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Separator2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(CarePrint09))
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Combo101 = New GrapeCity.Win.Input.Combo()
+        Me.Number102 = New GrapeCity.Win.Input.Number()
+        Me.Number103 = New GrapeCity.Win.Input.Number()
+        Me.GroupBox104 = New System.Windows.Forms.GroupBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Button101 = New System.Windows.Forms.Button()
+        Me.Button102 = New System.Windows.Forms.Button()
+        Me.Button103 = New System.Windows.Forms.Button()
+        Me.Button104 = New System.Windows.Forms.Button()
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.odaUserResult = New System.Data.OleDb.OleDbDataAdapter()
+        Me.ocnUserResult = New System.Data.OleDb.OleDbConnection()
+        Me.OleDbDeleteCommand3 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbInsertCommand3 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbSelectCommand3 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbUpdateCommand3 = New System.Data.OleDb.OleDbCommand()
+        Me.odaHelperPlan = New System.Data.OleDb.OleDbDataAdapter()
+        Me.ocnHelperPlan = New System.Data.OleDb.OleDbConnection()
+        Me.OleDbCommand5 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbCommand6 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbCommand7 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbCommand8 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbCommand12 = New System.Data.OleDb.OleDbCommand()
+        Me.dsUser = New DraneVo.dsUser()
+        Me.dsUserEntry = New DraneVo.dsUserEntry()
+        Me.dsUserPlan = New DraneVo.dsUserPlan()
+        Me.dsHelper = New DraneVo.dsHelper()
+        Me.dsUserResult = New DraneVo.dsUserResult()
+        Me.dsHelperPlan = New DraneVo.dsHelperPlan()
+        Me.dsHelperResult = New DraneVo.dsHelperResult()
+        Me.dsAllowance = New DraneVo.dsAllowance()
+        Me.DataView1 = New System.Data.DataView()
+        Me.DataView2 = New System.Data.DataView()
+        Me.DataView3 = New System.Data.DataView()
+        Me.DataView4 = New System.Data.DataView()
+        Me.DataView5 = New System.Data.DataView()
+        Me.DataView6 = New System.Data.DataView()
+        Me.DataView7 = New System.Data.DataView()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem3 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem4 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem5 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem6 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem7 = New System.Windows.Forms.MenuItem()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ToolBar1 = New System.Windows.Forms.ToolBar()
+        Me.ToolBarButton1 = New System.Windows.Forms.ToolBarButton()
+        Me.ToolBarButton2 = New System.Windows.Forms.ToolBarButton()
+        Me.Separator1 = New System.Windows.Forms.ToolBarButton()
+        Me.ToolBarButton3 = New System.Windows.Forms.ToolBarButton()
+        Me.ToolBarButton4 = New System.Windows.Forms.ToolBarButton()
+        Me.Separator2 = New System.Windows.Forms.ToolBarButton()
+        Me.PrintPreviewControl1 = New System.Windows.Forms.PrintPreviewControl()
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox104.SuspendLayout()
+        CType(Me.Number102, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Number103, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Combo101, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUser, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserEntry, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelper, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsUserResult, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelperPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsHelperResult, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsAllowance, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataView7, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel1.Controls.Add(Me.Combo101)
+        Me.Panel1.Controls.Add(Me.Number102)
+        Me.Panel1.Controls.Add(Me.Number103)
+        Me.Panel1.Controls.Add(Me.GroupBox104)
+        Me.Panel1.Location = New System.Drawing.Point(24, 104)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(408, 232)
+        '
+        'Combo101
+        '
+        Me.Combo101.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Combo101.Format = New GrapeCity.Win.Input.MaskFormat("\D{2}", "", "")
+        Me.Combo101.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.Combo101.Location = New System.Drawing.Point(200, 48)
+        Me.Combo101.Name = "Combo101"
+        Me.Combo101.Size = New System.Drawing.Size(48, 23)
+        Me.Combo101.TabIndex = 101
+        Me.Combo101.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Right
+        Me.Combo101.Value = ""
+        '
+        'Number102
+        '
+        Me.Number102.DisplayFormat = New GrapeCity.Win.Input.NumberFormat("#0", "", "", "-", "", "", "")
+        Me.Number102.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Number102.Format = New GrapeCity.Win.Input.NumberFormat("#0", "", "", "-", "", "", "")
+        Me.Number102.Location = New System.Drawing.Point(144, 88)
+        Me.Number102.MaxValue = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.Number102.MinValue = New Decimal(New Integer() {99, 0, 0, -2147483648})
+        Me.Number102.Name = "Number102"
+        Me.Number102.Size = New System.Drawing.Size(72, 23)
+        Me.Number102.TabIndex = 102
+        Me.Number102.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Center
+        Me.Number102.Value = Nothing
+        '
+        'Number103
+        '
+        Me.Number103.DisplayFormat = New GrapeCity.Win.Input.NumberFormat("#0", "", "", "-", "", "", "")
+        Me.Number103.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Number103.Format = New GrapeCity.Win.Input.NumberFormat("#0", "", "", "-", "", "", "")
+        Me.Number103.Location = New System.Drawing.Point(144, 112)
+        Me.Number103.MaxValue = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.Number103.MinValue = New Decimal(New Integer() {99, 0, 0, -2147483648})
+        Me.Number103.Name = "Number103"
+        Me.Number103.Size = New System.Drawing.Size(72, 23)
+        Me.Number103.TabIndex = 103
+        Me.Number103.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Center
+        Me.Number103.Value = Nothing
+        '
+        'GroupBox104
+        '
+        Me.GroupBox104.Location = New System.Drawing.Point(24, 144)
+        Me.GroupBox104.Name = "GroupBox104"
+        Me.GroupBox104.Size = New System.Drawing.Size(232, 64)
+        Me.GroupBox104.TabIndex = 104
+        Me.GroupBox104.TabStop = False
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Teal
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold)
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(16, 16)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(224, 32)
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Button101
+        '
+        Me.Button101.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button101.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Button101.Location = New System.Drawing.Point(776, 16)
+        Me.Button101.Name = "Button101"
+        Me.Button101.Size = New System.Drawing.Size(80, 28)
+        Me.Button101.TabStop = False
+        Me.Button101.Text = "プレビュー"
+        '
+        'Button102
+        '
+        Me.Button102.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button102.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Button102.Location = New System.Drawing.Point(776, 56)
+        Me.Button102.Name = "Button102"
+        Me.Button102.Size = New System.Drawing.Size(80, 28)
+        Me.Button102.TabStop = False
+        Me.Button102.Text = "印刷"
+        '
+        'Button103
+        '
+        Me.Button103.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button103.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Button103.Location = New System.Drawing.Point(872, 56)
+        Me.Button103.Name = "Button103"
+        Me.Button103.Size = New System.Drawing.Size(64, 28)
+        Me.Button103.TabStop = False
+        Me.Button103.Text = "ヘルプ"
+        '
+        'Button104
+        '
+        Me.Button104.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button104.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Button104.Location = New System.Drawing.Point(872, 16)
+        Me.Button104.Name = "Button104"
+        Me.Button104.Size = New System.Drawing.Size(64, 28)
+        Me.Button104.TabStop = False
+        Me.Button104.Text = "終了"
+        '
+        'HelpProvider1
+        '
+        Me.HelpProvider1.HelpNamespace = "DraneVo.chm"
+        '
+        'ProgressBar1
+        '
+        Me.ProgressBar1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Size = New System.Drawing.Size(962, 24)
+        Me.ProgressBar1.Visible = False
+        '
+        'odaUserResult
+        '
+        Me.odaUserResult.DeleteCommand = Me.OleDbDeleteCommand3
+        Me.odaUserResult.InsertCommand = Me.OleDbInsertCommand3
+        Me.odaUserResult.SelectCommand = Me.OleDbSelectCommand3
+        Me.odaUserResult.UpdateCommand = Me.OleDbUpdateCommand3
+        Me.ocnUserResult.ConnectionString = DBCONNECT
+        Me.ocnHelperPlan.ConnectionString = DBCONNECT
+        '
+        'プレビュー部分は隠しておく
+        '
+        Me.ToolBar1.Visible = False
+        Me.Button1.Visible = False
+        Me.Label11.Visible = False
+        Me.TextBox1.Visible = False
+        Me.PrintPreviewControl1.Visible = False
+        InitializeComponentPart5()
+        InitializeComponentPart7()
+    End Sub
+
 End Class

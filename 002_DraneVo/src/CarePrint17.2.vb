@@ -127,7 +127,7 @@ Partial Public Class CarePrint17
     End Function
 
     '数値のキーイベントをハンドル
-    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MixedControl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Combo101.KeyPress, ComboBox103.KeyPress, ComboBox105.KeyPress, Number106.KeyPress, Number107.KeyPress
         If e.KeyChar = vbCr Then
             ' Marking the key handled keeps Enter from reaching the control, so it only moves
             ' focus.

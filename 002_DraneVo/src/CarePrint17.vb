@@ -53,6 +53,8 @@ Partial Public Class CarePrint17
         Dim wHour2 As Single
         Dim wMin2 As Single
         Dim RoundMin2 As Integer
+        ' 時間計算の単位は設定では番号（0:1分 1:15分 2:30分 3:60分）なので分に直して使う
+        Dim TimeCalcUnit As Integer = Choose(Module1.TimeCalcUnit + 1, 1, 15, 30, 60)
 
 
         Dim NowNormalOfficeFlag As Integer
@@ -246,8 +248,8 @@ Partial Public Class CarePrint17
 
                     Else
                         ' The client number has changed, so the buffered bands of the previous
-                        ' client are written to row cn before the buffers are cleared for the new
-                        ' client.
+                        ' client are written to rows from cn, one for each band, before the
+                        ' buffers are cleared for the new client.
                         CkNinzu = 0                 'カウントをクリア
                         wWorkField = 0
                         NowWorkDetailFlag = 0
@@ -274,6 +276,7 @@ Partial Public Class CarePrint17
                                 ' UserNum and UnameFlag are not resized here and must already have
                                 ' room for every row index cn reaches.
                                 UserNum(cn) = wFN
+                                cn = cn + 1                     '時間帯毎に次の行にいく
                             End If
                         Next
 
@@ -290,9 +293,9 @@ Partial Public Class CarePrint17
                                     UnameFlag(cn, 1) = 2            '深夜
                             End Select
                             ' Column 0 holds how many bands had data. Column 1 holds the band
-                            ' flag. Both are written only when the client produced a row.
+                            ' flag. Both are written, at the row after the client's rows, only
+                            ' when the client produced a row.
                             UnameFlag(cn, 0) = CkNinzu      '勤務の種類をメンバー定数に入れる
-                            cn = cn + 1                     '次の行にいく
                         End If
                         wFN = Satr1
                         Erase wKaisu
@@ -361,8 +364,7 @@ Partial Public Class CarePrint17
                     Select Case TimeCalcRound
                         ' Minutes are rounded to a multiple of TimeCalcUnit. Mode 0 rounds up, 1
                         ' rounds to nearest, and 2 truncates. With a unit of 15 and 37 minutes,
-                        ' the results are 45, 30 and 30. TimeCalcUnit must be nonzero or the
-                        ' integer division fails.
+                        ' the results are 45, 30 and 30.
                         Case 0 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit * TimeCalcUnit)
                         Case 1 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit * TimeCalcUnit)
                         Case 2 : RoundMin1 = CInt(TimeMin1 \ TimeCalcUnit * TimeCalcUnit)
@@ -432,6 +434,7 @@ Partial Public Class CarePrint17
                     Next
                     Kinmu(cn) = wCN
                     UserNum(cn) = wFN
+                    cn = cn + 1                     '時間帯毎に次の行にいく
                 End If
             Next
 
@@ -445,7 +448,6 @@ Partial Public Class CarePrint17
                         UnameFlag(cn, 1) = 2            '深夜
                 End Select
                 UnameFlag(cn, 0) = CkNinzu      '勤務の種類をメンバー定数に入れる
-                cn = cn + 1                     '次の行にいく
             End If
             If cn > 0 Then          'データが一件以上ある場合
                 LineCount = cn      'データの数をセット
