@@ -88,12 +88,7 @@ Partial Public Class CarePrint11
             Exit Sub
         End If
         QuitFlag = True
-        ' オフセットが変わっていれば保存する
-        If wLeftOffset <> LeftOffset(11) Or wTopOffset <> TopOffset(11) Then
-            LeftOffset(11) = wLeftOffset
-            TopOffset(11) = wTopOffset
-            SysSave()
-        End If
+        SaveOffsets(11, wLeftOffset, wTopOffset)
         Me.Dispose()
     End Sub
 
@@ -148,15 +143,10 @@ Partial Public Class CarePrint11
         Button102.Visible = Not pv
         Button103.Visible = Not pv
         Button104.Visible = Not pv
+        SetScreen(Me, sw)
         If pv Then
-            Me.FormBorderStyle = FormBorderStyle.Sizable
-            Me.MaximizeBox = True
             PrintPreviewControl1.AutoZoom = True
             SetMenuItem(1)
-        Else
-            Me.WindowState = FormWindowState.Normal
-            Me.FormBorderStyle = FormBorderStyle.FixedDialog
-            Me.MaximizeBox = False
         End If
     End Sub
 
@@ -191,9 +181,6 @@ Partial Public Class CarePrint11
         Ystep = 6
         YLineMax = 26
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
-        ' Ａ４横：横長の用紙として渡す（Mono のプレビューは Landscape を見ない）
-        PrintDocument1.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 1169, 827)
-        PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
 
         GetCal(CurrentYear, NowMonth, 1)
         SetArray()
@@ -208,16 +195,14 @@ Partial Public Class CarePrint11
 
         Select Case sw
             Case 1
-                PreviewFlag = True
+                SetPrinter(PrintDocument1, True)
                 PrintPreviewControl1.InvalidatePreview()
             Case 2
                 If MsgBox("プリンターで印刷します。", 1 + 64, "印刷") = MsgBoxResult.Cancel Then
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                PreviewFlag = False
-                ' プレビューの後も印刷はプリンターへ
-                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                SetPrinter(PrintDocument1, False)
                 PrintDocument1.Print()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select

@@ -328,16 +328,16 @@ Partial Public Class CarePrint12
                 msx = NowMonth & "月度・ヘルパー員月間実績表"
         End Select
 
-        MS = PageMeasureString(e.Graphics, msx, d2)
+        MS = TextPath(e.Graphics, msx, d2, 0, 0).GetBounds().Size
         ' The title is centred over the table width and drawn 15 units above the table's top edge.
         x1 = x + (Xrange / 2) - (MS.Width / 2)
         y1 = y - 15
-        PageDrawString(e.Graphics, msx, d2, b1, x1, y1)
+        e.Graphics.FillPath(b1, TextPath(e.Graphics, msx, d2, x1, y1))
 
         '曜日表記
         For i = 0 To 6
             msx = Youbi(i)
-            MS = PageMeasureString(e.Graphics, msx, d1)
+            MS = TextPath(e.Graphics, msx, d1, 0, 0).GetBounds().Size
             ' Columns are 34 wide, so each label is centred 17 units into its column. Index 0 is
             ' drawn red and index 6 blue, matching column 1 as Sunday.
             x1 = x + (i * 34) + 17 - (MS.Width / 2)
@@ -345,11 +345,11 @@ Partial Public Class CarePrint12
             youbicode = i
             Select Case youbicode
                 Case 0
-                    PageDrawString(e.Graphics, msx, d1, b3, x1, y1)
+                    e.Graphics.FillPath(b3, TextPath(e.Graphics, msx, d1, x1, y1))
                 Case 6
-                    PageDrawString(e.Graphics, msx, d1, b4, x1, y1)
+                    e.Graphics.FillPath(b4, TextPath(e.Graphics, msx, d1, x1, y1))
                 Case Else
-                    PageDrawString(e.Graphics, msx, d1, b1, x1, y1)
+                    e.Graphics.FillPath(b1, TextPath(e.Graphics, msx, d1, x1, y1))
             End Select
         Next i
 

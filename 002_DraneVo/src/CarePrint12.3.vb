@@ -108,12 +108,7 @@ Partial Public Class CarePrint12
             Exit Sub
         End If
         QuitFlag = True
-        ' オフセットが変わっていれば保存する
-        If wLeftOffset <> LeftOffset(12) Or wTopOffset <> TopOffset(12) Then
-            LeftOffset(12) = wLeftOffset
-            TopOffset(12) = wTopOffset
-            SysSave()
-        End If
+        SaveOffsets(12, wLeftOffset, wTopOffset)
         Me.Dispose()
     End Sub
 
@@ -168,15 +163,10 @@ Partial Public Class CarePrint12
         Button104.Visible = Not pv
         Button105.Visible = Not pv
         Button106.Visible = Not pv
+        SetScreen(Me, sw)
         If pv Then
-            Me.FormBorderStyle = FormBorderStyle.Sizable
-            Me.MaximizeBox = True
             PrintPreviewControl1.AutoZoom = True
             SetMenuItem(1)
-        Else
-            Me.WindowState = FormWindowState.Normal
-            Me.FormBorderStyle = FormBorderStyle.FixedDialog
-            Me.MaximizeBox = False
         End If
     End Sub
 
@@ -211,9 +201,6 @@ Partial Public Class CarePrint12
         Ystep = 4.6
         Yrange = Ystep * 33
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
-        ' Ａ４横：横長の用紙として渡す（Mono のプレビューは Landscape を見ない）
-        PrintDocument1.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 1169, 827)
-        PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
 
         If StartHelper > EndHelper Then
             wReading = StartHelper
@@ -239,7 +226,7 @@ Partial Public Class CarePrint12
 
         Select Case sw
             Case 1
-                PreviewFlag = True
+                SetPrinter(PrintDocument1, True)
                 PrintPreviewControl1.InvalidatePreview()
             Case 2
                 If pageMax = 0 Then Exit Sub
@@ -247,9 +234,7 @@ Partial Public Class CarePrint12
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                PreviewFlag = False
-                ' プレビューの後も印刷はプリンターへ
-                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                SetPrinter(PrintDocument1, False)
                 PrintDocument1.Print()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select

@@ -98,12 +98,7 @@ Partial Public Class CarePrint17
             Exit Sub
         End If
         QuitFlag = True
-        ' オフセットが変わっていれば保存する
-        If wLeftOffset <> LeftOffset(17) Or wTopOffset <> TopOffset(17) Then
-            LeftOffset(17) = wLeftOffset
-            TopOffset(17) = wTopOffset
-            SysSave()
-        End If
+        SaveOffsets(17, wLeftOffset, wTopOffset)
         Me.Dispose()
     End Sub
 
@@ -158,15 +153,10 @@ Partial Public Class CarePrint17
         Button104.Visible = Not pv
         Button105.Visible = Not pv
         Button106.Visible = Not pv
+        SetScreen(Me, sw)
         If pv Then
-            Me.FormBorderStyle = FormBorderStyle.Sizable
-            Me.MaximizeBox = True
             PrintPreviewControl1.AutoZoom = True
             SetMenuItem(1)
-        Else
-            Me.WindowState = FormWindowState.Normal
-            Me.FormBorderStyle = FormBorderStyle.FixedDialog
-            Me.MaximizeBox = False
         End If
     End Sub
 
@@ -201,9 +191,6 @@ Partial Public Class CarePrint17
         Ystep = 8
         YLineMax = 15
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
-        ' Ａ４横：横長の用紙として渡す（Mono のプレビューは Landscape を見ない）
-        PrintDocument1.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 1169, 827)
-        PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
 
         If StartHelper > EndHelper Then
             wReading = StartHelper
@@ -228,7 +215,7 @@ Partial Public Class CarePrint17
 
         Select Case sw
             Case 1
-                PreviewFlag = True
+                SetPrinter(PrintDocument1, True)
                 PrintPreviewControl1.InvalidatePreview()
             Case 2
                 If pageMax = 0 Then Exit Sub
@@ -236,9 +223,7 @@ Partial Public Class CarePrint17
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                PreviewFlag = False
-                ' プレビューの後も印刷はプリンターへ
-                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                SetPrinter(PrintDocument1, False)
                 PrintDocument1.Print()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select

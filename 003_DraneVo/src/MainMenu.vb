@@ -15,7 +15,7 @@ Public Class MainMenu
         Me.Font = New Font("MS UI Gothic", 12.0!)
         Me.StartPosition = FormStartPosition.Manual
         Me.Location = New Point(CurrentPositionX, CurrentPositionY)
-        Me.ClientSize = New Size(Groups.Length * 210 + 16, 440)
+        Me.ClientSize = New Size(Groups.Length * 210 + 16, 560)
         Label1.SetBounds(16, 8, 400, 24)
         Me.Controls.Add(Label1)
         For i = 0 To Groups.Length - 1
@@ -24,6 +24,10 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(1, "サービス利用票", GetType(CarePrint01))
+        AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
+        AddScreen(1, "サービス提供票", GetType(CarePrint04))
+        AddScreen(1, "事業所別サービス提供票", GetType(CarePrint05))
         AddScreen(1, "利用者月間予定表", GetType(CarePrint07), 1)
         AddScreen(1, "利用者月間実績表", GetType(CarePrint07), 2)
         AddScreen(1, "ヘルパー員月間予定表", GetType(CarePrint12), 1)
@@ -32,7 +36,9 @@ Public Class MainMenu
         AddScreen(1, "ヘルパー支給額", GetType(CarePrint17))
         AddScreen(1, "CarePrint09", GetType(CarePrint09))
         AddScreen(1, "CarePrint14", GetType(CarePrint14))
+        AddScreen(2, "請求処理", GetType(Demand))
         AddScreen(4, "データバックアップ", GetType(Backup))
+        AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
         AddScreen(5, "バージョン情報", GetType(HelpVersion))
         AddScreen(5, "ライセンスキー入力", GetType(Mainte114))

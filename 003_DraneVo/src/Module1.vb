@@ -345,32 +345,6 @@ Module Module1
     End Sub
 
     ''' <summary>
-    ''' Mono's libgdiplus places and measures text in device pixels whatever the PageUnit. Printed
-    ''' text goes through these two: the string is drawn through the world transform at the point in
-    ''' page units, and the measured size is converted into page units.
-    ''' </summary>
-    Private ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
-
-    Public Sub PageDrawString(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal b As Brush, ByVal x As Single, ByVal y As Single)
-        If OnMono Then
-            Dim m As Drawing2D.Matrix = g.Transform
-            g.TranslateTransform(x, y)
-            g.DrawString(str, ft, b, 0, 0)
-            g.Transform = m
-        Else
-            g.DrawString(str, ft, b, x, y)
-        End If
-    End Sub
-
-    Public Function PageMeasureString(ByVal g As Graphics, ByVal str As String, ByVal ft As Font) As SizeF
-        Dim sz As SizeF = g.MeasureString(str, ft)
-        If OnMono And g.PageUnit = GraphicsUnit.Millimeter Then
-            sz = New SizeF(sz.Width * 25.4! / g.DpiX, sz.Height * 25.4! / g.DpiY)
-        End If
-        Return sz
-    End Function
-
-    ''' <summary>
     ''' Draws str with its left edge at x0 + ofs. It is centred vertically in the band y0 to y0 + h.
     ''' For example, h = 10 and a font height of 4 give a top of y0 + 5 - 2 = y0 + 3. n is the size
     ''' in points, c indexes FontColor, and f = 0 picks the first font name while any other value
@@ -400,7 +374,7 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        PageDrawString(e.Graphics, str, ft, sb, x0 + ofs, y0 + hg - ot)
+        e.Graphics.FillPath(sb, TextPath(e.Graphics, str, ft, x0 + ofs, y0 + hg - ot))
     End Sub
 
     ''' <summary>
@@ -430,8 +404,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = PageMeasureString(e.Graphics, str, ft)
-        PageDrawString(e.Graphics, str, ft, Sb, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot))
     End Sub
 
     ''' <summary>
@@ -461,8 +435,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = PageMeasureString(e.Graphics, str, ft)
-        PageDrawString(e.Graphics, str, ft, Sb, x0 - sz.Width - ofs, y0 + h / 2 - ot)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, x0 - sz.Width - ofs, y0 + h / 2 - ot))
     End Sub
 
     ''' <summary>
@@ -489,10 +463,10 @@ Module Module1
         End If
         ft = New Font(fontName, n, FontStyle.Regular)
         ot = ft.GetHeight(e.Graphics) / 2
-        sz = PageMeasureString(e.Graphics, str, ft)
+        sz = TextPath(e.Graphics, str, ft, 0, 0).GetBounds().Size
         g = x0 - sz.Width / 2
         Dim h As Single = y0 - ot
-        PageDrawString(e.Graphics, str, ft, Sb, g, h)
+        e.Graphics.FillPath(Sb, TextPath(e.Graphics, str, ft, g, h))
     End Sub
 
     ''' <summary>
@@ -550,4 +524,19 @@ Module Module1
         s = 270
         e.Graphics.DrawArc(pn, x, y, r, r, s, t)
     End Sub
+
+    ''' <summary>
+    ''' The outline of str in font ft with its layout box at (x, y), in the page units of g. Mono's
+    ''' libgdiplus places DrawString text and measures MeasureString in device units whatever the
+    ''' PageUnit, so the printed pages (in millimetres) draw and measure their text as outlines,
+    ''' which follow the page unit (filled by winding, as glyphs overlap). The em size is the font's
+    ''' in page units, from its line height.
+    ''' </summary>
+    Public Function TextPath(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal x As Single, ByVal y As Single) As Drawing2D.GraphicsPath
+        Dim em As Single = ft.GetHeight(g) * ft.FontFamily.GetEmHeight(ft.Style) / ft.FontFamily.GetLineSpacing(ft.Style)
+        TextPath = New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+        ' Made 100 times larger and scaled down: libgdiplus hints a small outline out of shape.
+        TextPath.AddString(str, ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
+        TextPath.Transform(New Drawing2D.Matrix(0.01, 0, 0, 0.01, 0, 0))
+    End Function
 End Module
