@@ -365,9 +365,9 @@ Partial Public Class CarePrint17
                         ' Minutes are rounded to a multiple of TimeCalcUnit. Mode 0 rounds up, 1
                         ' rounds to nearest, and 2 truncates. With a unit of 15 and 37 minutes,
                         ' the results are 45, 30 and 30.
-                        Case 0 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 1 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 2 : RoundMin1 = CInt(TimeMin1 \ TimeCalcUnit * TimeCalcUnit)
+                        Case 0 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 1 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 2 : RoundMin1 = CInt((TimeMin1 \ TimeCalcUnit) * TimeCalcUnit)
                     End Select
                     ' Rounding up can reach 60 minutes, which carries into the hour: 0955 with a
                     ' unit of 15 rounded up becomes 1000.
@@ -381,9 +381,9 @@ Partial Public Class CarePrint17
                     FinHour = wHour2
 
                     Select Case TimeCalcRound
-                        Case 0 : RoundMin2 = CInt((wMin2 + (TimeCalcUnit - 1)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 1 : RoundMin2 = CInt((wMin2 + (TimeCalcUnit \ 2)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 2 : RoundMin2 = CInt(wMin2 \ TimeCalcUnit * TimeCalcUnit)
+                        Case 0 : RoundMin2 = CInt(((wMin2 + (TimeCalcUnit - 1)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 1 : RoundMin2 = CInt(((wMin2 + (TimeCalcUnit \ 2)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 2 : RoundMin2 = CInt((wMin2 \ TimeCalcUnit) * TimeCalcUnit)
                     End Select
                     If RoundMin2 = 60 Then
                         RoundMin2 = 0

@@ -536,7 +536,7 @@ Module Module1
         Dim em As Single = ft.GetHeight(g) * ft.FontFamily.GetEmHeight(ft.Style) / ft.FontFamily.GetLineSpacing(ft.Style)
         TextPath = New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
         ' Made 100 times larger and scaled down: libgdiplus hints a small outline out of shape.
-        TextPath.AddString(str, ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
+        TextPath.AddString(str & "", ft.FontFamily, ft.Style, em * 100, New PointF(x * 100, y * 100), StringFormat.GenericDefault)
         TextPath.Transform(New Drawing2D.Matrix(0.01, 0, 0, 0.01, 0, 0))
     End Function
 End Module
