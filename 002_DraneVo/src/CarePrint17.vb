@@ -53,8 +53,6 @@ Partial Public Class CarePrint17
         Dim wHour2 As Single
         Dim wMin2 As Single
         Dim RoundMin2 As Integer
-        ' 時間計算の単位は設定では番号（0:1分 1:15分 2:30分 3:60分）なので分に直して使う
-        Dim TimeCalcUnit As Integer = Choose(Module1.TimeCalcUnit + 1, 1, 15, 30, 60)
 
 
         Dim NowNormalOfficeFlag As Integer
@@ -364,7 +362,8 @@ Partial Public Class CarePrint17
                     Select Case TimeCalcRound
                         ' Minutes are rounded to a multiple of TimeCalcUnit. Mode 0 rounds up, 1
                         ' rounds to nearest, and 2 truncates. With a unit of 15 and 37 minutes,
-                        ' the results are 45, 30 and 30.
+                        ' the results are 45, 30 and 30. TimeCalcUnit must be nonzero or the
+                        ' integer division fails.
                         Case 0 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit) * TimeCalcUnit)
                         Case 1 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit) * TimeCalcUnit)
                         Case 2 : RoundMin1 = CInt((TimeMin1 \ TimeCalcUnit) * TimeCalcUnit)

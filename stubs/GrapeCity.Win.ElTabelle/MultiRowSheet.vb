@@ -171,8 +171,11 @@ Namespace Global.GrapeCity.Win.ElTabelle
             End Set
         End Property
 
+        ' A reset (a new filter or sort) makes the records afresh, with the cells' settings cleared.
         Private Sub SourceChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs)
-            If Not mLoading Then LoadSource()
+            If mLoading Then Return
+            If e.ListChangedType = System.ComponentModel.ListChangedType.Reset Then MaxMRows = 0
+            LoadSource()
         End Sub
 
         Private Sub LoadSource()
@@ -265,6 +268,12 @@ Namespace Global.GrapeCity.Win.ElTabelle
                 If Rows(p.Y).Visible AndAlso Columns(p.X).Visible AndAlso Activatable(p.X, p.Y) Then Return p
             Loop
         End Function
+
+        ' A click takes the focus, so that keys typed next (Enter, Delete) come to the sheet.
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If Not Focused Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
 
         ' Enter does not move the active cell: it ends the edit and comes to KeyPress as a carriage
         ' return, and the forms move the cell themselves.

@@ -59,17 +59,17 @@ Public Class CarePrint17Tests
         f.Show()
         f.RadioButton109.Checked = True
         f.Button103.PerformClick()
-        ' 高橋：山田の生活援助 14:00～14:50、単価 200
-        For Each c As Integer() In {New Integer() {0, 0}, New Integer() {1, 0}, New Integer() {1, 1}, New Integer() {2, 2}, New Integer() {3, 2}}
+        ' 高橋：山田の生活援助 14:00～14:50、単価 200。単位は分、端数は 0:切上げ 1:四捨五入 2:切捨て
+        For Each c As Integer() In {New Integer() {1, 0}, New Integer() {15, 0}, New Integer() {15, 1}, New Integer() {30, 2}, New Integer() {60, 2}}
             TimeCalcUnit = c(0)
             TimeCalcRound = c(1)
             Dim r As List(Of String) = Rows(f, 2)
             Select Case c(0) * 10 + c(1)
-                Case 0 : Assert.Equal(New String() {"1/0/2: 1 0.83 200 167"}, r)         ' 1分
-                Case 10 : Assert.Equal(New String() {"1/0/2: 1 1.00 200 200"}, r)        ' 15分切上げ 14:00～15:00
-                Case 11 : Assert.Equal(New String() {"1/0/2: 1 0.75 200 150"}, r)        ' 15分四捨五入 14:00～14:45
-                Case 22 : Assert.Equal(New String() {"1/0/2: 1 0.50 200 100"}, r)        ' 30分切捨て 14:00～14:30
-                Case 32 : Assert.Empty(r)                                               ' 60分切捨て 14:00～14:00
+                Case 10 : Assert.Equal(New String() {"1/0/2: 1 0.83 200 167"}, r)
+                Case 150 : Assert.Equal(New String() {"1/0/2: 1 1.00 200 200"}, r)       ' 14:00～15:00
+                Case 151 : Assert.Equal(New String() {"1/0/2: 1 0.75 200 150"}, r)       ' 14:00～14:45
+                Case 302 : Assert.Equal(New String() {"1/0/2: 1 0.50 200 100"}, r)       ' 14:00～14:30
+                Case 602 : Assert.Empty(r)                                              ' 14:00～14:00
             End Select
         Next
     End Sub
