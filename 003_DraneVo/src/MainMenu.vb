@@ -15,7 +15,7 @@ Public Class MainMenu
         Me.Font = New Font("MS UI Gothic", 12.0!)
         Me.StartPosition = FormStartPosition.Manual
         Me.Location = New Point(CurrentPositionX, CurrentPositionY)
-        Me.ClientSize = New Size(Groups.Length * 210 + 16, 440)
+        Me.ClientSize = New Size(Groups.Length * 210 + 16, 560)
         Label1.SetBounds(16, 8, 400, 24)
         Me.Controls.Add(Label1)
         For i = 0 To Groups.Length - 1
@@ -36,6 +36,14 @@ Public Class MainMenu
         AddScreen(1, "サービス利用票（実績）", GetType(CarePrint02))
         AddScreen(1, "サービス提供票", GetType(CarePrint04))
         AddScreen(1, "事業所別サービス提供票", GetType(CarePrint05))
+        AddScreen(1, "利用者月間予定表", GetType(CarePrint07), 1)
+        AddScreen(1, "利用者月間実績表", GetType(CarePrint07), 2)
+        AddScreen(1, "ヘルパー員月間予定表", GetType(CarePrint12), 1)
+        AddScreen(1, "ヘルパー員月間実績表", GetType(CarePrint12), 2)
+        AddScreen(1, "勤務形態一覧表", GetType(CarePrint11))
+        AddScreen(1, "ヘルパー支給額", GetType(CarePrint17))
+        AddScreen(1, "CarePrint09", GetType(CarePrint09))
+        AddScreen(1, "CarePrint14", GetType(CarePrint14))
         AddScreen(2, "請求処理", GetType(Demand))
         AddScreen(3, "利用者", GetType(Mainte01))
         AddScreen(3, "居宅介護支援事業所", GetType(Mainte03))
@@ -52,14 +60,16 @@ Public Class MainMenu
     End Sub
 
     ''' <summary>
-    ''' Adds the button that opens a new form of the class screen, under group col.
+    ''' Adds the button that opens a new form of the class screen, under group col; a button with
+    ''' sw sets CommonScheduleSW (1 予定, 2 実績) before the screen opens.
     ''' </summary>
-    Private Sub AddScreen(ByVal col As Integer, ByVal caption As String, ByVal screen As Type)
+    Private Sub AddScreen(ByVal col As Integer, ByVal caption As String, ByVal screen As Type, Optional ByVal sw As Integer = 0)
         Dim b As New Button
         b.Text = caption
         b.Tag = screen
         b.SetBounds(16 + col * 210, 68 + Rows(col) * 40, 200, 34)
         Rows(col) += 1
+        If sw <> 0 Then AddHandler b.Click, Sub() CommonScheduleSW = sw
         AddHandler b.Click, AddressOf MenuButton_Click
         Me.Controls.Add(b)
     End Sub
