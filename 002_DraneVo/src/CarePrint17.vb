@@ -246,8 +246,8 @@ Partial Public Class CarePrint17
 
                     Else
                         ' The client number has changed, so the buffered bands of the previous
-                        ' client are written to row cn before the buffers are cleared for the new
-                        ' client.
+                        ' client are written to rows from cn, one for each band, before the
+                        ' buffers are cleared for the new client.
                         CkNinzu = 0                 'カウントをクリア
                         wWorkField = 0
                         NowWorkDetailFlag = 0
@@ -274,6 +274,7 @@ Partial Public Class CarePrint17
                                 ' UserNum and UnameFlag are not resized here and must already have
                                 ' room for every row index cn reaches.
                                 UserNum(cn) = wFN
+                                cn = cn + 1                     '時間帯毎に次の行にいく
                             End If
                         Next
 
@@ -290,9 +291,9 @@ Partial Public Class CarePrint17
                                     UnameFlag(cn, 1) = 2            '深夜
                             End Select
                             ' Column 0 holds how many bands had data. Column 1 holds the band
-                            ' flag. Both are written only when the client produced a row.
+                            ' flag. Both are written, at the row after the client's rows, only
+                            ' when the client produced a row.
                             UnameFlag(cn, 0) = CkNinzu      '勤務の種類をメンバー定数に入れる
-                            cn = cn + 1                     '次の行にいく
                         End If
                         wFN = Satr1
                         Erase wKaisu
@@ -363,9 +364,9 @@ Partial Public Class CarePrint17
                         ' rounds to nearest, and 2 truncates. With a unit of 15 and 37 minutes,
                         ' the results are 45, 30 and 30. TimeCalcUnit must be nonzero or the
                         ' integer division fails.
-                        Case 0 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 1 : RoundMin1 = CInt((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 2 : RoundMin1 = CInt(TimeMin1 \ TimeCalcUnit * TimeCalcUnit)
+                        Case 0 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit - 1)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 1 : RoundMin1 = CInt(((TimeMin1 + (TimeCalcUnit \ 2)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 2 : RoundMin1 = CInt((TimeMin1 \ TimeCalcUnit) * TimeCalcUnit)
                     End Select
                     ' Rounding up can reach 60 minutes, which carries into the hour: 0955 with a
                     ' unit of 15 rounded up becomes 1000.
@@ -379,9 +380,9 @@ Partial Public Class CarePrint17
                     FinHour = wHour2
 
                     Select Case TimeCalcRound
-                        Case 0 : RoundMin2 = CInt((wMin2 + (TimeCalcUnit - 1)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 1 : RoundMin2 = CInt((wMin2 + (TimeCalcUnit \ 2)) \ TimeCalcUnit * TimeCalcUnit)
-                        Case 2 : RoundMin2 = CInt(wMin2 \ TimeCalcUnit * TimeCalcUnit)
+                        Case 0 : RoundMin2 = CInt(((wMin2 + (TimeCalcUnit - 1)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 1 : RoundMin2 = CInt(((wMin2 + (TimeCalcUnit \ 2)) \ TimeCalcUnit) * TimeCalcUnit)
+                        Case 2 : RoundMin2 = CInt((wMin2 \ TimeCalcUnit) * TimeCalcUnit)
                     End Select
                     If RoundMin2 = 60 Then
                         RoundMin2 = 0
@@ -432,6 +433,7 @@ Partial Public Class CarePrint17
                     Next
                     Kinmu(cn) = wCN
                     UserNum(cn) = wFN
+                    cn = cn + 1                     '時間帯毎に次の行にいく
                 End If
             Next
 
@@ -445,7 +447,6 @@ Partial Public Class CarePrint17
                         UnameFlag(cn, 1) = 2            '深夜
                 End Select
                 UnameFlag(cn, 0) = CkNinzu      '勤務の種類をメンバー定数に入れる
-                cn = cn + 1                     '次の行にいく
             End If
             If cn > 0 Then          'データが一件以上ある場合
                 LineCount = cn      'データの数をセット

@@ -149,6 +149,8 @@ ErrorHandle:
             Dim prntyn As Integer = MsgBox("プリンターで印刷します。", 1 + 64, "印刷")
             If prntyn = 2 Then Exit Sub
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            ' A preview leaves its own print controller on the document under Mono.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
@@ -442,6 +444,9 @@ ECode:
     Private Sub ListBox301_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox301.SelectedIndexChanged
         Dim nm As String
         Dim anum As Integer = ListBox301.SelectedIndex
+        ' The bound list also moves its selection while odaGovernment.Fill fills it: only a pick
+        ' from the open list fills the insurer fields.
+        If Not ListFlag Then Exit Sub
         ' The list index is used directly as a row index into 保険者, so the list must be filled in
         ' the table's row order.
         If IsDBNull(dsGovernment.保険者(anum).Item("保険者番号")) Then
