@@ -23,6 +23,7 @@ Public Class HelpTests
                     If File.Exists(asked) AndAlso File.ReadAllText(asked) <> "" Then Exit For
                     Threading.Thread.Sleep(50)
                 Next
+                Assert.True(File.Exists(asked), b.Text)
                 Dim topic As String = File.ReadAllText(asked).Trim()
                 Assert.StartsWith("DraneVo.chm::/html\", topic)
                 Assert.Contains("/html/" & topic.Substring(19), chm)
