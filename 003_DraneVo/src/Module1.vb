@@ -79,7 +79,7 @@ Module Module1
     Public KaishaMailSubject As String      ' 標題
     Public KaishaMailHeader As String       ' お客様情報
     Public KaishaMailFooter As String       ' フッター
-    Public TimeCalcUnit As Integer          '時間計算の単位(0:1分 1:15分 2:30分 3:60分)
+    Public TimeCalcUnit As Integer          '時間計算の単位(分)
     Public TimeCalcRound As Integer         '時間計算の端数処理方法(0:端数切上 1:切下)
     Public KinmukeitaiOutputFlag As Integer '勤務形態出力区分(0:出力しない 1:出力する 2:しない)
     Public NarabekaeSW As Integer           '合計の表示順(0:勤務時間表 1:介護報酬内訳書)
@@ -229,7 +229,7 @@ Module Module1
                 PrintLine(1)
             Next
         Next
-        PrintLine(1, TimeCalcUnit)                           '時間計算の単位(0:1分 1:15分 2:30分 3:60分)
+        PrintLine(1, TimeCalcUnit)                           '時間計算の単位(分)
         PrintLine(1, TimeCalcRound)                          '時間計算の端数処理方法(0:端数切上 1:切下)
         ' A comma follows every value except the last, index 46.
         For i = 0 To 46
