@@ -345,6 +345,32 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' Mono's libgdiplus places and measures text in device pixels whatever the PageUnit. Printed
+    ''' text goes through these two: the string is drawn through the world transform at the point in
+    ''' page units, and the measured size is converted into page units.
+    ''' </summary>
+    Private ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
+    Public Sub PageDrawString(ByVal g As Graphics, ByVal str As String, ByVal ft As Font, ByVal b As Brush, ByVal x As Single, ByVal y As Single)
+        If OnMono Then
+            Dim m As Drawing2D.Matrix = g.Transform
+            g.TranslateTransform(x, y)
+            g.DrawString(str, ft, b, 0, 0)
+            g.Transform = m
+        Else
+            g.DrawString(str, ft, b, x, y)
+        End If
+    End Sub
+
+    Public Function PageMeasureString(ByVal g As Graphics, ByVal str As String, ByVal ft As Font) As SizeF
+        Dim sz As SizeF = g.MeasureString(str, ft)
+        If OnMono And g.PageUnit = GraphicsUnit.Millimeter Then
+            sz = New SizeF(sz.Width * 25.4! / g.DpiX, sz.Height * 25.4! / g.DpiY)
+        End If
+        Return sz
+    End Function
+
+    ''' <summary>
     ''' Draws str with its left edge at x0 + ofs. It is centred vertically in the band y0 to y0 + h.
     ''' For example, h = 10 and a font height of 4 give a top of y0 + 5 - 2 = y0 + 3. n is the size
     ''' in points, c indexes FontColor, and f = 0 picks the first font name while any other value
@@ -374,7 +400,7 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        e.Graphics.DrawString(str, ft, sb, x0 + ofs, y0 + hg - ot)
+        PageDrawString(e.Graphics, str, ft, sb, x0 + ofs, y0 + hg - ot)
     End Sub
 
     ''' <summary>
@@ -404,8 +430,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = e.Graphics.MeasureString(str, ft)
-        e.Graphics.DrawString(str, ft, Sb, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot)
+        sz = PageMeasureString(e.Graphics, str, ft)
+        PageDrawString(e.Graphics, str, ft, Sb, x0 + w / 2 - sz.Width / 2 + ofs, y0 + h / 2 - ot)
     End Sub
 
     ''' <summary>
@@ -435,8 +461,8 @@ Module Module1
         Else
             ot = ft.GetHeight(e.Graphics) / 2
         End If
-        sz = e.Graphics.MeasureString(str, ft)
-        e.Graphics.DrawString(str, ft, Sb, x0 - sz.Width - ofs, y0 + h / 2 - ot)
+        sz = PageMeasureString(e.Graphics, str, ft)
+        PageDrawString(e.Graphics, str, ft, Sb, x0 - sz.Width - ofs, y0 + h / 2 - ot)
     End Sub
 
     ''' <summary>
@@ -463,10 +489,10 @@ Module Module1
         End If
         ft = New Font(fontName, n, FontStyle.Regular)
         ot = ft.GetHeight(e.Graphics) / 2
-        sz = e.Graphics.MeasureString(str, ft)
+        sz = PageMeasureString(e.Graphics, str, ft)
         g = x0 - sz.Width / 2
         Dim h As Single = y0 - ot
-        e.Graphics.DrawString(str, ft, Sb, g, h)
+        PageDrawString(e.Graphics, str, ft, Sb, g, h)
     End Sub
 
     ''' <summary>

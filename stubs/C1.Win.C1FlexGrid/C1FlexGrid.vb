@@ -215,6 +215,23 @@ Namespace Global.C1.Win.C1FlexGrid
             e.Column.SortMode = DataGridViewColumnSortMode.NotSortable
         End Sub
 
+        ' Mono's DataView reports a row added through AddNew once more when its edit ends, and the
+        ' base grid then shows it twice: the grid is bound again whenever it shows more rows than
+        ' the data holds.
+        Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
+            MyBase.OnDataBindingComplete(e)
+            Dim cm As CurrencyManager = CType(BindingContext(DataSource, DataMember), CurrencyManager)
+            RemoveHandler cm.ListChanged, AddressOf List_Changed
+            AddHandler cm.ListChanged, AddressOf List_Changed
+        End Sub
+
+        Private Sub List_Changed(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs)
+            If RowCount <= CType(sender, CurrencyManager).Count Then Return
+            Dim s As Object = DataSource
+            DataSource = Nothing
+            DataSource = s
+        End Sub
+
         ' The designer's column list: "count,...,Columns:0{Name:"field";Caption:"text";...;TextAlign:RightCenter;}"
         ' and so on, one entry a column. The grid then shows those fields, in that order.
         Public Property ColumnInfo() As String
