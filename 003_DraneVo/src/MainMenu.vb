@@ -24,6 +24,7 @@ Public Class MainMenu
             lb.SetBounds(16 + i * 210, 40, 200, 24)
             Me.Controls.Add(lb)
         Next
+        AddScreen(3, "ヘルパー員", GetType(Mainte02))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))

@@ -405,6 +405,10 @@ ErrorHandle:
         ' row.
         page = 1
         PrtPos = 1
+        ' Mono's printer dialog and preview pane each leave a controller of their own on the
+        ' document: with the plain one back, the preview pane puts in its preview controller and
+        ' Print goes to the printer.
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
 
         If sw = False Then
             PrintPreviewDialog1.ShowDialog()
@@ -572,6 +576,8 @@ ErrorHandle:
         Dim idx As Integer
         Dim wKinmu As Integer
 
+        ' Acts only on a pick from the list that Button203 opened, as in Mainte111.
+        If ListBoxFlag = 0 Then Exit Sub
 
         idx = ListBox302.SelectedIndex
 
@@ -584,7 +590,6 @@ ErrorHandle:
             wKinmu = CInt(dsCategory.ヘルパー職種(idx)("コード"))
         End If
 
-        Me.LabelKinmu.Text = CStr(wKinmu)
         Me.Number118.Value = wKinmu
 
         Me.SetShokushu()

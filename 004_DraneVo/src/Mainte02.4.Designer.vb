@@ -654,4 +654,399 @@ Partial Public Class Mainte02
         Me.RadioButton121.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart3()
+        Me.RadioButton121.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.RadioButton121.Location = New System.Drawing.Point(8, 36)
+        Me.RadioButton121.Name = "RadioButton121"
+        Me.HelpProvider1.SetShowHelp(Me.RadioButton121, False)
+        Me.RadioButton121.Size = New System.Drawing.Size(128, 24)
+        Me.RadioButton121.TabIndex = 121
+        Me.RadioButton121.Text = "B：常勤兼務"
+        '
+        'ListBox302
+        '
+        ' Mono's ListBox shows no rows for a DataSet with a "table.column" DisplayMember: bound to the table.
+        Me.ListBox302.DataSource = Me.dsCategory.ヘルパー職種
+        Me.ListBox302.DisplayMember = "職種名"
+        '
+        'Calendar301
+        '
+        Me.Calendar301.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        '
+        'RadioButton120
+        '
+        Me.RadioButton120.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.RadioButton120.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.RadioButton120.Location = New System.Drawing.Point(8, 16)
+        Me.RadioButton120.Name = "RadioButton120"
+        Me.HelpProvider1.SetShowHelp(Me.RadioButton120, False)
+        Me.RadioButton120.Size = New System.Drawing.Size(128, 24)
+        Me.RadioButton120.TabIndex = 120
+        Me.RadioButton120.Text = "A：常勤専従"
+        '
+        'Label102
+        '
+        Me.Label102.BackColor = System.Drawing.SystemColors.Control
+        Me.Label102.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label102.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label102.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label102.Location = New System.Drawing.Point(16, 16)
+        Me.Label102.Name = "Label102"
+        Me.HelpProvider1.SetShowHelp(Me.Label102, False)
+        Me.Label102.Size = New System.Drawing.Size(112, 23)
+        Me.Label102.TabIndex = 0
+        Me.Label102.Text = "ヘルパー員番号"
+        Me.Label102.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label103
+        '
+        Me.Label103.BackColor = System.Drawing.SystemColors.Control
+        Me.Label103.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label103.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label103.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label103.Location = New System.Drawing.Point(16, 40)
+        Me.Label103.Name = "Label103"
+        Me.HelpProvider1.SetShowHelp(Me.Label103, False)
+        Me.Label103.Size = New System.Drawing.Size(112, 23)
+        Me.Label103.TabIndex = 0
+        Me.Label103.Text = "氏　名"
+        Me.Label103.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label104
+        '
+        Me.Label104.BackColor = System.Drawing.SystemColors.Control
+        Me.Label104.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label104.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label104.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label104.Location = New System.Drawing.Point(16, 64)
+        Me.Label104.Name = "Label104"
+        Me.HelpProvider1.SetShowHelp(Me.Label104, False)
+        Me.Label104.Size = New System.Drawing.Size(112, 23)
+        Me.Label104.TabIndex = 0
+        Me.Label104.Text = "フリガナ"
+        Me.Label104.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label105
+        '
+        Me.Label105.BackColor = System.Drawing.SystemColors.Control
+        Me.Label105.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label105.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label105.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label105.Location = New System.Drawing.Point(16, 88)
+        Me.Label105.Name = "Label105"
+        Me.HelpProvider1.SetShowHelp(Me.Label105, False)
+        Me.Label105.Size = New System.Drawing.Size(112, 23)
+        Me.Label105.TabIndex = 0
+        Me.Label105.Text = "郵便番号"
+        Me.Label105.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label106
+        '
+        Me.Label106.BackColor = System.Drawing.SystemColors.Control
+        Me.Label106.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label106.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label106.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label106.Location = New System.Drawing.Point(16, 112)
+        Me.Label106.Name = "Label106"
+        Me.HelpProvider1.SetShowHelp(Me.Label106, False)
+        Me.Label106.Size = New System.Drawing.Size(112, 23)
+        Me.Label106.TabIndex = 0
+        Me.Label106.Text = "住所１"
+        Me.Label106.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label107
+        '
+        Me.Label107.BackColor = System.Drawing.SystemColors.Control
+        Me.Label107.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label107.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label107.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label107.Location = New System.Drawing.Point(16, 136)
+        Me.Label107.Name = "Label107"
+        Me.HelpProvider1.SetShowHelp(Me.Label107, False)
+        Me.Label107.Size = New System.Drawing.Size(112, 23)
+        Me.Label107.TabIndex = 0
+        Me.Label107.Text = "住所２"
+        Me.Label107.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label108
+        '
+        Me.Label108.BackColor = System.Drawing.SystemColors.Control
+        Me.Label108.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label108.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label108.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label108.Location = New System.Drawing.Point(16, 160)
+        Me.Label108.Name = "Label108"
+        Me.HelpProvider1.SetShowHelp(Me.Label108, False)
+        Me.Label108.Size = New System.Drawing.Size(112, 23)
+        Me.Label108.TabIndex = 0
+        Me.Label108.Text = "電話番号"
+        Me.Label108.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label109
+        '
+        Me.Label109.BackColor = System.Drawing.SystemColors.Control
+        Me.Label109.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label109.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label109.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label109.Location = New System.Drawing.Point(16, 184)
+        Me.Label109.Name = "Label109"
+        Me.HelpProvider1.SetShowHelp(Me.Label109, False)
+        Me.Label109.Size = New System.Drawing.Size(112, 23)
+        Me.Label109.TabIndex = 0
+        Me.Label109.Text = "緊急電話"
+        Me.Label109.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label110
+        '
+        Me.Label110.BackColor = System.Drawing.SystemColors.Control
+        Me.Label110.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label110.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label110.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label110.Location = New System.Drawing.Point(16, 208)
+        Me.Label110.Name = "Label110"
+        Me.HelpProvider1.SetShowHelp(Me.Label110, False)
+        Me.Label110.Size = New System.Drawing.Size(112, 23)
+        Me.Label110.TabIndex = 0
+        Me.Label110.Text = "メールアドレス"
+        Me.Label110.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label111
+        '
+        Me.Label111.BackColor = System.Drawing.SystemColors.Control
+        Me.Label111.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label111.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label111.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label111.Location = New System.Drawing.Point(328, 16)
+        Me.Label111.Name = "Label111"
+        Me.HelpProvider1.SetShowHelp(Me.Label111, False)
+        Me.Label111.Size = New System.Drawing.Size(80, 23)
+        Me.Label111.TabIndex = 0
+        Me.Label111.Text = "性　別"
+        Me.Label111.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label112
+        '
+        Me.Label112.BackColor = System.Drawing.SystemColors.Control
+        Me.Label112.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label112.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label112.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label112.Location = New System.Drawing.Point(328, 40)
+        Me.Label112.Name = "Label112"
+        Me.HelpProvider1.SetShowHelp(Me.Label112, False)
+        Me.Label112.Size = New System.Drawing.Size(80, 23)
+        Me.Label112.TabIndex = 0
+        Me.Label112.Text = "生年月日"
+        Me.Label112.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label113
+        '
+        Me.Label113.BackColor = System.Drawing.SystemColors.Control
+        Me.Label113.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label113.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label113.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label113.Location = New System.Drawing.Point(328, 160)
+        Me.Label113.Name = "Label113"
+        Me.HelpProvider1.SetShowHelp(Me.Label113, False)
+        Me.Label113.Size = New System.Drawing.Size(80, 23)
+        Me.Label113.TabIndex = 0
+        Me.Label113.Text = "ヘルパー級"
+        Me.Label113.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.SystemColors.Control
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 11.25!)
+        Me.Label3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label3.Location = New System.Drawing.Point(328, 184)
+        Me.Label3.Name = "Label3"
+        Me.HelpProvider1.SetShowHelp(Me.Label3, False)
+        Me.Label3.Size = New System.Drawing.Size(80, 23)
+        Me.Label3.TabIndex = 0
+        Me.Label3.Text = "職種コード"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Button101
+        '
+        Me.Button101.BackColor = System.Drawing.SystemColors.Control
+        Me.Button101.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button101.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
+        Me.Button101.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button101.Location = New System.Drawing.Point(16, 240)
+        Me.Button101.Name = "Button101"
+        Me.HelpProvider1.SetShowHelp(Me.Button101, False)
+        Me.Button101.Size = New System.Drawing.Size(56, 28)
+        Me.Button101.TabIndex = 0
+        Me.Button101.TabStop = False
+        Me.Button101.Text = "＜"
+        '
+        'Button102
+        '
+        Me.Button102.BackColor = System.Drawing.SystemColors.Control
+        Me.Button102.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button102.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
+        Me.Button102.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button102.Location = New System.Drawing.Point(72, 240)
+        Me.Button102.Name = "Button102"
+        Me.HelpProvider1.SetShowHelp(Me.Button102, False)
+        Me.Button102.Size = New System.Drawing.Size(56, 28)
+        Me.Button102.TabIndex = 0
+        Me.Button102.TabStop = False
+        Me.Button102.Text = "＞"
+        '
+        'Button103
+        '
+        Me.Button103.BackColor = System.Drawing.SystemColors.Control
+        Me.Button103.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button103.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
+        Me.Button103.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button103.Location = New System.Drawing.Point(128, 240)
+        Me.Button103.Name = "Button103"
+        Me.HelpProvider1.SetShowHelp(Me.Button103, False)
+        Me.Button103.Size = New System.Drawing.Size(56, 28)
+        Me.Button103.TabIndex = 0
+        Me.Button103.TabStop = False
+        Me.Button103.Text = "≪"
+        '
+        'Button104
+        '
+        Me.Button104.BackColor = System.Drawing.SystemColors.Control
+        Me.Button104.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button104.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
+        Me.Button104.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button104.Location = New System.Drawing.Point(184, 240)
+        Me.Button104.Name = "Button104"
+        Me.HelpProvider1.SetShowHelp(Me.Button104, False)
+        Me.Button104.Size = New System.Drawing.Size(56, 28)
+        Me.Button104.TabIndex = 0
+        Me.Button104.TabStop = False
+        Me.Button104.Text = "≫"
+        '
+        'Button105
+        '
+        Me.Button105.BackColor = System.Drawing.SystemColors.Control
+        Me.Button105.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button105.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button105.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button105.Location = New System.Drawing.Point(848, 16)
+        Me.Button105.Name = "Button105"
+        Me.HelpProvider1.SetShowHelp(Me.Button105, False)
+        Me.Button105.Size = New System.Drawing.Size(64, 28)
+        Me.Button105.TabIndex = 0
+        Me.Button105.TabStop = False
+        Me.Button105.Text = "新規"
+        '
+        'Button106
+        '
+        Me.Button106.BackColor = System.Drawing.SystemColors.Control
+        Me.Button106.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button106.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button106.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button106.Location = New System.Drawing.Point(848, 48)
+        Me.Button106.Name = "Button106"
+        Me.HelpProvider1.SetShowHelp(Me.Button106, False)
+        Me.Button106.Size = New System.Drawing.Size(64, 28)
+        Me.Button106.TabIndex = 0
+        Me.Button106.TabStop = False
+        Me.Button106.Text = "保存"
+        '
+        'Button107
+        '
+        Me.Button107.BackColor = System.Drawing.SystemColors.Control
+        Me.Button107.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button107.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button107.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button107.Location = New System.Drawing.Point(848, 80)
+        Me.Button107.Name = "Button107"
+        Me.HelpProvider1.SetShowHelp(Me.Button107, False)
+        Me.Button107.Size = New System.Drawing.Size(64, 28)
+        Me.Button107.TabIndex = 0
+        Me.Button107.TabStop = False
+        Me.Button107.Text = "削除"
+        '
+        'Button108
+        '
+        Me.Button108.BackColor = System.Drawing.SystemColors.Control
+        Me.Button108.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button108.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button108.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button108.Location = New System.Drawing.Point(848, 112)
+        Me.Button108.Name = "Button108"
+        Me.HelpProvider1.SetShowHelp(Me.Button108, False)
+        Me.Button108.Size = New System.Drawing.Size(64, 28)
+        Me.Button108.TabIndex = 0
+        Me.Button108.TabStop = False
+        Me.Button108.Text = "取消"
+        '
+        'Button201
+        '
+        Me.Button201.BackColor = System.Drawing.SystemColors.Control
+        Me.Button201.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button201.Font = New System.Drawing.Font("MS UI Gothic", 6.75!)
+        Me.Button201.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button201.Location = New System.Drawing.Point(496, 40)
+        Me.Button201.Name = "Button201"
+        Me.HelpProvider1.SetShowHelp(Me.Button201, False)
+        Me.Button201.Size = New System.Drawing.Size(16, 23)
+        Me.Button201.TabIndex = 201
+        Me.Button201.TabStop = False
+        Me.Button201.Text = "▼"
+        '
+        'Button202
+        '
+        Me.Button202.BackColor = System.Drawing.SystemColors.Control
+        Me.Button202.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button202.Font = New System.Drawing.Font("MS UI Gothic", 6.75!)
+        Me.Button202.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button202.Location = New System.Drawing.Point(496, 88)
+        Me.Button202.Name = "Button202"
+        Me.HelpProvider1.SetShowHelp(Me.Button202, False)
+        Me.Button202.Size = New System.Drawing.Size(16, 23)
+        Me.Button202.TabIndex = 202
+        Me.Button202.TabStop = False
+        Me.Button202.Text = "▼"
+        '
+        'Mask114
+        '
+        Me.Mask114.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DataView101, "入社日"))
+        Me.Mask114.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Mask114.Format = New GrapeCity.Win.Input.MaskFormat("\D{4}/\D{2}/\D{2}", "", "")
+        Me.Mask114.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.Mask114.Location = New System.Drawing.Point(408, 88)
+        Me.Mask114.Name = "Mask114"
+        Me.Mask114.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.HelpProvider1.SetShowHelp(Me.Mask114, False)
+        Me.Mask114.Size = New System.Drawing.Size(88, 23)
+        Me.Mask114.TabIndex = 114
+        Me.Mask114.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Left
+        Me.Mask114.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        Me.Mask114.Value = ""
+        '
+        'LabelSex
+        '
+        Me.LabelSex.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DataView101, "性別"))
+        Me.LabelSex.ForeColor = System.Drawing.SystemColors.Control
+        Me.LabelSex.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.LabelSex.Location = New System.Drawing.Point(816, 48)
+        Me.LabelSex.Name = "LabelSex"
+        Me.HelpProvider1.SetShowHelp(Me.LabelSex, False)
+        Me.LabelSex.Size = New System.Drawing.Size(16, 16)
+        Me.LabelSex.TabIndex = 0
+        '
+        'Edit109
+        '
+        Me.Edit109.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DataView101, "メールアドレス"))
+        Me.Edit109.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
+        Me.Edit109.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.Edit109.Location = New System.Drawing.Point(128, 208)
+        Me.Edit109.MaxLength = 32
+        Me.Edit109.Name = "Edit109"
+        Me.HelpProvider1.SetShowHelp(Me.Edit109, False)
+        Me.Edit109.Size = New System.Drawing.Size(224, 23)
+        Me.Edit109.TabIndex = 109
+        Me.Edit109.TextHAlign = GrapeCity.Win.Input.AlignHorizontal.Left
+        Me.Edit109.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+    End Sub
+
 End Class

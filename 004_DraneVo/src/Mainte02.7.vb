@@ -24,98 +24,98 @@ Partial Public Class Mainte02
         Dim wspace As String = ":"
 
         prtstr = "ヘルパー員番号"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 12)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 12)
-        e.Graphics.DrawString(PrtHelperNum, fontB, fontBrush, wx + 42, wy + 12)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 12)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 12)
+        PageDrawString(e.Graphics, PrtHelperNum, fontB, fontBrush, wx + 42, wy + 12)
         prtstr = "ヘルパー員名"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 18)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 18)
-        e.Graphics.DrawString(PrtHelperName, fontB, fontBrush, wx + 42, wy + 18)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 18)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 18)
+        PageDrawString(e.Graphics, PrtHelperName, fontB, fontBrush, wx + 42, wy + 18)
         prtstr = "ヘルパー員カナ"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 24)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 24)
-        e.Graphics.DrawString(PrtHelperKana, fontB, fontBrush, wx + 42, wy + 24)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 24)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 24)
+        PageDrawString(e.Graphics, PrtHelperKana, fontB, fontBrush, wx + 42, wy + 24)
         prtstr = "郵便番号"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 30)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 30)
-        e.Graphics.DrawString(PrtMail, fontB, fontBrush, wx + 42, wy + 30)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 30)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 30)
+        PageDrawString(e.Graphics, PrtMail, fontB, fontBrush, wx + 42, wy + 30)
         prtstr = "住所１"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 36)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 36)
-        e.Graphics.DrawString(PrtAddress1, fontB, fontBrush, wx + 42, wy + 36)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 36)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 36)
+        PageDrawString(e.Graphics, PrtAddress1, fontB, fontBrush, wx + 42, wy + 36)
         prtstr = "住所２"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 42)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 42)
-        e.Graphics.DrawString(PrtAddress2, fontB, fontBrush, wx + 42, wy + 42)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 42)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 42)
+        PageDrawString(e.Graphics, PrtAddress2, fontB, fontBrush, wx + 42, wy + 42)
         prtstr = "電話番号"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 48)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 48)
-        e.Graphics.DrawString(PrtTel, fontB, fontBrush, wx + 42, wy + 48)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 48)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 48)
+        PageDrawString(e.Graphics, PrtTel, fontB, fontBrush, wx + 42, wy + 48)
         prtstr = "緊急電話"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 54)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 54)
-        e.Graphics.DrawString(PrtKinkyuTel, fontB, fontBrush, wx + 42, wy + 54)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 54)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 54)
+        PageDrawString(e.Graphics, PrtKinkyuTel, fontB, fontBrush, wx + 42, wy + 54)
         prtstr = "メールアドレス"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 60)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 60)
-        e.Graphics.DrawString(PrtMailNumber, fontB, fontBrush, wx + 42, wy + 60)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 60)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 60)
+        PageDrawString(e.Graphics, PrtMailNumber, fontB, fontBrush, wx + 42, wy + 60)
         prtstr = "性別"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 66)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 66)
-        e.Graphics.DrawString(PrtSex, fontB, fontBrush, wx + 42, wy + 66)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 66)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 66)
+        PageDrawString(e.Graphics, PrtSex, fontB, fontBrush, wx + 42, wy + 66)
         prtstr = "生年月日"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 6, wy + 72)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 38, wy + 72)
-        e.Graphics.DrawString(PrtBirthDay, fontB, fontBrush, wx + 42, wy + 72)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 6, wy + 72)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 38, wy + 72)
+        PageDrawString(e.Graphics, PrtBirthDay, fontB, fontBrush, wx + 42, wy + 72)
         prtstr = "入社日"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 12)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 138, wy + 12)
-        e.Graphics.DrawString(PrtNyusha, fontB, fontBrush, wx + 142, wy + 12)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 12)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 138, wy + 12)
+        PageDrawString(e.Graphics, PrtNyusha, fontB, fontBrush, wx + 142, wy + 12)
         prtstr = "ヘルパー級"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 18)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 138, wy + 18)
-        e.Graphics.DrawString(PrtKyu, fontB, fontBrush, wx + 142, wy + 18)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 18)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 138, wy + 18)
+        PageDrawString(e.Graphics, PrtKyu, fontB, fontBrush, wx + 142, wy + 18)
         prtstr = "職種名"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 24)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 138, wy + 24)
-        e.Graphics.DrawString(PrtShokushu, fontB, fontBrush, wx + 142, wy + 24)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 24)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 138, wy + 24)
+        PageDrawString(e.Graphics, PrtShokushu, fontB, fontBrush, wx + 142, wy + 24)
         prtstr = "勤務形態"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 30)
-        e.Graphics.DrawString(wspace, fontB, fontBrush, wx + 138, wy + 30)
-        e.Graphics.DrawString(PrtKeitai, fontB, fontBrush, wx + 142, wy + 30)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 30)
+        PageDrawString(e.Graphics, wspace, fontB, fontBrush, wx + 138, wy + 30)
+        PageDrawString(e.Graphics, PrtKeitai, fontB, fontBrush, wx + 142, wy + 30)
         ' Each time-band heading is right-aligned by subtracting its measured width. Its right
         ' edge sits at 152, 167 or 182 so it lines up with the rate column below.
         prtstr = "通常"
-        wsize = e.Graphics.MeasureString(prtstr, fontB)
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 152 - wsize.Width, wy + 36)
+        wsize = PageMeasureString(e.Graphics, prtstr, fontB)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 152 - wsize.Width, wy + 36)
         prtstr = "夜間"
-        wsize = e.Graphics.MeasureString(prtstr, fontB)
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 167 - wsize.Width, wy + 36)
+        wsize = PageMeasureString(e.Graphics, prtstr, fontB)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 167 - wsize.Width, wy + 36)
         prtstr = "深夜"
-        wsize = e.Graphics.MeasureString(prtstr, fontB)
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 182 - wsize.Width, wy + 36)
+        wsize = PageMeasureString(e.Graphics, prtstr, fontB)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 182 - wsize.Width, wy + 36)
         ' The six service-type labels sit at wy+42 to wy+72. These are the same rows the rate grid
         ' uses for i = 0 To 5.
         prtstr = "予　防"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 42)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 42)
         prtstr = "生活援助のみ"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 48)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 48)
         prtstr = "身体生活・生活主"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 54)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 54)
         prtstr = "身体生活・同等"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 60)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 60)
         prtstr = "身体生活・身体主"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 66)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 66)
         prtstr = "身体介護のみ"
-        e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 106, wy + 72)
+        PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 106, wy + 72)
         ' PrtJikyu is read as 6 service rows by 3 time bands. Each value is right-aligned to x =
         ' 152 + 15*j at y = 42 + 6*i. For example, i=2, j=1 ends at wx+167 on the wy+54 row,
         ' beside its label.
         For i = 0 To 5
             For j = 0 To 2
                 prtstr = PrtJikyu(i, j)
-                wsize = e.Graphics.MeasureString(prtstr, fontB)
-                e.Graphics.DrawString(prtstr, fontB, fontBrush, wx + 152 - wsize.Width + (15 * j), wy + 42 + (6 * i))
+                wsize = PageMeasureString(e.Graphics, prtstr, fontB)
+                PageDrawString(e.Graphics, prtstr, fontB, fontBrush, wx + 152 - wsize.Width + (15 * j), wy + 42 + (6 * i))
             Next
         Next
 
