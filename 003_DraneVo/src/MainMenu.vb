@@ -48,6 +48,7 @@ Public Class MainMenu
         AddScreen(3, "利用者", GetType(Mainte01))
         AddScreen(3, "居宅介護支援事業所", GetType(Mainte03))
         AddScreen(3, "会社情報・システム設定", GetType(Mainte111))
+        AddScreen(3, "ヘルパー員", GetType(Mainte02))
         AddScreen(4, "データバックアップ", GetType(Backup))
         AddScreen(5, "メール送信", GetType(MailXfer))
         AddScreen(5, "操作デモ", GetType(DemoForm))
