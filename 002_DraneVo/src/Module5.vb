@@ -412,19 +412,16 @@ Module Module5
 
     ''' <summary>
     ''' Sets d up for the preview or for the printer (PreviewFlag), on landscape A4. Mono makes its
-    ''' preview pages portrait even when Landscape is set, so the preview takes a landscape paper size
-    ''' instead; and its preview pane leaves its own print controller on the document, so printing
-    ''' puts the standard one back.
+    ''' preview pages portrait even when Landscape is set, and a landscape print job comes out with
+    ''' every page after the first turned, so both take a landscape paper size instead; and its
+    ''' preview pane leaves its own print controller on the document, so printing puts the standard
+    ''' one back.
     ''' </summary>
     Public Sub SetPrinter(ByVal d As Printing.PrintDocument, ByVal preview As Boolean)
         PreviewFlag = preview
-        d.DefaultPageSettings.Landscape = Not preview
-        If preview Then
-            d.DefaultPageSettings.PaperSize = New Printing.PaperSize("A4", 1169, 827)
-        Else
-            d.DefaultPageSettings.PaperSize = d.PrinterSettings.DefaultPageSettings.PaperSize
-            d.PrintController = New Printing.StandardPrintController
-        End If
+        d.DefaultPageSettings.Landscape = False
+        d.DefaultPageSettings.PaperSize = New Printing.PaperSize("A4", 1169, 827)
+        If Not preview Then d.PrintController = New Printing.StandardPrintController
     End Sub
 
     ''' <summary>

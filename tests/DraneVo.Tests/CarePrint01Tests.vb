@@ -114,9 +114,13 @@ Public Class CarePrint01Tests
         f.CheckBox107.Checked = True
         f.CheckBox108.Checked = True
         Dim j As List(Of Integer) = Jobs(f.PrintDocument1)
+        ' Every printed page is handed over as a landscape sheet, not only the first of a job.
+        Dim wide As Boolean = True
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, e) wide = wide AndAlso e.PageBounds.Width > e.PageBounds.Height
         Answer(DialogResult.OK)
         f.Button105.PerformClick()
         Assert.Equal(New Integer() {3, 2, 2}, j.ToArray())
+        Assert.True(wide)
 
         f.Number109.Value = 3
         f.Button107.PerformClick()
