@@ -358,11 +358,11 @@ Partial Public Class CarePrint17
 
     ''' <summary>
     ''' Adds one visit, tm1 to tm2 in HHMM (an end past midnight above 2400), to the client's
-    ''' buffers of care type kind (1 to 6): count jisseki, hours, the helper's rate and hours times
-    ''' rate. Zone holds WorkTimeTable's four bands (0 day, 1 evening, 2 early morning, 3 night);
-    ''' the buffers' band index is 0 通常, 1 夜間 (zones 1 and 2), 2 深夜, and HelperPayment is
-    ''' indexed 0 深夜, 1 夜間, 2 通常. A visit that runs past the end of its starting band puts the
-    ''' rest into the band where it ends; a start in no band adds nothing.
+    ''' buffers of care type kind (1 to 6): count jisseki, jisseki times its hours, the helper's rate
+    ''' and those hours times rate. Zone holds WorkTimeTable's four bands (0 day, 1 evening, 2 early
+    ''' morning, 3 night); the buffers' band index is 0 通常, 1 夜間 (zones 1 and 2), 2 深夜, and
+    ''' HelperPayment is indexed 0 深夜, 1 夜間, 2 通常. A visit that runs past the end of its
+    ''' starting band puts the rest into the band where it ends; a start in no band adds nothing.
     ''' </summary>
     Private Sub CheckTimeRange(ByVal tm1 As Integer, ByVal tm2 As Integer, ByVal Zone(,) As Integer, ByVal kind As Integer, ByVal jisseki As Integer)
         Dim ZoneBand() As Integer = {0, 1, 1, 2}
@@ -390,7 +390,7 @@ Partial Public Class CarePrint17
     Private Sub AddTime(ByVal tm1 As Integer, ByVal tm2 As Integer, ByVal band As Integer, ByVal kind As Integer, ByVal jisseki As Integer)
         Dim hour As Single = ((tm2 \ 100) * 60 + (tm2 Mod 100) - (tm1 \ 100) * 60 - (tm1 Mod 100)) / 60
         wKaisu(kind - 1, band) = wKaisu(kind - 1, band) + jisseki
-        wKadou(kind - 1, band) = wKadou(kind - 1, band) + hour
+        wKadou(kind - 1, band) = wKadou(kind - 1, band) + jisseki * hour
         wTanka(kind - 1, band) = HelperPayment(2 - band, kind - 1)
         wKingaku(kind - 1, band) = wKingaku(kind - 1, band) + CLng(jisseki * hour * wTanka(kind - 1, band))
     End Sub

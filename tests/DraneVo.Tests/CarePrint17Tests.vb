@@ -26,6 +26,8 @@ Public Class CarePrint17Tests
 
     <Fact>
     Public Sub PayStatementShowsEachHelpersVisitsHoursRatesAndAmountsPerClientAndTimeBand()
+        ' 10日の訪問は2回
+        Sql("UPDATE ヘルパー員実績 SET 実績 = 2 WHERE 日 = 10")
         MenuButton("ヘルパー支給額").PerformClick()
         Dim f As CarePrint17 = Opened(Of CarePrint17)()
         f.RadioButton109.Checked = True
@@ -33,11 +35,11 @@ Public Class CarePrint17Tests
         ' 実績のあるヘルパー員 1, 2, 3
         Assert.Equal("1/3", f.TextBox1.Text)
         Assert.Equal(3, Render(f.PrintDocument1).Count)
-        ' 田中：山田の身体介護は通常 2回（35分と25分、1分単位）と夜間 1回（7:00～7:30）、
-        ' 田中の予防は 17:30～18:30 が通常と夜間に分かれる。金額は回毎に時間×単価
-        Assert.Equal(New String() {"1/0/6: 2 1.00 600 600", "1/1/6: 1 0.50 610 305", "4/0/1: 1 0.50 100 50", "4/1/1: 1 0.50 110 55"}, Rows(f, 1))
+        ' 田中：山田の身体介護は通常 2回（35分と25分、1分単位）と夜間 2回（7:00～7:30 の実績 2）、
+        ' 田中の予防は 17:30～18:30 が通常と夜間に分かれる。時間は回数分、金額は時間×単価
+        Assert.Equal(New String() {"1/0/6: 2 1.00 600 600", "1/1/6: 2 1.00 610 610", "4/0/1: 1 0.50 100 50", "4/1/1: 1 0.50 110 55"}, Rows(f, 1))
         Dim s() As Long = Field(f, "Shokei")
-        Assert.Equal(New Long() {105, 0, 0, 0, 0, 905}, s)
+        Assert.Equal(New Long() {105, 0, 0, 0, 0, 1210}, s)
         ' 伊藤：23:30～0:30 は深夜、予定だけの訪問は入らない
         Assert.Equal(New String() {"2/2/6: 1 1.00 620 620"}, Rows(f, 3))
 
