@@ -159,26 +159,20 @@ Namespace Global.GrapeCity.Win.ElTabelle
             Return starts
         End Function
 
+        ' Mono's preview draws each page on the paper as it stands, portrait, even when Landscape is
+        ' set, and its printer turns every page of a landscape job after the first: a landscape sheet
+        ' is printed on the paper turned round instead.
         Protected Overrides Sub OnBeginPrint(ByVal e As System.Drawing.Printing.PrintEventArgs)
             MyBase.OnBeginPrint(e)
             mPage = 0
-            ' The page area is that of PrintPageEventArgs.MarginBounds, from the paper and margins.
             Dim ps As System.Drawing.Printing.PageSettings = DefaultPageSettings
-            Dim w As Integer = If(ps.Landscape, ps.PaperSize.Height, ps.PaperSize.Width)
-            Dim h As Integer = If(ps.Landscape, ps.PaperSize.Width, ps.PaperSize.Height)
-            Dim area As New Rectangle(0, 0, w - ps.Margins.Left - ps.Margins.Right, h - ps.Margins.Top - ps.Margins.Bottom)
-            PrinterSettings.MaximumPage = Pages(area, 1.0F).Count
-        End Sub
-
-        ' Mono's preview draws each page on the paper as it stands, portrait, even when Landscape is
-        ' set; a landscape page in a preview takes the paper turned round instead.
-        Protected Overrides Sub OnQueryPageSettings(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
-            MyBase.OnQueryPageSettings(e)
-            Dim ps As System.Drawing.Printing.PageSettings = e.PageSettings
-            If ps.Landscape AndAlso PrintController IsNot Nothing AndAlso PrintController.IsPreview Then
-                ps.PaperSize = New System.Drawing.Printing.PaperSize(ps.PaperSize.PaperName, ps.PaperSize.Height, ps.PaperSize.Width)
+            If ps.Landscape Then
+                If ps.PaperSize.Width < ps.PaperSize.Height Then ps.PaperSize = New System.Drawing.Printing.PaperSize(ps.PaperSize.PaperName, ps.PaperSize.Height, ps.PaperSize.Width)
                 ps.Landscape = False
             End If
+            ' The page area is that of PrintPageEventArgs.MarginBounds, from the paper and margins.
+            Dim area As New Rectangle(0, 0, ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right, ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom)
+            PrinterSettings.MaximumPage = Pages(area, 1.0F).Count
         End Sub
 
         Protected Overrides Sub OnPrintPage(ByVal e As System.Drawing.Printing.PrintPageEventArgs)

@@ -38,6 +38,12 @@ Public Class Entry13Tests
         Dim p As List(Of Bitmap) = Pages(f.Sheet1.Document, f.Button104)
         Assert.Equal(3, p.Count)
         Assert.True(p(0).Width > p(0).Height AndAlso Ink(p(0), 100, 62, 200, 16))
+        ' Printed, every page is handed over as a landscape sheet, not only the first.
+        Dim wide As Integer = 0
+        AddHandler f.Sheet1.Document.PrintPage, Sub(s, e) wide += If(e.PageBounds.Width > e.PageBounds.Height, 1, -100)
+        f.Sheet1.Document.PrintController = New System.Drawing.Printing.StandardPrintController
+        f.Button104.PerformClick()
+        Assert.Equal(3, wide)
     End Sub
 
 End Class
