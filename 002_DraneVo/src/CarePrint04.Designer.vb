@@ -580,6 +580,7 @@ Partial Class CarePrint04
         '
         Me.MonthCalendar1.BackColor = System.Drawing.Color.FloralWhite
         Me.MonthCalendar1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.MonthCalendar1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.MonthCalendar1.Location = New System.Drawing.Point(584, 208)
         Me.MonthCalendar1.Name = "MonthCalendar1"
         Me.HelpProvider1.SetShowHelp(Me.MonthCalendar1, False)

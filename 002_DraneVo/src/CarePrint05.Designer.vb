@@ -555,6 +555,7 @@ Partial Public Class CarePrint05
         '
         Me.MonthCalendar1.BackColor = System.Drawing.Color.FloralWhite
         Me.MonthCalendar1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.MonthCalendar1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.MonthCalendar1.Location = New System.Drawing.Point(600, 176)
         Me.MonthCalendar1.Name = "MonthCalendar1"
         Me.HelpProvider1.SetShowHelp(Me.MonthCalendar1, False)

@@ -316,6 +316,7 @@ Partial Class Demand01
         '
         Me.MonthCalendar1.BackColor = System.Drawing.Color.FloralWhite
         Me.MonthCalendar1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.MonthCalendar1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.MonthCalendar1.Location = New System.Drawing.Point(528, 192)
         Me.MonthCalendar1.Name = "MonthCalendar1"
         Me.HelpProvider1.SetShowHelp(Me.MonthCalendar1, False)

@@ -1142,6 +1142,7 @@ Partial Class Mainte01
         'Calendar201
         '
         Me.Calendar201.BackColor = System.Drawing.Color.FloralWhite
+        Me.Calendar201.Font = New System.Drawing.Font("MS UI Gothic", 12.0!)
         Me.Calendar201.Location = New System.Drawing.Point(520, 56)
         Me.Calendar201.MaxDate = New GrapeCity.Win.Input.DateTimeEx(New Date(2030, 12, 31, 23, 59, 59, 0))
         Me.Calendar201.MinDate = New GrapeCity.Win.Input.DateTimeEx(New Date(1901, 1, 1, 0, 0, 0, 0))
