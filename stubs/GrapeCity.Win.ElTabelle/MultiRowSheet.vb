@@ -222,6 +222,9 @@ Namespace Global.GrapeCity.Win.ElTabelle
         ' that cannot be entered. Moves forced by adding or removing rows raise nothing.
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             Dim cur As Point = CurrentCellAddress
+            ' A click on the active cell starts no edit (a key does), so that a double-click comes
+            ' to the sheet's DoubleClick, not to the edit box (whose double-click fails in Mono).
+            If cur.X = columnIndex AndAlso cur.Y = rowIndex Then throughMouseClick = False
             If mLeaving OrElse mResizing OrElse columnIndex < 0 OrElse rowIndex < 0 OrElse cur.X < 0 OrElse (cur.X = columnIndex AndAlso cur.Y = rowIndex) Then
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End If
