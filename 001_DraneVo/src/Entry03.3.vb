@@ -99,9 +99,9 @@ Partial Public Class Entry03
                                 For r1 = 0 To DayMax - 1
                                     sw = sw + ws(r1, n)
                                 Next
-                                wjisvl = Jisseki(i, 31)
+                                wjisvl = Jisseki(ws(32, n), 31)
                                 If wjisvl <> sw Then
-                                    Jisseki(i, 31) = sw
+                                    Jisseki(ws(32, n), 31) = sw
                                 End If
                             Next
                         Case 1
@@ -162,9 +162,9 @@ Partial Public Class Entry03
                                     For r1 = 0 To DayMax - 1
                                         sw = sw + ws(r1, n)
                                     Next
-                                    wjisvl = Jisseki(i, 31)
+                                    wjisvl = Jisseki(ws(32, n), 31)
                                     If wjisvl <> sw Then
-                                        Jisseki(i, 31) = sw
+                                        Jisseki(ws(32, n), 31) = sw
                                     End If
                                 Next
                             End If
@@ -178,9 +178,9 @@ Partial Public Class Entry03
                                         Else
                                             sw = 0
                                         End If
-                                        wjisvl = Jisseki(i, 31)
+                                        wjisvl = Jisseki(ws(32, n), 31)
                                         If wjisvl <> sw Then
-                                            Jisseki(i, 31) = sw
+                                            Jisseki(ws(32, n), 31) = sw
                                         End If
                                     Next
                                 ' Member 0 gives 1. A later member n gives 0 when n + 1 <= t4 and
@@ -194,13 +194,13 @@ Partial Public Class Entry03
                                                 Jisseki(i, 31) = 1
                                             End If
                                         Else
-                                            wjisvl = Jisseki(i, 31)
+                                            wjisvl = Jisseki(ws(32, n), 31)
                                             sw = wjisvl
                                             If (n + 1) <= t4(i) Then
                                                 If n <> 0 Then sw = 0
                                             End If
                                             If wjisvl <> sw Then
-                                                Jisseki(i, 31) = sw
+                                                Jisseki(ws(32, n), 31) = sw
                                             End If
                                         End If
                                     Next

@@ -61,6 +61,19 @@ Public Class Entry03Tests
     End Sub
 
     <Fact>
+    Public Sub TwoLinesOfTheSameServiceKeepTheirOwnCounts()
+        Dim zeros As String = String.Join(", ", Enumerable.Repeat("0", 31))
+        Execute("INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数, 開始時間, 終了時間, サービス事業所番号) VALUES (2026, 12, 1, 3, 11, 1111, 0, '1600', '1700', 0);" &
+                "INSERT INTO 利用者予定 VALUES (NULL, 2026, 12, 1, 3, 0, 0, 0, 0, 0, 1, " & zeros.Substring(15) & ", 1); INSERT INTO 利用者実績 VALUES (NULL, 2026, 12, 1, 3, 0, " & zeros & ", 0)")
+        Dim f As Entry03 = Open()
+        Visit(f.mrs101, 2, 5, 2, Helper(3))
+        Answer(DialogResult.Yes)
+        f.Close()
+        Pump()
+        Assert.Equal(New String() {"1 1 0 0 1 0 1", "1 2 0 0 0 0 0", "1 3 0 1 0 0 1"}, Counts().Take(3).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ClearingAVisitDeletesItAndLowersTheCounts()
         Dim f As Entry03 = Open()
         f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 16, 2)
