@@ -318,6 +318,11 @@ Partial Public Class Mainte01
         ComboBox116.Text = ""
         ComboBox126.Text = ""
         ComboBox127.Text = ""
+        ' Mono keeps the selected item when the text is cleared (.NET clears it), and picking that
+        ' item again for the new client would then change nothing.
+        ComboBox112.SelectedIndex = -1
+        ComboBox116.SelectedIndex = -1
+        ComboBox126.SelectedIndex = -1
         LabelWareki.Text = ""
         CheckBox134.Checked = False
         If wCount > 0 Then

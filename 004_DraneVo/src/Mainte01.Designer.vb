@@ -1541,6 +1541,9 @@ Partial Class Mainte01
         CType(Me.Number201, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Number202, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
+        ' Bound values reach the row as .NET's data binding writes them (stubs/Binding).
+        WriteThrough(Me)
+        FollowMoves(Me, Me.DataView101)
 
     End Sub
 #End Region

@@ -337,6 +337,7 @@ Partial Class Mainte02
         Me.ResumeLayout(False)
         ' Bound values reach the row as .NET's data binding writes them (stubs/Binding).
         WriteThrough(Me)
+        FollowMoves(Me, Me.DataView101)
     End Sub
 
 End Class

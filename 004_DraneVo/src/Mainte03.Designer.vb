@@ -996,6 +996,8 @@ Partial Class Mainte03
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Panel201.ResumeLayout(False)
         Me.ResumeLayout(False)
+        ' Bound values reach the row as .NET's data binding writes them (stubs/Binding).
+        WriteThrough(Me)
 
     End Sub
 End Class

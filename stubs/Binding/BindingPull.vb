@@ -2,6 +2,7 @@
 ' record) and Mono's leaves out: it writes every bound control's value into the current row. Mono
 ' writes a control's value only when that control validates, so a value the code puts into a
 ' control (a new number, a code in a hidden label, a date from the calendar) never reaches the data.
+' It also keeps the current row current when the edit's end moves it in a sorted view.
 Public Module BindingPull
 
     ''' <summary>
@@ -26,6 +27,25 @@ Public Module BindingPull
                 AddHandler c.Leave, Sub(s, e) Pull(bd)
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the current row of dv current when its sort moves the row at the end of an edit, as
+    ''' .NET's currency manager does; Mono's stays at the old position, where the bound controls
+    ''' then show another row. Mono reports a new row's move and then its addition at the new place.
+    ''' </summary>
+    Public Sub FollowMoves(ByVal parent As Control, ByVal dv As DataView)
+        Dim cm As BindingManagerBase = parent.BindingContext(dv)
+        Dim target As Integer = -1
+        AddHandler dv.ListChanged,
+            Sub(s, e)
+                If e.ListChangedType = System.ComponentModel.ListChangedType.ItemMoved AndAlso e.OldIndex = cm.Position Then
+                    target = e.NewIndex
+                ElseIf e.ListChangedType <> System.ComponentModel.ListChangedType.ItemAdded OrElse e.NewIndex <> target Then
+                    target = -1
+                End If
+                If target >= 0 Then cm.Position = target
+            End Sub
     End Sub
 
     ' A blank (Nothing or "") is written as DBNull, anything else in the column's type.

@@ -65,10 +65,8 @@ Public Class Mainte01Tests
         Pump()
     End Sub
 
-    ' Picks a combo item; the selection is cleared first, so that the combo's handler runs even
-    ' where the record shown before had the same item.
+    ' Picks a combo item, also the one the record shown before had: 新規 clears the choices.
     Private Shared Sub Pick(ByVal c As ComboBox, ByVal index As Integer)
-        c.SelectedIndex = -1
         c.SelectedIndex = index
     End Sub
 
@@ -102,6 +100,7 @@ Public Class Mainte01Tests
         PickDate(f.ButtonDown4, #3/31/2027#)
         Pick(f.ComboBox126, level)
         Pick(f.ComboBox127, status)
+        PickDate(f.ButtonDown6, #4/1/2026#)
         f.Button106.PerformClick()
         Pump()
     End Sub
@@ -113,7 +112,6 @@ Public Class Mainte01Tests
         AddClient("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ", "1000001", 1, 2, 3)
         AddClient("佐藤花子", "ｻﾄｳﾊﾅｺ", "1600022", 2, 4, 0)
         AddClient("鈴木一郎", "ｽｽﾞｷｲﾁﾛｳ", "1040061", 1, 0, 2)
-        Answer(DialogResult.No)
         f.Close()
         Open()
         Messages.Clear()
@@ -134,6 +132,8 @@ Public Class Mainte01Tests
         AddClient("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ", "1000001", 1, 2, 0)
         AddClient("佐藤花子", "ｻﾄｳﾊﾅｺ", "1600022", 2, 4, 3)
         Assert.Equal(New String() {"データベースを更新します。", "データベースを更新します。"}, Messages.ToArray())
+        ' The saved client stays on the screen, where the kana order has put it.
+        Assert.Equal("佐藤花子 要介護３ 5", f.Edit102.Text & " " & f.ComboBox126.Text & " " & f.LabelKaigo.Text)
         ' The address from the postal code, the insurer picked from the list with 支給限度基準 the
         ' rate of the care level × 0.1, the months from the calendar, the combos' codes.
         Assert.Equal(New String() {
@@ -148,7 +148,6 @@ Public Class Mainte01Tests
     <Fact>
     Public Sub MenuOpensTheScreenWithItsListAndTheFirstClient()
         Seed()
-        Answer(DialogResult.No)
         f.Close()
         Pump()
         Dim menu As New MainMenu
@@ -194,6 +193,9 @@ Public Class Mainte01Tests
         Raise(f.fg101, "OnClick", EventArgs.Empty) : look()
         f.Button101.PerformClick() : look()
         Assert.Equal(New String() {"佐藤花子 入院", "鈴木一郎 停止", "山田太郎 ", "佐藤花子 入院", "鈴木一郎 停止", "山田太郎 ", "鈴木一郎 停止"}, shown.ToArray())
+        ' Browsing changes nothing, so closing asks nothing.
+        f.Close()
+        Pump()
         Assert.Empty(Messages)
     End Sub
 
@@ -325,7 +327,6 @@ Public Class Mainte01Tests
         Assert.Equal(3, Pages.Count)
         Assert.IsType(Of Drawing.Printing.StandardPrintController)(f.PrintDocument1.PrintController)
 
-        Answer(DialogResult.No)
         f.Button110.PerformClick()
         Pump()
         Assert.True(f.IsDisposed)

@@ -89,6 +89,9 @@ Public Class Mainte03Tests
         AddHandler f.PrintDocument1.EndPrint, Sub() f.BeginInvoke(New MethodInvoker(AddressOf f.PrintPreviewDialog1.Close))
         f.Button114.PerformClick()
         Assert.Equal(1, pages)
+        ' All is saved, so closing asks nothing.
+        f.Close()
+        Pump()
         Assert.Equal(New String() {"データベースを更新します。", "データベースを更新します。", "データベースを更新します。",
                                    "データベースを更新します。", "表示中のデータを削除します。", "データベースを更新します。"}, Messages.ToArray())
     End Sub
