@@ -1,8 +1,9 @@
 ' Stand-in for the GrapeCity.Win.ElTabelle spreadsheet library: MultiRowSheet, a grid whose records
 ' (MRows) each span several display rows, addressed as sheet(mrow, column, row). Its layout grows to
 ' the columns, rows and header rows the program addresses. It raises LeaveCell before the active
-' cell moves and CellValueChanged after a value changes, and it can show a DataView: each cell given
-' a DataField shows and edits that field of the record's row.
+' cell moves and CellValueChanged after the user changes a value (not after the program sets one),
+' and it can show a DataView: each cell given a DataField shows and edits that field of the record's
+' row.
 Namespace Global.GrapeCity.Win.ElTabelle
 
     Public Class MultiRowSheet
@@ -214,7 +215,7 @@ Namespace Global.GrapeCity.Win.ElTabelle
                     mLoading = False
                 End Try
             End If
-            RaiseEvent CellValueChanged(Me, New MCellValueChangedEventArgs(p))
+            If Not Setting Then RaiseEvent CellValueChanged(Me, New MCellValueChangedEventArgs(p))
         End Sub
 
         ' Every move of the active cell passes here: the edit is committed, LeaveCell is raised (its

@@ -40,7 +40,13 @@ Namespace Global.GrapeCity.Win.ElTabelle
             Set(ByVal value As Object)
                 Dim cb As DataGridViewCheckBoxCell = TryCast(GridCell, DataGridViewCheckBoxCell)
                 If cb IsNot Nothing AndAlso value IsNot Nothing Then value = Object.Equals(value, cb.TrueValue)
-                If Not Object.Equals(GridCell.Value, value) Then GridCell.Value = value
+                If Object.Equals(GridCell.Value, value) Then Return
+                mSheet.Setting = True
+                Try
+                    GridCell.Value = value
+                Finally
+                    mSheet.Setting = False
+                End Try
             End Set
         End Property
 
@@ -114,6 +120,8 @@ Namespace Global.GrapeCity.Win.ElTabelle
 
         Private mRedraw As Boolean = True
         Friend ReadOnly Merges As New System.Collections.Generic.List(Of Range)
+        ' True while the program sets a cell's value: only a value the user enters is reported.
+        Friend Setting As Boolean
 
         Public Property AllowCellOverflow As Boolean
         Public Property DisabledBackColor As Color

@@ -163,9 +163,12 @@ Public Class Entry02Tests
     Public Sub ClearingASlotDeletesOnlyItsVisitAndSlotRowsShowAndHide()
         Dim f As Entry02 = Open()
         Assert.Equal(New Integer() {24, 24, 0}, {f.mrs101.GetMRow(0).GetRowHeight(2), f.mrs101.GetMRow(0).GetRowHeight(3), f.mrs101.GetMRow(0).GetRowHeight(4)})
-        f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 9, 3)
+        ' The cleared visit stays cleared where the default helper is the visit's own.
+        f.Number202.Value = 1
+        Key(f.Number202, Keys.Enter)
+        f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 9, 2)
         Key(f.mrs101, Keys.Delete)
-        Assert.Equal(0, f.mrs101(0, 9, 3).Value)
+        Assert.Equal(0, f.mrs101(0, 9, 2).Value)
         f.MenuItem1.PerformClick()
         Assert.Equal(24, f.mrs101.GetMRow(0).GetRowHeight(4))
         f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 9, 4)
@@ -174,7 +177,7 @@ Public Class Entry02Tests
         Answer(DialogResult.Yes)
         f.Close()
         Pump()
-        Assert.Equal(New String() {"1 3 1 0900", "1 10 2 0900", "2 10 1 0930"}, Query("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間 FROM ヘルパー員予定 ORDER BY 利用者番号, 日"))
+        Assert.Equal(New String() {"1 3 2 1100", "1 10 2 0900", "2 10 1 0930"}, Query("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間 FROM ヘルパー員予定 ORDER BY 利用者番号, 日"))
     End Sub
 
     <Fact>
