@@ -1,8 +1,9 @@
 ' Stand-in for the GrapeCity.Win.ElTabelle spreadsheet library: MultiRowSheet, a grid whose records
 ' (MRows) each span several display rows, addressed as sheet(mrow, column, row). Its layout grows to
 ' the columns, rows and header rows the program addresses. It raises LeaveCell before the active
-' cell moves and CellValueChanged after a value changes, and it can show a DataView: each cell given
-' a DataField shows and edits that field of the record's row.
+' cell moves and CellValueChanged after the user changes a value (not after the program sets one),
+' and it can show a DataView: each cell given a DataField shows and edits that field of the record's
+' row.
 Namespace Global.GrapeCity.Win.ElTabelle
 
     Public Class MultiRowSheet
@@ -214,7 +215,7 @@ Namespace Global.GrapeCity.Win.ElTabelle
                     mLoading = False
                 End Try
             End If
-            RaiseEvent CellValueChanged(Me, New MCellValueChangedEventArgs(p))
+            If Not Setting Then RaiseEvent CellValueChanged(Me, New MCellValueChangedEventArgs(p))
         End Sub
 
         ' Every move of the active cell passes here: the edit is committed, LeaveCell is raised (its
@@ -222,6 +223,9 @@ Namespace Global.GrapeCity.Win.ElTabelle
         ' that cannot be entered. Moves forced by adding or removing rows raise nothing.
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             Dim cur As Point = CurrentCellAddress
+            ' A click on the active cell starts no edit (a key does), so that a double-click comes
+            ' to the sheet's DoubleClick, not to the edit box (whose double-click fails in Mono).
+            If cur.X = columnIndex AndAlso cur.Y = rowIndex Then throughMouseClick = False
             If mLeaving OrElse mResizing OrElse columnIndex < 0 OrElse rowIndex < 0 OrElse cur.X < 0 OrElse (cur.X = columnIndex AndAlso cur.Y = rowIndex) Then
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End If
