@@ -184,10 +184,10 @@ Partial Public Class Entry02
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("開始時間") = PlanStartTime(i, j, cnt)
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("終了時間") = PlanEndTime(i, j, cnt)
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("予定") = Plan(i, j, cnt)
-                            ' New entries start with zero costs and care type.
+                            ' New entries start with zero costs and the care type of the line's service.
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("交通費") = 0         '初期値
                             Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("休日費") = 0         '初期値
-                            Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("介護種類") = 0       '初期値
+                            Me.dsHelperPlan.ヘルパー員予定(t - 1).Item("介護種類") = mrs101.Item(i, 3, 0).Value
                             Me.BindingContext(Me.dsHelperPlan.ヘルパー員予定).EndCurrentEdit()
 
                         Else        'データを変更する

@@ -594,9 +594,10 @@ Partial Public Class Entry03
                     Exit Sub
                 End If
             End If
-            ' Reached when there is no overlap or the user chose OK. The slot's Kotsuhi,
-            ' Kyujitsuhi and KaigoShurui are not set here.
+            ' Reached when there is no overlap or the user chose OK. The slot's Kotsuhi and
+            ' Kyujitsuhi are not set here; KaigoShurui is the care type of the line's service.
             ResultStartTime(nRow, nCol - 6 - 1, Vrow - 2) = sStartTime : ResultEndTime(nRow, nCol - 6 - 1, Vrow - 2) = sWORK2 : ResultHelperNum(nRow, nCol - 6 - 1, Vrow - 2) = nWORK2 : Result(nRow, nCol - 6 - 1, Vrow - 2) = nWORK1
+            KaigoShurui(nRow, nCol - 6 - 1, Vrow - 2) = mrs101(nRow, 3, 0).Value
 
             '予実
             iFnd = 0

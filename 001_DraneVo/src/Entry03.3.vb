@@ -636,6 +636,7 @@ Partial Public Class Entry03
                 End If
             End If
             ResultStartTime(ym, x - 7, y - 2) = CommonPlanStartTime : ResultEndTime(ym, x - 7, y - 2) = CommonPlanEndTime : ResultHelperNum(ym, x - 7, y - 2) = CommonPlanHelperNum : Result(ym, x - 7, y - 2) = CommonPlan
+            KaigoShurui(ym, x - 7, y - 2) = mrs101(ym, 3, 0).Value
             InitFlag = True
             mrs101(ym, x, y).Value = CommonPlan
             InitFlag = False

@@ -38,8 +38,9 @@ Public Class Entry03Tests
         f.Close()
         Pump()
         Assert.Equal(New String() {"データが変更されています。データベースを更新しますか？"}, Messages.ToArray())
-        Assert.Equal(New String() {"1 1 10 2 0900 1000 1", "1 1 17 1 0900 1000 1", "1 1 17 3 1300 1400 1", "1 2 5 2 1400 1500 1", "2 1 3 1 0930 1030 1"},
-                     Query("SELECT 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間, 実績 FROM ヘルパー員実績 ORDER BY 利用者番号, 番号, 日, 開始時間"))
+        ' A new visit takes the care type of its service (身体介護１ 6, 生活援助２ 2).
+        Assert.Equal(New String() {"1 1 10 2 0900 1000 1 0", "1 1 17 1 0900 1000 1 6", "1 1 17 3 1300 1400 1 6", "1 2 5 2 1400 1500 1 2", "2 1 3 1 0930 1030 1 0"},
+                     Query("SELECT 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間, 実績, 介護種類 FROM ヘルパー員実績 ORDER BY 利用者番号, 番号, 日, 開始時間"))
         Assert.Equal(New String() {"1 1 0 0 1 1 2", "1 2 0 1 0 0 1", "2 1 1 0 0 0 1"}, Counts())
     End Sub
 
