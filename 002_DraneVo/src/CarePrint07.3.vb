@@ -134,14 +134,7 @@ Partial Public Class CarePrint07
     End Sub
     Private Sub MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click, MenuItem2.Click, MenuItem3.Click, MenuItem4.Click, MenuItem5.Click, MenuItem6.Click, MenuItem7.Click
         ' 自動、200%、150%、100%、75%、50%、25%
-        Dim n As Integer = CType(sender, MenuItem).Index
-        If n = 0 Then
-            PrintPreviewControl1.AutoZoom = True
-        Else
-            PrintPreviewControl1.AutoZoom = False
-            PrintPreviewControl1.Zoom = New Double() {0, 2, 1.5, 1, 0.75, 0.5, 0.25}(n)
-        End If
-        SetMenuItem(n + 1)
+        SetZoom(PrintPreviewControl1, sender)
     End Sub
 
     Private Sub SetForwardReverse()

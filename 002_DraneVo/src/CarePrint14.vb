@@ -19,7 +19,7 @@ Partial Public Class CarePrint14
         If DataView3.Count > 0 Then
             ComboBox106.SelectedIndex = DataView3.Count - 1
         End If
-        SetMenuItem(0)
+        SetZoom(PrintPreviewControl1, MenuItem1)
     End Sub
 
     ' リターンキーで次のコントロールへ
@@ -90,22 +90,8 @@ Partial Public Class CarePrint14
 
     Private Sub MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click, MenuItem2.Click, MenuItem3.Click, MenuItem4.Click, MenuItem5.Click, MenuItem6.Click, MenuItem7.Click
         ' 自動、200%、150%、100%、75%、50%、25%
-        Dim n As Integer = CType(sender, MenuItem).Index
-        If n = 0 Then
-            PrintPreviewControl1.AutoZoom = True
-        Else
-            PrintPreviewControl1.AutoZoom = False
-            PrintPreviewControl1.Zoom = New Double() {0, 2, 1.5, 1, 0.75, 0.5, 0.25}(n)
-        End If
-        SetMenuItem(n)
+        SetZoom(PrintPreviewControl1, sender)
     End Sub
 
-    ' 選んだ倍率（0:自動～6:25%）だけにチェックを付ける
-    Private Sub SetMenuItem(ByVal n As Integer)
-        Dim m As MenuItem
-        For Each m In ContextMenu1.MenuItems
-            m.Checked = (m.Index = n)
-        Next
-    End Sub
 
 End Class
