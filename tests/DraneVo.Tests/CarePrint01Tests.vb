@@ -12,21 +12,16 @@ Public MustInherit Class SlipTest
 
     Protected Sub New()
         CurrentPrinterName = "PDF"
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine("DATA", "DraneVo.mdb")), _
-              cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
-            cn.Open()
-            Dim sql As New List(Of String) From {
-                "INSERT INTO 介護事業所 (居宅支援事業所番号, 居宅支援事業所名, 支援事業所番号) VALUES (1, 'ひまわり', '1310100011'), (2, 'さくら', '1310200022')",
-                "INSERT INTO 利用者 (利用者番号, [利用者名・漢字], [利用者名・カナ], 支給限度基準) VALUES (1, '山田', 'ヤマダ', 16765), (2, '佐藤', 'サトウ', 19705), (3, '鈴木', 'スズキ', 0), (4, '田中', 'タナカ', 0)"}
-            Line(sql, 1, 1, 1, {1, 3}, {1})
-            Line(sql, 1, 2, 2, {2}, {})
-            For i As Integer = 1 To 16
-                Line(sql, 2, i, 1, {5}, {})
-            Next
-            Line(sql, 3, 1, 2, {7}, {7})
-            cmd.CommandText = File.ReadAllText(Path.Combine("DATA", "DraneVo.sql")) & String.Join(";", sql)
-            cmd.ExecuteNonQuery()
-        End Using
+        Dim sql As New List(Of String) From {
+            "INSERT INTO 介護事業所 (居宅支援事業所番号, 居宅支援事業所名, 支援事業所番号) VALUES (1, 'ひまわり', '1310100011'), (2, 'さくら', '1310200022')",
+            "INSERT INTO 利用者 (利用者番号, [利用者名・漢字], [利用者名・カナ], 支給限度基準) VALUES (1, '山田', 'ヤマダ', 16765), (2, '佐藤', 'サトウ', 19705), (3, '鈴木', 'スズキ', 0), (4, '田中', 'タナカ', 0)"}
+        Line(sql, 1, 1, 1, {1, 3}, {1})
+        Line(sql, 1, 2, 2, {2}, {})
+        For i As Integer = 1 To 16
+            Line(sql, 2, i, 1, {5}, {})
+        Next
+        Line(sql, 3, 1, 2, {7}, {7})
+        ProgramTest.Sql(String.Join(";", sql))
     End Sub
 
     ''' <summary>Service line no of client uno (身体介護１, 244 units) at office, planned and done on the days given.</summary>

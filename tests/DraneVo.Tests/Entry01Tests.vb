@@ -1,23 +1,6 @@
 Public Class Entry01Tests
     Inherits ProgramTest
 
-    ''' <summary>Runs SQL on the program's database, making it from its script first when missing.</summary>
-    Private Shared Function Sql(ByVal text As String) As List(Of String)
-        Dim rows As New List(Of String)
-        If Not File.Exists("DATA/DraneVo.mdb") Then text = File.ReadAllText("DATA/DraneVo.sql") & text
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(text, cn), rd As IDataReader = cmd.ExecuteReader()
-                While rd.Read()
-                    Dim v(rd.FieldCount - 1) As Object
-                    rd.GetValues(v)
-                    rows.Add(String.Join("|", v))
-                End While
-            End Using
-        End Using
-        Return rows
-    End Function
-
     ''' <summary>Clients 1 山田 (要介護１) and 2 佐藤 (要支援１), offices 1-3, staff of office 1.</summary>
     Private Shared Sub MasterRows()
         Sql("INSERT INTO 利用者 (利用者番号, 利用者名・漢字, 利用者名・カナ, 要介護状態) VALUES (1, '山田 太郎', 'ヤマダ', 3), (2, '佐藤 花子', 'サトウ', 1);" &
@@ -124,7 +107,7 @@ Public Class Entry01Tests
         ' To February 2026: December is saved, the grid has 28 days.
         Answer(DialogResult.Yes)
         f.Combo201.SelectedIndex = 1
-        Assert.Equal(2, Sql("SELECT * FROM 利用者予定データ WHERE 月 = 12").Count)
+        Assert.Equal(2, Rows("SELECT * FROM 利用者予定データ WHERE 月 = 12").Length)
         Assert.Equal("28", f.mrs101.ColumnHeaders(36, 2).Caption)
         Assert.Equal("", f.mrs101.ColumnHeaders(37, 2).Caption)
         f.Button104.PerformClick()
@@ -139,11 +122,11 @@ Public Class Entry01Tests
         f.Button106.PerformClick()
 
         Assert.Equal(New String() {"2026|12|1|1|11|1211|0900|0945|2", "2026|12|1|2|11|2211|0000|0000|3", "2026|2|1|1|0|0|0000|0000|0"},
-                     Sql("SELECT 年, 月, 利用者番号, 番号, 種類, 項目, 開始時間, 終了時間, サービス事業所番号 FROM 利用者予定データ ORDER BY ID").ToArray())
+                     Rows("SELECT 年, 月, 利用者番号, 番号, 種類, 項目, 開始時間, 終了時間, サービス事業所番号 FROM 利用者予定データ ORDER BY ID"))
         Assert.Equal(New String() {"12|1|2|1|1|0|6", "12|2|3|0|0|2|2", "2|1|0|0|0|0|1"},
-                     Sql("SELECT 月, 番号, サービス事業所番号, 予定1, 予定2, 予定3, 予定合計 FROM 利用者予定 ORDER BY ID").ToArray())
-        Assert.Equal("1|1|0|1", Sql("SELECT 予定8, 予定15, 予定16, 予定29 FROM 利用者予定 WHERE ID = 1")(0))
-        Assert.Equal(New String() {"12|1|2", "12|2|3", "2|1|0"}, Sql("SELECT 月, 番号, サービス事業所番号 FROM 利用者実績 ORDER BY ID").ToArray())
+                     Rows("SELECT 月, 番号, サービス事業所番号, 予定1, 予定2, 予定3, 予定合計 FROM 利用者予定 ORDER BY ID"))
+        Assert.Equal("1|1|0|1", Rows("SELECT 予定8, 予定15, 予定16, 予定29 FROM 利用者予定 WHERE ID = 1")(0))
+        Assert.Equal(New String() {"12|1|2", "12|2|3", "2|1|0"}, Rows("SELECT 月, 番号, サービス事業所番号 FROM 利用者実績 ORDER BY ID"))
         Dim sys() As String = File.ReadAllLines(SYSFILEPATH.Replace("\", "/"))
         Assert.Equal("1|さくら居宅介護支援|1|田中 美咲", sys(6).Trim() & "|" & sys(7) & "|" & sys(14).Trim() & "|" & sys(15))
     End Sub
@@ -220,16 +203,16 @@ Public Class Entry01Tests
         Assert.Equal(1, f.mrs101(1, 11, 1).Value)
         f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 6, 0)
         f.Button105.PerformClick()
-        Assert.Equal("1|3", Sql("SELECT 番号, 日 FROM ヘルパー員予定")(0))
-        Assert.Equal(New String() {"1|3"}, Sql("SELECT 番号, 日 FROM ヘルパー員実績").ToArray())
+        Assert.Equal("1|3", Rows("SELECT 番号, 日 FROM ヘルパー員予定")(0))
+        Assert.Equal(New String() {"1|3"}, Rows("SELECT 番号, 日 FROM ヘルパー員実績"))
         Assert.Equal("生活援助２", f.mrs101(0, 8, 0).Value)
         Assert.Equal(1, f.mrs101(0, 11, 1).Value)
 
         Answer(DialogResult.Yes)
         f.Button106.PerformClick()
-        Assert.Equal(New String() {"1|2211"}, Sql("SELECT 番号, 項目 FROM 利用者予定データ").ToArray())
-        Assert.Equal(New String() {"1|3|1"}, Sql("SELECT 番号, サービス事業所番号, 予定3 FROM 利用者予定").ToArray())
-        Assert.Equal(New String() {"1|3"}, Sql("SELECT 番号, サービス事業所番号 FROM 利用者実績").ToArray())
+        Assert.Equal(New String() {"1|2211"}, Rows("SELECT 番号, 項目 FROM 利用者予定データ"))
+        Assert.Equal(New String() {"1|3|1"}, Rows("SELECT 番号, サービス事業所番号, 予定3 FROM 利用者予定"))
+        Assert.Equal(New String() {"1|3"}, Rows("SELECT 番号, サービス事業所番号 FROM 利用者実績"))
     End Sub
 
     <Fact>

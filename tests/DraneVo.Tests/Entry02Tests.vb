@@ -33,17 +33,8 @@ Public MustInherit Class VisitTest
         For Each r As String In rows
             sql &= "INSERT INTO " & visits & " (年, 月, 利用者番号, 番号, 日, 種類, 項目, ヘルパー員番号, 開始時間, 終了時間, " & If(visits = "ヘルパー員予定", "予定", "実績") & ", 交通費, 休日費, 介護種類) VALUES (2026, 12, " & r & ", 0, 0, 0);"
         Next
-        Execute(File.ReadAllText("DATA/DraneVo.sql") & sql)
+        ProgramTest.Sql(sql)
         DialogWatch.Start()
-    End Sub
-
-    Protected Shared Sub Execute(ByVal sql As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
     End Sub
 
     Private Sub DialogWatch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DialogWatch.Tick
@@ -60,22 +51,6 @@ Public MustInherit Class VisitTest
             End If
         Next
     End Sub
-
-    ''' <summary>The rows of a query, their fields joined by spaces.</summary>
-    Protected Shared Function Query(ByVal text As String) As String()
-        Dim list As New List(Of String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(text, cn), rd As IDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    Dim v(rd.FieldCount - 1) As Object
-                    rd.GetValues(v)
-                    list.Add(String.Join(" ", v))
-                Loop
-            End Using
-        End Using
-        Return list.ToArray()
-    End Function
 
     Protected Shared Sub Key(ByVal c As Control, ByVal k As Keys)
         If k = Keys.Enter Then
@@ -143,7 +118,7 @@ Public Class Entry02Tests
         Assert.Equal(New String() {"データが変更されています。データベースを更新しますか？"}, Messages.ToArray())
         ' A new visit takes the care type of its service (身体介護１ 6, 生活援助２ 2).
         Assert.Equal(New String() {"1 1 3 1 0900 1000 1 0", "1 1 3 2 1100 1200 1 0", "1 1 10 2 0900 1000 1 0", "1 1 17 3 0900 1000 1 6", "1 1 17 1 1300 1400 1 6", "1 2 5 2 1400 1500 1 2", "2 1 10 1 0930 1030 1 0"},
-                     Query("SELECT 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間, 予定, 介護種類 FROM ヘルパー員予定 ORDER BY 利用者番号, 番号, 日, 開始時間"))
+                     Rows("SELECT 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間, 予定, 介護種類 FROM ヘルパー員予定 ORDER BY 利用者番号, 番号, 日, 開始時間", " "))
     End Sub
 
     <Fact>
@@ -157,7 +132,7 @@ Public Class Entry02Tests
         Answer(DialogResult.Yes)
         f.Close()
         Pump()
-        Assert.Equal(New String() {"1 10 3 0900 1000", "2 10 1 0930 1030"}, Query("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間, 終了時間 FROM ヘルパー員予定 WHERE 日 = 10 ORDER BY 利用者番号"))
+        Assert.Equal(New String() {"1 10 3 0900 1000", "2 10 1 0930 1030"}, Rows("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間, 終了時間 FROM ヘルパー員予定 WHERE 日 = 10 ORDER BY 利用者番号", " "))
     End Sub
 
     <Fact>
@@ -178,7 +153,7 @@ Public Class Entry02Tests
         Answer(DialogResult.Yes)
         f.Close()
         Pump()
-        Assert.Equal(New String() {"1 3 2 1100", "1 10 2 0900", "2 10 1 0930"}, Query("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間 FROM ヘルパー員予定 ORDER BY 利用者番号, 日"))
+        Assert.Equal(New String() {"1 3 2 1100", "1 10 2 0900", "2 10 1 0930"}, Rows("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間 FROM ヘルパー員予定 ORDER BY 利用者番号, 日", " "))
     End Sub
 
     <Fact>

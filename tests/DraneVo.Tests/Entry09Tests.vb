@@ -24,7 +24,7 @@ Public MustInherit Class MonthDataTest
         Visits(sql, 12, 2, 3, 1111, 244, "2200", "2300", 1, 6, {24}, {24})
         Visits(sql, 1, 1, 1, 1211, 387, "0900", "1000", 1, 6, {4, 5}, {})
         Visits(sql, 1, 2, 1, 1211, 387, "0930", "1030", 2, 6, {2}, {})
-        Exec(File.ReadAllText(Path.Combine("DATA", "DraneVo.sql")) & String.Join(";", sql))
+        ProgramTest.Sql(String.Join(";", sql))
     End Sub
 
     ''' <summary>Service line no (種類 11, item) of client uno in month mm, by helper h, planned and done on the days given.</summary>
@@ -46,28 +46,6 @@ Public MustInherit Class MonthDataTest
             Next
         Next
     End Sub
-
-    Protected Shared Sub Exec(ByVal sql As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine("DATA", "DraneVo.mdb")), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
-            cn.Open()
-            cmd.CommandText = sql
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Protected Shared Function Query(ByVal sql As String) As String
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine("DATA", "DraneVo.mdb")), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
-            cn.Open()
-            cmd.CommandText = sql
-            Dim l As New List(Of String)
-            Using r As IDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    l.Add(Convert.ToString(r(0)))
-                End While
-            End Using
-            Return String.Join(",", l)
-        End Using
-    End Function
 
     ''' <summary>The pages a print of d (or the click on print that prints it) sends, made as a preview makes them.</summary>
     Protected Shared Function Pages(ByVal d As System.Drawing.Printing.PrintDocument, Optional ByVal print As Button = Nothing) As List(Of Bitmap)
@@ -144,7 +122,7 @@ Public Class Entry09Tests
         Dim sql As New List(Of String) From {"INSERT INTO 利用者 (利用者番号, [利用者名・漢字], [利用者名・カナ]) VALUES (3, '田中', 'タナカ')"}
         Visits(sql, 12, 3, 1, 1211, 387, "0730", "0830", 1, 6, {5}, {})
         Visits(sql, 12, 3, 2, 1211, 387, "2130", "2230", 1, 6, {6}, {})
-        Exec(String.Join(";", sql))
+        ProgramTest.Sql(String.Join(";", sql))
         Dim f As New Entry09, mode As Integer = RunMode
         RunMode = -1
         Try

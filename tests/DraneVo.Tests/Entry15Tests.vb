@@ -3,15 +3,15 @@ Public Class Entry15Tests
 
     <Fact>
     Public Sub TotalsOfTheMonthAreRecomputedFromTheDailyCounts()
-        Exec("UPDATE 利用者予定 SET 予定3 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1; UPDATE 利用者実績 SET 実績22 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1;" &
+        Sql("UPDATE 利用者予定 SET 予定3 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1; UPDATE 利用者実績 SET 実績22 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1;" &
              "UPDATE 利用者予定 SET 予定9 = 0 WHERE 月 = 12 AND 利用者番号 = 2 AND 番号 = 1; UPDATE 利用者予定 SET 予定5 = 1 WHERE 月 = 1")
         Dim f As New Entry15
         f.Show()
         f.Button101.PerformClick()
-        Assert.Equal("6,2,1,2,1", Query("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 12 ORDER BY 利用者番号, 番号"))
-        Assert.Equal("4,2,1,1,1", Query("SELECT 実績合計 FROM 利用者実績 WHERE 月 = 12 ORDER BY 利用者番号, 番号"))
+        Assert.Equal("6,2,1,2,1", String.Join(",", Rows("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 12 ORDER BY 利用者番号, 番号")))
+        Assert.Equal("4,2,1,1,1", String.Join(",", Rows("SELECT 実績合計 FROM 利用者実績 WHERE 月 = 12 ORDER BY 利用者番号, 番号")))
         ' Only the month of the settings.
-        Assert.Equal("2,1", Query("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 1 ORDER BY 利用者番号"))
+        Assert.Equal("2,1", String.Join(",", Rows("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 1 ORDER BY 利用者番号")))
         Assert.Equal(New String() {"2人の予定合計・実績合計を再計算しました。"}, Messages.ToArray())
     End Sub
 
@@ -24,12 +24,12 @@ Public Class Entry15Tests
         Visits(sql, 12, 1, 4, 5001, 100, "1300", "1400", 1, 6, {5, 7}, {5, 7})
         Visits(sql, 12, 1, 5, 4001, 200, "0900", "1000", 1, 0, {1}, {1})
         Visits(sql, 12, 1, 6, 4001, 200, "0900", "1000", 1, 0, {2}, {2})
-        Exec(String.Join(";", sql))
+        ProgramTest.Sql(String.Join(";", sql))
         Dim f As New Entry15
         f.Show()
         f.Button101.PerformClick()
-        Assert.Equal("5,2,2,1,1,0", Query("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 12 AND 利用者番号 = 1 ORDER BY 番号"))
-        Assert.Equal("3,2,2,1,1,0", Query("SELECT 実績合計 FROM 利用者実績 WHERE 月 = 12 AND 利用者番号 = 1 ORDER BY 番号"))
+        Assert.Equal("5,2,2,1,1,0", String.Join(",", Rows("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 12 AND 利用者番号 = 1 ORDER BY 番号")))
+        Assert.Equal("3,2,2,1,1,0", String.Join(",", Rows("SELECT 実績合計 FROM 利用者実績 WHERE 月 = 12 AND 利用者番号 = 1 ORDER BY 番号")))
     End Sub
 
 End Class

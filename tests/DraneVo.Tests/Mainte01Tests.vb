@@ -117,15 +117,6 @@ Public Class Mainte01Tests
         Messages.Clear()
     End Sub
 
-    ' The rows the query gives from DATA/DraneVo.mdb, each as its values joined by "|".
-    Private Shared Function Lines(ByVal sql As String) As String()
-        Dim t As New DataTable
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb"), da As New Mono.Data.Sqlite.SqliteDataAdapter(sql, cn)
-            da.Fill(t)
-        End Using
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
-    End Function
-
     <Fact>
     Public Sub TwoClientsAreNumberedFilledFromTheListsAndSaved()
         Open()
@@ -139,7 +130,7 @@ Public Class Mainte01Tests
         Assert.Equal(New String() {
             "1|山田太郎|ﾔﾏﾀﾞﾀﾛｳ|100-0001|東京都千代田区千代田|2|1940/03/15|1|10|131029|中央区|0000012345|16765|2026/04|2027/03|3|1",
             "2|佐藤花子|ｻﾄｳﾊﾅｺ|160-0022|東京都新宿区新宿|2|1940/03/15|1|10|131045|新宿区|0000012345|27048|2026/04|2027/03|5|4"},
-            Lines("SELECT 利用者番号, [利用者名・漢字], [利用者名・カナ], 郵便番号, 住所１, 性別, 生年月日, 保険種類, 本人負担率, 保険者番号, 保険者名, 被保険者番号, 支給限度基準, 開始年月, 終了年月, 要介護状態, サービス状況 FROM 利用者 ORDER BY 1"))
+            Rows("SELECT 利用者番号, [利用者名・漢字], [利用者名・カナ], 郵便番号, 住所１, 性別, 生年月日, 保険種類, 本人負担率, 保険者番号, 保険者名, 被保険者番号, 支給限度基準, 開始年月, 終了年月, 要介護状態, サービス状況 FROM 利用者 ORDER BY 1"))
         ' A birth date from the calendar shows the era year and the age, one less before the birthday.
         PickDate(f.ButtonDown1, Today.AddYears(-80).AddDays(1))
         Assert.EndsWith("  79歳", f.LabelWareki.Text)
@@ -237,7 +228,7 @@ Public Class Mainte01Tests
         Seed()
         f.Edit106.Text = "2-2-3"
         f.Button106.PerformClick()
-        Assert.Equal(New String() {"2-2-3"}, Lines("SELECT 住所２ FROM 利用者 WHERE 利用者番号 = 2"))
+        Assert.Equal(New String() {"2-2-3"}, Rows("SELECT 住所２ FROM 利用者 WHERE 利用者番号 = 2"))
     End Sub
 
     <Fact>
@@ -257,9 +248,9 @@ Public Class Mainte01Tests
         Seed()
         f.Button107.PerformClick()
         Assert.Equal(2, f.DataView101.Count)
-        Assert.Equal(New String() {"3"}, Lines("SELECT COUNT(*) FROM 利用者"))
+        Assert.Equal(New String() {"3"}, Rows("SELECT COUNT(*) FROM 利用者"))
         f.Button106.PerformClick()
-        Assert.Equal(New String() {"1", "3"}, Lines("SELECT 利用者番号 FROM 利用者 ORDER BY 1"))
+        Assert.Equal(New String() {"1", "3"}, Rows("SELECT 利用者番号 FROM 利用者 ORDER BY 1"))
         Assert.Equal(New String() {"表示中のデータを削除します。", "データベースを更新します。"}, Messages.ToArray())
     End Sub
 
@@ -272,7 +263,7 @@ Public Class Mainte01Tests
         f.Button102.PerformClick()
         Assert.Equal(Enumerable.Repeat("データが入力されてないか、或いは入力エラーの箇所があります（＊印の部分）", 2), Messages)
         Assert.Equal("佐藤花子", f.Edit102.Text)
-        Assert.Equal(New String() {"0000012345"}, Lines("SELECT 被保険者番号 FROM 利用者 WHERE 利用者番号 = 2"))
+        Assert.Equal(New String() {"0000012345"}, Rows("SELECT 被保険者番号 FROM 利用者 WHERE 利用者番号 = 2"))
         f.Edit120.Text = "0000012345"
         f.Edit107.Text = ""
         Assert.Equal(Drawing.Color.LightCyan, f.Edit107.BackColor)
@@ -308,7 +299,7 @@ Public Class Mainte01Tests
         Assert.Equal(New String() {
             "3|鈴木一郎|ｽｽﾞｷｲﾁﾛｳ|104-0061|東京都中央区銀座|3-3-3|03-1111-3333|090-3333-4444|鈴木次郎|||2|1935/07/07|1|10|131029|中央区|0000033333|16765|2026/04|2027/03|3|1|2026/04/01||||1",
             "4|田中良子|ﾀﾅｶﾖｼｺ|100-0005|東京都千代田区丸の内|4-4|03-4444-5555|||||0|1950/01/20|3|20|131011|千代田区|0000044444|10531|2026/05|2027/04|2|3|2026/05/01||||0"},
-            Lines("SELECT * FROM 利用者 ORDER BY 1"))
+            Rows("SELECT * FROM 利用者 ORDER BY 1"))
     End Sub
 
     <Fact>

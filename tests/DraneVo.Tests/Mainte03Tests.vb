@@ -8,22 +8,6 @@ Public Class Mainte03Tests
         c.FindForm().SelectNextControl(c, True, True, True, True)
     End Sub
 
-    ''' <summary>The rows of a query on the program's database, columns joined by "|".</summary>
-    Friend Shared Function Query(ByVal sql As String) As String()
-        Dim l As New List(Of String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine("DATA", "DraneVo.mdb"))
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn), rd As IDataReader = cmd.ExecuteReader()
-                While rd.Read()
-                    Dim v(rd.FieldCount - 1) As Object
-                    rd.GetValues(v)
-                    l.Add(String.Join("|", v))
-                End While
-            End Using
-        End Using
-        Return l.ToArray()
-    End Function
-
     Private Shared Sub AddOffice(ByVal f As Mainte03, ByVal name As String, ByVal kana As String, ByVal postal As String, ByVal tel As String)
         f.Button105.PerformClick()
         Enter(f.Edit102, name)
@@ -61,8 +45,8 @@ Public Class Mainte03Tests
         AddStaff(f, "佐藤一郎", "ｻﾄｳｲﾁﾛｳ")
         Assert.Equal(New String() {"1|さくら介護|ｻｸﾗ|160-0022|東京都新宿区新宿|1-2|03-1111-2222|03-1111-2222|1370000001",
                                    "2|あおば支援|ｱｵﾊﾞ|100-0001|東京都千代田区千代田|1-2|03-3333-4444|03-3333-4444|1370000001"},
-                     Query("SELECT * FROM 介護事業所 ORDER BY 1"))
-        Assert.Equal(New String() {"1|山田花子|ﾔﾏﾀﾞﾊﾅｺ|2", "2|佐藤一郎|ｻﾄｳｲﾁﾛｳ|2"}, Query("SELECT * FROM 介護事業所社員 ORDER BY 1"))
+                     Rows("SELECT * FROM 介護事業所 ORDER BY 1"))
+        Assert.Equal(New String() {"1|山田花子|ﾔﾏﾀﾞﾊﾅｺ|2", "2|佐藤一郎|ｻﾄｳｲﾁﾛｳ|2"}, Rows("SELECT * FROM 介護事業所社員 ORDER BY 1"))
 
         f.Button101.PerformClick()
         Assert.Equal("1 さくら介護 / 0", Shown(f))
@@ -79,7 +63,7 @@ Public Class Mainte03Tests
         f.Button207.PerformClick()
         f.Button206.PerformClick()
         Pump()
-        Assert.Equal(New String() {"1|山田花子|ﾔﾏﾀﾞﾊﾅｺ|2"}, Query("SELECT * FROM 介護事業所社員"))
+        Assert.Equal(New String() {"1|山田花子|ﾔﾏﾀﾞﾊﾅｺ|2"}, Rows("SELECT * FROM 介護事業所社員"))
 
         f.RadioButton301.Checked = True
         Assert.Equal("あおば支援", f.DataView101(0)("居宅支援事業所名"))
@@ -108,7 +92,7 @@ Public Class Mainte03Tests
         f.Button102.PerformClick()
         Assert.Equal("1 さくら介護 / 0", Shown(f))
         AddStaff(f, "佐藤一郎", "ｻﾄｳｲﾁﾛｳ")
-        Assert.Equal(New String() {"1|2", "2|1"}, Query("SELECT 番号, 居宅支援事業所番号 FROM 介護事業所社員 ORDER BY 1"))
+        Assert.Equal(New String() {"1|2", "2|1"}, Rows("SELECT 番号, 居宅支援事業所番号 FROM 介護事業所社員 ORDER BY 1"))
         f.Button107.PerformClick()
         f.Button106.PerformClick()
         Pump()
@@ -129,11 +113,11 @@ Public Class Mainte03Tests
         f.Button106.PerformClick()
         Assert.Equal(New String() {"データが入力されてないか、或いは入力エラーの箇所があります（＊印の部分）",
                                    "入力推奨項目が記入されていませんが無視しますか？（＊印の部分）"}, Messages.ToArray())
-        Assert.Empty(Query("SELECT * FROM 介護事業所"))
+        Assert.Empty(Rows("SELECT * FROM 介護事業所"))
         Answer(DialogResult.Yes)
         f.Button106.PerformClick()
         Pump()
-        Assert.Equal(New String() {"1|さくら介護"}, Query("SELECT 居宅支援事業所番号, 居宅支援事業所名 FROM 介護事業所"))
+        Assert.Equal(New String() {"1|さくら介護"}, Rows("SELECT 居宅支援事業所番号, 居宅支援事業所名 FROM 介護事業所"))
 
         Messages.Clear()
         f.Button105.PerformClick()
@@ -144,7 +128,7 @@ Public Class Mainte03Tests
         f.Button106.PerformClick()
         Pump()
         Assert.Equal("事業所番号に誤りがあります！！", Messages.Last())
-        Assert.Single(Query("SELECT * FROM 介護事業所"))
+        Assert.Single(Rows("SELECT * FROM 介護事業所"))
     End Sub
 
 End Class

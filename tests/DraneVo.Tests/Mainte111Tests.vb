@@ -1,23 +1,13 @@
 Public Class Mainte111Tests
     Inherits ProgramTest
 
-    ''' <summary>Runs SQL on the program's database, made from its script when it is not there yet.</summary>
-    Private Shared Sub Exec(ByVal sql As String)
-        Dim db As String = Path.Combine("DATA", "DraneVo.mdb")
-        If Not File.Exists(db) Then sql = File.ReadAllText(Path.Combine("DATA", "DraneVo.sql")) & sql
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & db), cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     Private Shared Function Settings() As String
         Return File.ReadAllText(SYSFILEPATH.Replace("\", "/"))
     End Function
 
     <Fact>
     Public Sub OfficeContactTimeBandsSwitchesAndMailAreKeptForTheNextStart()
-        Exec("INSERT INTO 介護事業所 VALUES (1, 'さくら介護', 'ｻｸﾗ', '160-0022', '東京都新宿区新宿', '1-2', '03-1111-2222', '03-1111-2223', '1370000001')," &
+        Sql("INSERT INTO 介護事業所 VALUES (1, 'さくら介護', 'ｻｸﾗ', '160-0022', '東京都新宿区新宿', '1-2', '03-1111-2222', '03-1111-2223', '1370000001')," &
              " (2, 'あおば支援', 'ｱｵﾊﾞ', '100-0001', '東京都千代田区千代田', '2-2', '03-3333-4444', '', '1370000002');" &
              "INSERT INTO 介護事業所社員 VALUES (1, '山田花子', 'ﾔﾏﾀﾞ', 2), (2, '佐藤一郎', 'ｻﾄｳ', 1);")
         Dim f As New Mainte111

@@ -67,16 +67,38 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
-    ''' <summary>Runs SQL on the working database, made from DATA/DraneVo.sql when it is missing.</summary>
+    ''' <summary>Runs SQL on the working database.</summary>
     Protected Shared Sub Sql(ByVal text As String)
-        Dim made As Boolean = Not File.Exists("DATA/DraneVo.mdb")
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(If(made, File.ReadAllText("DATA/DraneVo.sql"), "") & text, cn)
-                cmd.ExecuteNonQuery()
-            End Using
+        Using cn As Mono.Data.Sqlite.SqliteConnection = Database(), cmd As New Mono.Data.Sqlite.SqliteCommand(text, cn)
+            cmd.ExecuteNonQuery()
         End Using
     End Sub
+
+    ''' <summary>The rows a query gives from the working database, each its values joined by sep.</summary>
+    Protected Shared Function Rows(ByVal text As String, Optional ByVal sep As String = "|") As String()
+        Dim l As New List(Of String)
+        Using cn As Mono.Data.Sqlite.SqliteConnection = Database(), cmd As New Mono.Data.Sqlite.SqliteCommand(text, cn), rd As IDataReader = cmd.ExecuteReader()
+            While rd.Read()
+                Dim v(rd.FieldCount - 1) As Object
+                rd.GetValues(v)
+                l.Add(String.Join(sep, v))
+            End While
+        End Using
+        Return l.ToArray()
+    End Function
+
+    ''' <summary>The working database, opened; made from DATA/DraneVo.sql when it is missing.</summary>
+    Private Shared Function Database() As Mono.Data.Sqlite.SqliteConnection
+        Dim made As Boolean = Not File.Exists("DATA/DraneVo.mdb")
+        Dim cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=DATA/DraneVo.mdb")
+        cn.Open()
+        If made Then
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(File.ReadAllText("DATA/DraneVo.sql"), cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End If
+        Return cn
+    End Function
 
     ''' <summary>Lets the forms handle their pending messages and events.</summary>
     Public Shared Sub Pump()
