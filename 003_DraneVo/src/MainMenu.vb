@@ -5,6 +5,8 @@ Public Class MainMenu
     Inherits System.Windows.Forms.Form
 
     Private Label1 As New Label
+    Friend WithEvents Number101 As New GrapeCity.Win.Input.Number
+    Friend WithEvents Combo101 As New GrapeCity.Win.Input.Combo
     Private Groups() As String = {"●日常データ管理", "●各種資料印刷", "●請求処理", "●マスターデータ管理", "●データバックアップ", "●その他"}
     Private Rows(5) As Integer
 
@@ -16,8 +18,17 @@ Public Class MainMenu
         Me.StartPosition = FormStartPosition.Manual
         Me.Location = New Point(CurrentPositionX, CurrentPositionY)
         Me.ClientSize = New Size(Groups.Length * 210 + 16, 560)
-        Label1.SetBounds(16, 8, 400, 24)
+        Label1.SetBounds(16, 8, 160, 24)
         Me.Controls.Add(Label1)
+        ' The processing year and month, changed here for every screen.
+        Number101.SetBounds(180, 6, 60, 24)
+        Number101.MaxValue = 9999
+        Combo101.SetBounds(250, 6, 56, 24)
+        Combo101.DropDownStyle = ComboBoxStyle.DropDownList
+        For i = 1 To 12
+            Combo101.Items.Add(i)
+        Next
+        Me.Controls.AddRange(New Control() {Number101, Combo101})
         For i = 0 To Groups.Length - 1
             Dim lb As New Label
             lb.Text = Groups(i)
@@ -57,6 +68,18 @@ Public Class MainMenu
     End Sub
 
     Private Sub MainMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The month first: with the year box still empty nothing is saved.
+        Combo101.Value = CStr(CurrentMonth)
+        Number101.Value = CurrentYear
+        Label1.Text = CurrentYear & "年 " & CurrentMonth & "月度"
+    End Sub
+
+    ''' <summary>Keeps the processing year and month chosen in the boxes and shows them.</summary>
+    Private Sub SetMonth(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number101.Validated, Combo101.SelectedIndexChanged
+        If Number101.Value Is Nothing OrElse Combo101.SelectedIndex < 0 Then Exit Sub
+        CurrentYear = CInt(Number101.Value)
+        CurrentMonth = Combo101.SelectedIndex + 1
+        SysSave()
         Label1.Text = CurrentYear & "年 " & CurrentMonth & "月度"
     End Sub
 
@@ -77,7 +100,8 @@ Public Class MainMenu
 
     Private Sub MenuButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim f As Form = CType(Activator.CreateInstance(CType(sender.Tag, Type)), Form)
-        f.Show()
+        ' The licence dialog is modal, as at the start, so its closing check runs before any screen opens.
+        If TypeOf f Is Mainte114 Then f.ShowDialog() Else f.Show()
     End Sub
 
 End Class

@@ -10,6 +10,7 @@ Module StartUp
         If PassWord <> "" Then
             Dim pw As New InpPW
             pw.ShowDialog()
+            pw.Dispose()
             If InputPassWord <> PassWord Then
                 Exit Sub
             End If

@@ -59,4 +59,26 @@ Public Class LicenceTests
         Assert.True(f.Visible)
     End Sub
 
+    <Fact>
+    Public Sub LicenceDialogFromTheMenuChecksTheTrialBeforeAnyScreenOpens()
+        RunMode = 0
+        StoreTime("Time1", Now.AddDays(-61))
+        StoreTime("Time2", Now.AddDays(-61))
+        Dim menu As New MainMenu
+        menu.Show()
+        Dim modal As Boolean
+        menu.BeginInvoke(New MethodInvoker(Sub()
+                                               Dim d As Mainte114 = Application.OpenForms.OfType(Of Mainte114)().First()
+                                               modal = d.Modal
+                                               d.Close()
+                                           End Sub))
+        menu.Controls.OfType(Of Button)().First(Function(b) b.Tag Is GetType(Mainte114)).PerformClick()
+        Assert.True(modal)
+        Assert.Equal(-1, RunMode)
+        menu.Controls.OfType(Of Button)().First(Function(b) b.Tag Is GetType(CarePrint01)).PerformClick()
+        Dim f As CarePrint01 = Application.OpenForms.OfType(Of CarePrint01)().First()
+        Assert.False(f.Button104.Enabled)
+        Assert.False(f.Button105.Enabled)
+    End Sub
+
 End Class

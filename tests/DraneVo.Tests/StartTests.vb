@@ -55,7 +55,10 @@ Public Class StartTests
         menu.Show()
         Assert.Contains(menu.Controls.Cast(Of Control)(), Function(c) c.Text = "2026年 12月度")
         For Each b As Button In menu.Controls.OfType(Of Button)().ToList()
+            ' The licence dialog is modal: it is closed from its own message loop.
+            If b.Tag Is GetType(Mainte114) Then menu.BeginInvoke(New MethodInvoker(Sub() Application.OpenForms.OfType(Of Mainte114)().First().Close()))
             b.PerformClick()
+            If b.Tag Is GetType(Mainte114) Then Continue For
             Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
             Assert.IsType(CType(b.Tag, Type), f)
             Assert.True(f.Visible, b.Text)
@@ -63,6 +66,24 @@ Public Class StartTests
             Pump()
             Assert.True(menu.Visible)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub MonthSetOnTheMenuIsKeptAndReachesTheScreens()
+        Dim menu As New MainMenu
+        menu.Show()
+        menu.Number101.Select()
+        menu.Number101.Text = "2027"
+        menu.Combo101.Select()
+        menu.Combo101.SelectedIndex = 0
+        Pump()
+        Assert.Contains(menu.Controls.Cast(Of Control)(), Function(c) c.Text = "2027年 1月度")
+        CurrentYear = 0 : CurrentMonth = 0
+        SysLoad()
+        Assert.Equal(2027, CurrentYear) : Assert.Equal(1, CurrentMonth)
+        Dim f As New Entry01
+        f.Show()
+        Assert.Equal("2027", f.Label100.Text) : Assert.Equal("1", f.Combo201.Value)
     End Sub
 
 End Class
