@@ -41,14 +41,6 @@ Public MustInherit Class SlipTest
         last.SelectedIndex = en
     End Sub
 
-    ''' <summary>The pages the document draws as it stands, made as the preview makes them.</summary>
-    Protected Shared Function Render(ByVal d As System.Drawing.Printing.PrintDocument) As List(Of Bitmap)
-        Dim pc As New System.Drawing.Printing.PreviewPrintController
-        d.PrintController = pc
-        d.Print()
-        Return New List(Of Bitmap)(Array.ConvertAll(pc.GetPreviewPageInfo(), Function(p) CType(p.Image, Bitmap)))
-    End Function
-
     ''' <summary>
     ''' Whether anything is drawn in the cell of day d of slip line r, in its planned (upper) or done
     ''' (lower) half, with the page 12 mm and 8 mm in.

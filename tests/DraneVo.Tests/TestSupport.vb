@@ -100,6 +100,14 @@ Public MustInherit Class ProgramTest
         Return cn
     End Function
 
+    ''' <summary>The pages the document draws as it stands, made as the preview makes them.</summary>
+    Protected Shared Function Render(ByVal d As System.Drawing.Printing.PrintDocument) As List(Of Drawing.Bitmap)
+        Dim pc As New System.Drawing.Printing.PreviewPrintController
+        d.PrintController = pc
+        d.Print()
+        Return New List(Of Drawing.Bitmap)(Array.ConvertAll(pc.GetPreviewPageInfo(), Function(p) CType(p.Image, Drawing.Bitmap)))
+    End Function
+
     ''' <summary>Lets the forms handle their pending messages and events.</summary>
     Public Shared Sub Pump()
         For i As Integer = 1 To 5
