@@ -540,10 +540,10 @@ Partial Public Class Demand01
                             ' タイトル捺印
                             DrawTitleData(e, TempX, TempY)
                         End If
-                        ' Rows whose service amount and other-service amount are both zero still
-                        ' count toward the page's rows, but they are not drawn.
+                        ' Rows before the other-cost heading without an insured amount, such as
+                        ' the blank row, still count toward the page's rows, but they are not drawn.
                         If ServiceKingaku(NowLineCount - 1) <> 0 Or _
-                           OtherServiceKingaku(NowLineCount - 1) <> 0 Then
+                           NowLineCount >= LineCount - OtherLineCount Then
                             ' 明細捺印
                             DrawDetail(e, TempX, TempY, NowLineCount - 1)
                         End If

@@ -115,6 +115,7 @@ Partial Public Class Demand01
 
         SetArray = 0
         TotalKingaku = 0
+        OtherLineCount = 0
         ' NowUserCount is 1-based, so the first page maps to row StartUser.
         RowIndex = Module1.StartUser + NowUserCount - 1
         If IsDBNull(DataView1(RowIndex)("利用者名・漢字")) Then
@@ -249,6 +250,7 @@ Partial Public Class Demand01
                 StrFilter = "年 = " & Module1.CurrentYear & " And 月 = " & Module1.NowMonth & " And 利用者番号 = " & UserNo & " And 番号 = " & Bangou
                 DataView4.RowFilter = StrFilter
                 Cnt4 = DataView4.Count
+                Jisseki = 0
                 If Cnt4 > 0 Then
                     If IsDBNull(DataView4(0)("実績合計")) Then
                         Jisseki = 0
@@ -285,8 +287,8 @@ Partial Public Class Demand01
                     End If
                 Next
             End If
-            ' At this point LineCount counts only insured lines, and other-cost lines are added
-            ' further down.
+            ' At this point LineCount counts only insured lines; the blank row, the heading and
+            ' the other-cost lines are added further down.
             LineCount = Index
 
             ' The other-cost lines and their amounts count toward the total only when other-cost
@@ -306,7 +308,7 @@ Partial Public Class Demand01
                     End If
                 Next
                 OtherLineCount = Index
-                LineCount = LineCount + OtherLineCount
+                If OtherLineCount > 0 Then LineCount = LineCount + 2 + OtherLineCount
             End If
 
             SeikyuKingaku = ServiceKingakuTotal + OtherServiceKingakuTotal
@@ -325,7 +327,7 @@ Partial Public Class Demand01
     End Function
 
     ''' <summary>
-    ''' Returns the 実績合計 of the first row found for this client and month, or 0 when there is none.
+    ''' Returns the sum of the 実績合計 of this client's rows for the month, or 0 when there are none.
     ''' This sets DataView4.RowFilter, the same view SetArray filters per 番号, so whichever runs last
     ''' decides what the view shows.
     ''' </summary>
@@ -350,8 +352,8 @@ Partial Public Class Demand01
         Jisseki = 0
         If Cnt > 0 Then
             For i = 0 To Cnt - 1
-                If Not IsDBNull(DataView4(0)("実績合計")) Then
-                    Jisseki = CInt(DataView4(0)("実績合計"))
+                If Not IsDBNull(DataView4(i)("実績合計")) Then
+                    Jisseki = Jisseki + CInt(DataView4(i)("実績合計"))
                 End If
             Next
         End If
@@ -479,27 +481,30 @@ Partial Public Class Demand01
             Width = 48
             Module1.DrawMidStr(e, PrtStr, PosX, PosY, Margin, Width, Height, FontSize, Style, 1)
         Else
-            ' Detail rows read the insured arrays by row index Lcnt.
-            PrtStr = CStr(ServiceNumber(Lcnt))
+            ' Rows after the heading read the other-cost arrays from their first line, the rows
+            ' before it the insured arrays by row index Lcnt.
+            Dim Other As Boolean = Lcnt >= LineCount - OtherLineCount
+            Dim Row As Integer = Lcnt - LineCount + OtherLineCount
+            PrtStr = CStr(If(Other, OtherServiceNumber(Row), ServiceNumber(Lcnt)))
             PosX = x
             PosY = y + Lcnt * Module1.Ystep + 56
             Width = 10
             Height = 9
             Module1.DrawMidStr(e, PrtStr, PosX, PosY, Margin, Width, Height, FontSize, Style, 1)
-            PrtStr = ServiceName(Lcnt)
+            PrtStr = If(Other, OtherServiceName(Row), ServiceName(Lcnt))
             PosX = x + 10
             Margin = 2
             Module1.DrawLeftStr(e, PrtStr, PosX, PosY, Margin, Height, FontSize, Style, 1)
             ' The format adds thousands separators and prints zero as "0". For example, 12345
             ' prints as "12,345".
-            PrtStr = Format(ServiceTanka(Lcnt), "##,##0")
+            PrtStr = Format(If(Other, OtherServiceTanka(Row), ServiceTanka(Lcnt)), "##,##0")
             PosX = x + 118
             Margin = 3
             Module1.DrawRightStr(e, PrtStr, PosX, PosY, Margin, Height, FontSize, Style, 1)
-            PrtStr = Format(ServiceKaisu(Lcnt), "#0")
+            PrtStr = Format(If(Other, OtherServiceKaisu(Row), ServiceKaisu(Lcnt)), "#0")
             PosX = x + 134
             Module1.DrawRightStr(e, PrtStr, PosX, PosY, Margin, Height, FontSize, Style, 1)
-            PrtStr = Format(ServiceKingaku(Lcnt), "###,##0")
+            PrtStr = Format(If(Other, OtherServiceKingaku(Row), ServiceKingaku(Lcnt)), "###,##0")
             ' The amount is right-aligned to end at x+172 and 円 is left-aligned to start there, so
             ' the two meet at the same point.
             PosX = x + 172

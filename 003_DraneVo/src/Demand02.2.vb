@@ -110,6 +110,7 @@ Partial Public Class Demand02
         Dim KaisuMem2(30) As Integer
 
         MoneySum = 0
+        OtherLineCount = 0
 
         ' This is a row index into DataView1, not a user number; the user number is read from that
         ' row further down.
@@ -309,9 +310,9 @@ Partial Public Class Demand02
                         End If
                     Next
                     OtherLineCount = LineNo
-                    ' LineCount covers insured lines plus uninsured lines. DrawDetail uses the
-                    ' split between them to place the uninsured header.
-                    LineCount = LineCount + OtherLineCount
+                    ' LineCount covers insured lines plus a blank row, the header and the uninsured
+                    ' lines. DrawDetail uses the split between them to place the uninsured header.
+                    If OtherLineCount > 0 Then LineCount = LineCount + 2 + OtherLineCount
                 End If
             End If
 
@@ -333,7 +334,8 @@ Partial Public Class Demand02
 
 
     ''' <summary>
-    ''' Returns the delivered total for the current page's user in the current year and month.
+    ''' Returns the delivered total for the current page's user in the current year and month, the
+    ''' sum of the 実績合計 of the user's rows.
     ''' </summary>
     Private Function DataCheck() As Integer
 
@@ -364,10 +366,8 @@ Partial Public Class Demand02
         Kikan_Gen = 0
         If row > 0 Then
             For row = 0 To (row - 1)
-                ' Every pass reads row 0, so the result is the first matching row's 実績合計, or 0 if
-                ' there are no rows or it is null.
-                If IsDBNull(DataView4.Item(0).Item("実績合計")) = False Then
-                    Kikan_Gen = DataView4.Item(0).Item("実績合計")
+                If IsDBNull(DataView4.Item(row).Item("実績合計")) = False Then
+                    Kikan_Gen = Kikan_Gen + DataView4.Item(row).Item("実績合計")
                 End If
             Next
         End If
@@ -522,32 +522,36 @@ Partial Public Class Demand02
             End If
         End If
 
+        ' Rows after the header read the uninsured arrays from their first line, the rows before it
+        ' the insured arrays by row index Lcnt.
+        Dim Other As Boolean = Lcnt >= LineCount - OtherLineCount
+        Dim Row As Integer = Lcnt - LineCount + OtherLineCount
         '"No"
-        sKihon = ServiceNumber(Lcnt)
+        sKihon = If(Other, OtherServiceNumber(Row), ServiceNumber(Lcnt))
         sx = x
         sy = y + (Lcnt * Ystep) + 56
         sWidth = 10 : sLine = 9
         Call DrawMidStr(e, sKihon, sx, sy, sAlign, sWidth, sLine, sFsize, sFont, 1)
 
         '種類
-        sKihon = ServiceName(Lcnt)
+        sKihon = If(Other, OtherServiceName(Row), ServiceName(Lcnt))
         sx = x + 10
         sAlign = 2
         Call DrawLeftStr(e, sKihon, sx, sy, sAlign, sLine, sFsize, sFont, 1)
 
         '単価
-        sKihon = Format(ServiceTanka(Lcnt), "##,##0")
+        sKihon = Format(If(Other, OtherServiceTanka(Row), ServiceTanka(Lcnt)), "##,##0")
         sx = x + 118
         sAlign = 3
         Call DrawRightStr(e, sKihon, sx, sy, sAlign, sLine, sFsize, sFont, 1)
 
         '回数
-        sKihon = Format(ServiceKaisu(Lcnt), "#0")
+        sKihon = Format(If(Other, OtherServiceKaisu(Row), ServiceKaisu(Lcnt)), "#0")
         sx = x + 134
         Call DrawRightStr(e, sKihon, sx, sy, sAlign, sLine, sFsize, sFont, 1)
 
         '金額
-        sKihon = Format(ServiceKingaku(Lcnt), "###,##0")
+        sKihon = Format(If(Other, OtherServiceKingaku(Row), ServiceKingaku(Lcnt)), "###,##0")
         ' The amount ends at x+172, and 円 starts at the same point so it follows the figure.
         sx = x + 172
         sAlign = 1.5

@@ -612,10 +612,10 @@ Partial Public Class Demand02
 
                         End If
 
-                        ' The arrays are zero-based while NowLineCount starts at 1. A line whose
-                        ' two amounts are both zero is not drawn but still takes its slot in the
-                        ' block.
-                        If ServiceKingaku(NowLineCount - 1) <> 0 Or OtherServiceKingaku(NowLineCount - 1) <> 0 Then
+                        ' The arrays are zero-based while NowLineCount starts at 1. A line before
+                        ' the uninsured header without an insured amount, such as the blank row, is
+                        ' not drawn but still takes its slot in the block.
+                        If ServiceKingaku(NowLineCount - 1) <> 0 Or NowLineCount >= LineCount - OtherLineCount Then
                             DrawDetail(e, hMargin, vMargin, NowLineCount - 1)
                         End If
 

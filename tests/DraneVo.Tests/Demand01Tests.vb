@@ -99,4 +99,12 @@ Public Class Demand01Tests
         Assert.Empty(Pages)
     End Sub
 
+    <Fact>
+    Public Sub ALineWithoutAnActualRowIsNotBilled()
+        Sql(SatoVisits)
+        Dim f As Demand01 = OpenBills()
+        Preview(f.Button104)
+        Assert.Equal("1 " & Sato, Pages(0))
+    End Sub
+
 End Class

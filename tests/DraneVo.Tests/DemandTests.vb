@@ -75,6 +75,12 @@ Public MustInherit Class BillingTest
     Protected Const Suzuki As String = "鈴木花子 身体介護１ 244x12=2928 2928/2928"
     Protected Const Yamada As String = "山田太郎 身体介護２ 387x8=3096, 生活援助２ 179x10=1790 4886/4000"
 
+    ''' <summary>佐藤's three lines: the first done 0 times, the second twice, the third with no actual row.</summary>
+    Protected Const SatoVisits As String = "INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES " &
+        "(2026, 11, 3, 1, 11, 1111, 244), (2026, 11, 3, 2, 11, 2211, 179), (2026, 11, 3, 3, 11, 1211, 387);" &
+        "INSERT INTO 利用者実績 (年, 月, 利用者番号, 番号, 実績合計) VALUES (2026, 11, 3, 1, 0), (2026, 11, 3, 2, 2);"
+    Protected Const Sato As String = "佐藤次郎 生活援助２ 179x2=358 358/358"
+
 End Class
 
 Public Class DemandTests
@@ -107,5 +113,47 @@ Public Class DemandTests
         Assert.False(b.Button104.Enabled Or b.Button105.Enabled Or r.Button104.Enabled Or r.Button105.Enabled)
         Assert.True(b.Button107.Enabled And r.Button107.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub OtherChargesAreDrawnUnderTheirHeadingAndEveryClientWithVisitsIsCounted()
+        ' 鈴木 has an uninsured charge, 500 done twice.
+        Sql(SatoVisits & "INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES (2026, 11, 2, 2, 0, 0, 500);" &
+            "INSERT INTO 利用者実績 (年, 月, 利用者番号, 番号, 実績合計) VALUES (2026, 11, 2, 2, 2);")
+        Dim b As New Demand01
+        Open(b, b.PrintDocument1, b.Combo101)
+        Check(b.Button104, b.PrintDocument1, b.CheckBox111, b.TextBox1)
+        Dim r As New Demand02
+        Open(r, r.PrintDocument1, r.Combo101)
+        Check(r.Button104, r.PrintDocument1, r.CheckBox110, r.TextBox1)
+    End Sub
+
+    Private Sub Check(ByVal look As Button, ByVal doc As Drawing.Printing.PrintDocument, ByVal other As CheckBox, ByVal pageBox As TextBox)
+        Preview(look)
+        ' 佐藤, whose first actual row is 0, is counted.
+        Assert.Equal("1/3", pageBox.Text)
+        Assert.Equal({"1 " & Sato, "1 鈴木花子 身体介護１ 244x12=2928 3928/3928", "1 " & Yamada}, Pages)
+        Dim withOther As List(Of Drawing.Bitmap) = Render(doc)
+        other.Checked = False
+        Dim without As List(Of Drawing.Bitmap) = Render(doc)
+        ' 鈴木's insured line and a blank row as without その他費用, then the heading and his charge
+        ' with its amount, 1,000, reaching further left than a 0 would; 山田 after him as without.
+        For i As Integer = 0 To 3
+            Assert.Equal(i >= 2, Line(withOther(1), i) <> Line(without(1), i))
+            Assert.Equal(Line(without(2), i), Line(withOther(2), i))
+        Next
+        Assert.NotEqual(Line(without(1), 3, LMargin + 155, 10), Line(withOther(1), 3, LMargin + 155, 10))
+    End Sub
+
+    ''' <summary>The dark pixels of detail row i of page b, from x mm for w mm, as a number.</summary>
+    Private Shared Function Line(ByVal b As Drawing.Bitmap, ByVal i As Integer, Optional ByVal x As Single = 0, Optional ByVal w As Single = 210) As Integer
+        Dim k As Double = Drawing.Graphics.FromImage(b).DpiX / 25.4
+        Dim s As New System.Text.StringBuilder
+        For y As Integer = CInt((TMargin + 56 + i * Ystep) * k) To CInt((TMargin + 56 + (i + 1) * Ystep) * k) - 1
+            For p As Integer = CInt(x * k) To CInt((x + w) * k) - 1
+                s.Append(If(b.GetPixel(p, y).GetBrightness() < 0.5, "1", "0"))
+            Next
+        Next
+        Return s.ToString().GetHashCode()
+    End Function
 
 End Class
