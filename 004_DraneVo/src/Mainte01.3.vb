@@ -213,12 +213,13 @@ ErrorHandle:
             Case 4
                 fs = "サービス状況 = 3"
         End Select
+        ' The first row is current before the filter: Mono's manager keeps a place past a shorter list.
+        RecordPos = 0
+        BindingContext(DataView101).Position = RecordPos
         ' An index outside 0 to 4 leaves fs as Nothing, which clears the filter. Case 1 selects
         ' the rows SetRowAttr paints black, except rows whose status is null.
         DataView101.RowFilter = fs
         SetRowAttr()
-        RecordPos = 0
-        BindingContext(DataView101).Position = RecordPos
 
         Dim rcount As Integer = DataView101.Count
         If rcount > 0 Then

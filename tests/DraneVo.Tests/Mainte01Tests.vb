@@ -210,6 +210,14 @@ Public Class Mainte01Tests
     End Sub
 
     <Fact>
+    Public Sub AFilterLeavingFewerClientsThanTheShownPlaceShowsItsFirst()
+        Seed()
+        f.Button104.PerformClick()
+        f.ListBox302.SelectedIndex = 4
+        Assert.Equal("鈴木一郎 停止", f.Edit102.Text & " " & f.ComboBox127.Text)
+    End Sub
+
+    <Fact>
     Public Sub SearchFindsAClientByPartOfTheKanjiOrKanaName()
         Seed()
         SearchText = "田太"
