@@ -372,6 +372,8 @@ Partial Public Class Mainte01
         Call Me.BindingContext.Item(DataView101).EndCurrentEdit()
         wRecordCount = Me.odaUser.Update(Me.dsUser, "利用者")
         Call SetRowAttr()
+        ' The sort has put the saved client elsewhere; RecordPos follows it.
+        ShowRecord(BindingContext(DataView101).Position)
         wCount = Me.DataView101.Count
         Call SetButtonOnOff(2, wCount)
         Edit102.Focus()
@@ -723,6 +725,7 @@ ErrorHandler:
         FileClose(1)                           ' ファイルを閉じる
         '------ ここで更新ボタンの処理 2013/02/08, line added
         Call Me.BindingContext.Item(DataView101).EndCurrentEdit()
+        If DataView101.Count > 0 Then ShowRecord(BindingContext(DataView101).Position)
         '-----------------------------------------------------------------------
         ans = MsgBox("データ変換が完了しました。", 524288, "テキスト変換")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

@@ -63,7 +63,9 @@ ErrorHandle:
     End Sub
 
     Private Sub MixedControl_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton302.CheckedChanged, RadioButton301.CheckedChanged
-
+        ' The client shown stays shown, with all its fields, where the new order puts it.
+        Dim row As DataRow = Nothing
+        If RecordPos < DataView101.Count Then row = DataView101(RecordPos).Row
         If RadioButton301.Checked = True Then
             wNarabekaeSW = 0
         Else
@@ -79,6 +81,9 @@ ErrorHandle:
             RadioButton302.Checked = True
         End If
         SetRowAttr()
+        For pos As Integer = 0 To DataView101.Count - 1
+            If DataView101(pos).Row Is row Then ShowRecord(pos)
+        Next
     End Sub
 
     Private Sub PrintSub(ByVal sw As Boolean)
@@ -223,17 +228,7 @@ ErrorHandle:
 
         Dim rcount As Integer = DataView101.Count
         If rcount > 0 Then
-            ' Grid row 0 is the fixed header, so record n is shown in grid row n + 1.
-            fg101.Rows(RecordPos + 1).Selected = True
-            SetSex()
-            WarekiDisp()
-            SetHoken()
-            SetKaigo()
-            SetHakko()
-            SetService()
-            SetRowAttr()
-
-            SetErrorMark()
+            ShowRecord(0)
         End If
 
         SetTextBoxOnOff(rcount)
@@ -713,26 +708,30 @@ ECode:
         rn = atx.r1
         ' A click on the header row (r1 = 0) does not move the current record.
         If rn > 0 Then
-            ' The old row is deselected before RecordPos moves, otherwise two rows would stay
-            ' highlighted.
-            fg101.Rows(RecordPos + 1).Selected = False
-            RecordPos = rn - 1
-            wRecordPos = RecordPos
-            BindingContext(DataView101).Position = RecordPos
-            fg101.Rows(RecordPos + 1).Selected = True
-
-            SetSex()
-            WarekiDisp()
-            SetHoken()
-            SetKaigo()
-            SetHakko()
-            SetService()
-
-            SetErrorMark()
-
+            ShowRecord(rn - 1)
             Edit102.Focus()
         End If
 
+    End Sub
+
+    ''' <summary>Shows record pos of DataView101, its grid row and the fields set from its codes.</summary>
+    Private Sub ShowRecord(ByVal pos As Integer)
+        ' The old row is deselected before RecordPos moves, otherwise two rows would stay
+        ' highlighted. Grid row 0 is the fixed header, so record n is shown in grid row n + 1.
+        fg101.Rows(RecordPos + 1).Selected = False
+        RecordPos = pos
+        wRecordPos = RecordPos
+        BindingContext(DataView101).Position = RecordPos
+        fg101.Rows(RecordPos + 1).Selected = True
+
+        SetSex()
+        WarekiDisp()
+        SetHoken()
+        SetKaigo()
+        SetHakko()
+        SetService()
+
+        SetErrorMark()
     End Sub
 
     Private Sub WarekiDisp()

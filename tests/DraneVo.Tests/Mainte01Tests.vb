@@ -218,6 +218,20 @@ Public Class Mainte01Tests
     End Sub
 
     <Fact>
+    Public Sub TheShownClientStaysShownWithAllItsFieldsAfterASortOrASave()
+        Seed()
+        f.Button102.PerformClick()
+        f.RadioButton302.Checked = True
+        Assert.Equal("鈴木一郎 停止 要支援１ True", f.Edit102.Text & " " & f.ComboBox127.Text & " " & f.ComboBox126.Text & " " & DirectCast(f.fg101, DataGridView).Rows(2).Selected)
+        ' A new client saved moves to its kana place; 削除 then takes that one.
+        f.RadioButton301.Checked = True
+        AddClient("青木次郎", "ｱｵｷｼﾞﾛｳ", "1000001", 1, 2, 0)
+        Answer(DialogResult.OK)
+        f.Button107.PerformClick()
+        Assert.Equal(New String() {"1", "2", "3"}, f.dsUser.利用者.Select("", "利用者番号").Select(Function(r) CStr(r("利用者番号"))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub SearchFindsAClientByPartOfTheKanjiOrKanaName()
         Seed()
         SearchText = "田太"
@@ -308,6 +322,9 @@ Public Class Mainte01Tests
             "3|鈴木一郎|ｽｽﾞｷｲﾁﾛｳ|104-0061|東京都中央区銀座|3-3-3|03-1111-3333|090-3333-4444|鈴木次郎|||2|1935/07/07|1|10|131029|中央区|0000033333|16765|2026/04|2027/03|3|1|2026/04/01||||1",
             "4|田中良子|ﾀﾅｶﾖｼｺ|100-0005|東京都千代田区丸の内|4-4|03-4444-5555|||||0|1950/01/20|3|20|131011|千代田区|0000044444|10531|2026/05|2027/04|2|3|2026/05/01||||0"},
             Rows("SELECT * FROM 利用者 ORDER BY 1"))
+        ' 削除 takes the client shown, the last one read.
+        f.Button107.PerformClick()
+        Assert.Equal("鈴木一郎", f.Edit102.Text)
     End Sub
 
     <Fact>
