@@ -539,6 +539,8 @@ Partial Public Class Mainte02
         '編集中なら終わる
         BindingContext(DataView101).EndCurrentEdit()
         acount = odaHelper.Update(dsHelper, "ヘルパー")
+        ' The sort has put the saved helper elsewhere; RecordPos follows it.
+        ShowRecord(BindingContext(DataView101).Position)
 
         ' Count again after the update, because the view can change once the changes are saved.
         wRcount = DataView101.Count

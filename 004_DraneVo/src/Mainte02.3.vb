@@ -200,6 +200,7 @@ Partial Public Class Mainte02
         FileClose(1)
 
         BindingContext(DataView101).EndCurrentEdit()
+        If DataView101.Count > 0 Then ShowRecord(BindingContext(DataView101).Position)
 
         RtCode = MsgBox("データ変換が完了しました。", MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxRight, "テキスト変換")
         Cursor.Current = Cursors.Default
@@ -329,6 +330,9 @@ ErrorHandle:
 
 
     Private Sub MixedControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton301.CheckedChanged, RadioButton302.CheckedChanged
+        ' The helper shown stays shown, with all its fields, where the new order puts it.
+        Dim row As DataRow = Nothing
+        If RecordPos < DataView101.Count Then row = DataView101(RecordPos).Row
         If RadioButton301.Checked = True Then
             wNarabekaeSW = 0
         Else
@@ -343,6 +347,9 @@ ErrorHandle:
             DataView101.Sort = "ヘルパー員番号 ASC"
             RadioButton302.Checked = True
         End If
+        For pos As Integer = 0 To DataView101.Count - 1
+            If DataView101(pos).Row Is row Then ShowRecord(pos)
+        Next
     End Sub
 
     Private Sub PrintSub(ByVal sw As Boolean)

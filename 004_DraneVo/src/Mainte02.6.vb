@@ -30,12 +30,19 @@ Partial Public Class Mainte02
             Exit Sub
         End If
 
+        ' Grid row 0 is the header, so grid row N is DataView position N-1. Clicking grid row 3
+        ' selects record 2, and the grid row is always RecordPos + 1.
+        ShowRecord(wPos - 1)
+        Edit102.Focus()
+
+    End Sub
+
+    ''' <summary>Shows record pos of DataView101, its grid row and the fields set from its codes.</summary>
+    Private Sub ShowRecord(ByVal pos As Integer)
         ' Uses the previous RecordPos, so it has to run before RecordPos is overwritten.
         fg101.Rows(RecordPos + 1).Selected = False      '古い行をクリア
 
-        ' Grid row 0 is the header, so grid row N is DataView position N-1. Clicking grid row 3
-        ' selects record 2, and the grid row is always RecordPos + 1.
-        RecordPos = wPos - 1
+        RecordPos = pos
         wRecordPos = RecordPos
         ' Moving the binding position loads the record into the bound controls. It must come
         ' before the calls below, because WarekiDisp reads Mask111.Text.
@@ -48,8 +55,6 @@ Partial Public Class Mainte02
         SetShokushu()       '職種の表示
         SetKinmu()          '勤務形態の表示
         SetErrorMark()              '入力項目がない場合の配色処理
-        Edit102.Focus()
-
     End Sub
 
     '----------------------------------------------------------------------------------------------
