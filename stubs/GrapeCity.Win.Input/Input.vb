@@ -183,11 +183,11 @@ Namespace Global.GrapeCity.Win.Input
         End Property
 
         ' The callers cut this text by position, so it keeps the trailing blank places that the
-        ' base class's Text leaves off. Shadows, not Overrides: the base class reads its own Text
-        ' while it sets it.
+        ' base class's Text leaves off; an empty box's is "", as its data's. Shadows, not Overrides:
+        ' the base class reads its own Text while it sets it.
         Public Shadows Property Text As String
             Get
-                If mFormat Is Nothing Then Return MyBase.Text
+                If mFormat Is Nothing OrElse Value = "" Then Return Value
                 Return MaskedTextProvider.ToString(True, True)
             End Get
             Set(ByVal v As String)

@@ -117,7 +117,8 @@ Public Class Mainte03Tests
         Answer(DialogResult.Yes)
         f.Button106.PerformClick()
         Pump()
-        Assert.Equal(New String() {"1|さくら介護"}, Rows("SELECT 居宅支援事業所番号, 居宅支援事業所名 FROM 介護事業所"))
+        ' The postal code box left empty stores no blank mask.
+        Assert.Equal(New String() {"1|さくら介護|null"}, Rows("SELECT 居宅支援事業所番号, 居宅支援事業所名, typeof(郵便番号) FROM 介護事業所"))
 
         Messages.Clear()
         f.Button105.PerformClick()
