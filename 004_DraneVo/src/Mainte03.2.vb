@@ -229,6 +229,8 @@ Partial Public Class Mainte03
         fg101.Enabled = True
         BindingContext(DataView101).EndCurrentEdit()
         odaCompany.Update(dsCompany, "介護事業所")
+        ' The staff of an office deleted go with it.
+        odaStaff.Update(dsStaff, "介護事業所社員")
         ShowNumber(no)
         SetButtonOnOff(2, DataView101.Count)
         Edit102.Focus()
@@ -262,11 +264,14 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Marks the office on screen deleted; the database loses it at the next save.
+    ''' Marks the office on screen and its staff deleted; the database loses them at the next save.
     ''' </summary>
     Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
         If DataView101.Count < 1 Then Exit Sub
         If MsgBox("表示中のデータを削除します。", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "削除") = MsgBoxResult.Cancel Then Exit Sub
+        Do While DataView201.Count > 0
+            DataView201.Delete(0)
+        Loop
         DataView101.Delete(RecordPos)
         RecordPos = Math.Min(RecordPos, DataView101.Count - 1)
         ShowRecord(RecordPos)

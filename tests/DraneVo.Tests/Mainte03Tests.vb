@@ -93,11 +93,13 @@ Public Class Mainte03Tests
         Assert.Equal("1 さくら介護 / 0", Shown(f))
         AddStaff(f, "佐藤一郎", "ｻﾄｳｲﾁﾛｳ")
         Assert.Equal(New String() {"1|2", "2|1"}, Rows("SELECT 番号, 居宅支援事業所番号 FROM 介護事業所社員 ORDER BY 1"))
+        ' Office 1 deleted and saved takes its staff member with it; a new office 1 has none.
         f.Button107.PerformClick()
         f.Button106.PerformClick()
         Pump()
+        Assert.Equal(New String() {"1|2"}, Rows("SELECT 番号, 居宅支援事業所番号 FROM 介護事業所社員"))
         f.Button105.PerformClick()
-        Assert.Equal(1, CInt(f.Number101.Value))
+        Assert.Equal("1  / 0", Shown(f))
     End Sub
 
     <Fact>
