@@ -41,6 +41,8 @@ Namespace Global.GrapeCity.Win.ElTabelle
                 mMRows = value
                 mResizing = True
                 Try
+                    ' Mono leaves its current cell on a row that goes.
+                    If CurrentCellAddress.Y >= value * mRowsPerRecord Then CurrentCell = Nothing
                     RowCount = value * mRowsPerRecord
                 Finally
                     mResizing = False

@@ -67,6 +67,17 @@ Public MustInherit Class VisitTest
         Key(grid, Keys.Enter)
     End Sub
 
+    ''' <summary>With the cursor on line 2 of client 1, client 2 picked from the list in number order is shown with its one line, visited on the day.</summary>
+    Protected Shared Sub PickFromSecondLine(ByVal grid As GrapeCity.Win.ElTabelle.MultiRowSheet, ByVal byNumber As RadioButton, ByVal list As Button, ByVal box As ListBox, ByVal name As Label, ByVal day As Integer)
+        grid.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(1, 12, 2)
+        byNumber.Checked = True
+        list.PerformClick()
+        box.SelectedIndex = 1
+        Assert.Equal("高橋花子", name.Text)
+        Assert.Equal(1, grid.MaxMRows)
+        Assert.Equal(1, grid(0, day + 6, 2).Value)
+    End Sub
+
     Protected Shared Function Helper(ByVal num As Integer, Optional ByVal st As String = Nothing, Optional ByVal et As String = Nothing) As Action(Of InputPlan)
         Return Sub(d As InputPlan)
                    d.Number203.Value = num
@@ -154,6 +165,12 @@ Public Class Entry02Tests
         f.Close()
         Pump()
         Assert.Equal(New String() {"1 3 2 1100", "1 10 2 0900", "2 10 1 0930"}, Rows("SELECT 利用者番号, 日, ヘルパー員番号, 開始時間 FROM ヘルパー員予定 ORDER BY 利用者番号, 日", " "))
+    End Sub
+
+    <Fact>
+    Public Sub AClientWithFewerLinesIsShownFromTheSecondLine()
+        Dim f As Entry02 = Open()
+        PickFromSecondLine(f.mrs101, f.RadioButton302, f.Button101, f.ListBox101, f.Label101, 10)
     End Sub
 
     <Fact>

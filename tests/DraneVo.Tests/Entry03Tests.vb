@@ -75,6 +75,12 @@ Public Class Entry03Tests
     End Sub
 
     <Fact>
+    Public Sub AClientWithFewerLinesIsShownFromTheSecondLine()
+        Dim f As Entry03 = Open()
+        PickFromSecondLine(f.mrs101, f.RadioButton302, f.Button101, f.ListBox101, f.Label101, 3)
+    End Sub
+
+    <Fact>
     Public Sub ClearingAVisitDeletesItAndLowersTheCounts()
         Dim f As Entry03 = Open()
         f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(0, 16, 2)
