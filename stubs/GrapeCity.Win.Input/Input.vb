@@ -212,6 +212,15 @@ Namespace Global.GrapeCity.Win.Input
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        ' Mono's box takes each key itself once a mask is set and raises no KeyPress: the event
+        ' comes first, and a key its handler takes goes no further.
+        Public Shadows Event KeyPress As KeyPressEventHandler
+
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            RaiseEvent KeyPress(Me, e)
+            If Not e.Handled Then MyBase.OnKeyPress(e)
+        End Sub
+
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             Return Shortcuts.Run(Me, keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
         End Function

@@ -10,6 +10,10 @@ Public Class CarePrint14Tests
 
         MenuButton("CarePrint14").PerformClick()
         Dim f As CarePrint14 = Opened(Of CarePrint14)()
+        ' Enter in a date box moves on to the next box.
+        f.Mask101.Select()
+        Enter(f.Mask101)
+        Assert.Same(f.Mask102, f.ActiveControl)
         f.Number103.Value = 3
         Enter(f.Number103)
         Assert.Equal("鈴木", f.ComboBox104.Text)
