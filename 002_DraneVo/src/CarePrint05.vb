@@ -24,6 +24,8 @@ Partial Public Class CarePrint05
         Me.odaUserResult.Fill(Me.dsUserResult, "利用者実績")
         Me.odaAllowance.Fill(Me.dsAllowance, "介護給付費")
         Me.odaCompany.Fill(Me.dsCompany, "介護事業所")
+        ' Mono shows the first office in the box bound before the fill but selects none.
+        If DataView7.Count > 0 Then ComboBox107.SelectedIndex = 0
         SetSlipForm(ToolTip1, New Button() {Button103, Button105, Button106, Button107, Button108}, Combo101, LabelYear, Mask106)
         ' Checking a sort button sorts both lists and takes every client.
         RadioButton110.Checked = (NarabekaeSW = 0)

@@ -8,6 +8,11 @@ Public Class CarePrint05Tests
         Dim f As New CarePrint05
         f.Show()
         f.RadioButton111.Checked = True
+        ' The office shown on opening is the one printed: 山田's line at さくら is not on his ひまわり slip.
+        f.Button105.PerformClick()
+        Assert.Equal("ひまわり", f.ComboBox107.Text)
+        Assert.False(Ink(Render(f.PrintDocument1)(0), 1, 2, False))
+        f.Button1.PerformClick()
         f.ComboBox107.SelectedIndex = 1
         f.Button105.PerformClick()
         Assert.Equal("1/4", f.TextBox1.Text)
