@@ -172,7 +172,7 @@ Partial Public Class Entry09
         ' Margins are in hundredths of an inch. The bottom margin shrinks by whatever the top
         ' takes, for example a top of 100 plus TopMargin 20 leaves 220 - 100 - 20 = 100.
         PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Bottom = CInt(220 - TopMgn - TopMargin)
-        Call PrintPreviewDialog1.ShowDialog()                                    'プレビューの表示
+        Call ShowPreview(PrintPreviewDialog1)                                    'プレビューの表示
 
     End Sub
 

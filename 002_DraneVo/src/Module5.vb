@@ -425,6 +425,32 @@ Module Module5
     End Sub
 
     ''' <summary>
+    ''' Shows the preview dialog of a document. Mono's printer dialog leaves on the document a
+    ''' controller that Mono's preview pane takes for its own, sending the pages to the printer and
+    ''' showing none, so the document goes back to the standard one first; and Mono's print button
+    ''' (the toolbar button tagged 0) only writes to the console, so here it prints the document on
+    ''' its printer, as in .NET.
+    ''' </summary>
+    Public Sub ShowPreview(ByVal dlg As PrintPreviewDialog)
+        Dim c As Control
+        dlg.Document.PrintController = New Printing.StandardPrintController
+        For Each c In dlg.Controls
+            If TypeOf c Is ToolBar Then
+                RemoveHandler CType(c, ToolBar).ButtonClick, AddressOf PreviewPrint
+                AddHandler CType(c, ToolBar).ButtonClick, AddressOf PreviewPrint
+            End If
+        Next
+        dlg.ShowDialog()
+    End Sub
+
+    Private Sub PreviewPrint(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        If Not Equals(e.Button.Tag, 0) Then Exit Sub
+        Dim d As Printing.PrintDocument = CType(CType(sender, Control).FindForm(), PrintPreviewDialog).Document
+        d.PrintController = New Printing.StandardPrintController
+        d.Print()
+    End Sub
+
+    ''' <summary>
     ''' Zooms the preview to the item m of the zoom menu (自動, 200% to 25%) and checks only that item.
     ''' </summary>
     Public Sub SetZoom(ByVal pv As PrintPreviewControl, ByVal m As MenuItem)

@@ -143,7 +143,7 @@ ErrorHandle:
         page = 1
 
         If sw = False Then
-            PrintPreviewDialog1.ShowDialog()
+            ShowPreview(PrintPreviewDialog1)
         ElseIf sw = printSw Then
             ' 1 + 64 gives OK and Cancel buttons; 2 is Cancel.
             Dim prntyn As Integer = MsgBox("プリンターで印刷します。", 1 + 64, "印刷")

@@ -411,7 +411,7 @@ ErrorHandle:
         PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
 
         If sw = False Then
-            PrintPreviewDialog1.ShowDialog()
+            ShowPreview(PrintPreviewDialog1)
 
         ElseIf sw = PrintFlag Then
 

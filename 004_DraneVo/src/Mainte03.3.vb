@@ -137,7 +137,7 @@ Partial Public Class Mainte03
         pageMax = (DataView101.Count + LINEMAX - 1) \ LINEMAX
         page = 1
         If sw = False Then
-            PrintPreviewDialog1.ShowDialog()
+            ShowPreview(PrintPreviewDialog1)
         ElseIf MsgBox("プリンターで印刷します。", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "印刷") = MsgBoxResult.Ok Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             PrintDocument1.Print()

@@ -105,11 +105,19 @@ Public Class Entry09Tests
         Assert.Equal("1 山田太郎", Row(f, 0).Substring(0, 6))
         Assert.Equal(3, f.Sheet1.MaxRows)
 
+        ' The preview's print button prints the summary on the printer.
+        Dim printed As Integer = 0
+        AddHandler f.Sheet1.PrintPage, Sub(s, e) printed += If(f.Sheet1.Document.PrintController.IsPreview, 0, 1)
         Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub() f.PrintPreviewDialog1.Close()
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim bar As ToolBar = f.PrintPreviewDialog1.Controls.OfType(Of ToolBar)().First()
+                               Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(0)))
+                               f.PrintPreviewDialog1.Close()
+                           End Sub
         t.Start()
         f.Button102.PerformClick()
-        t.Stop()
+        Assert.Equal(1, printed)
         Dim p As List(Of Bitmap) = Pages(f.Sheet1.Document)
         ' One landscape page: the title centred at the top and the page number at the bottom right.
         Assert.Equal(1, p.Count)

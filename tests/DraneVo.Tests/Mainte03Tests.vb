@@ -68,8 +68,10 @@ Public Class Mainte03Tests
         f.RadioButton301.Checked = True
         Assert.Equal("あおば支援", f.DataView101(0)("居宅支援事業所名"))
         Assert.Equal("2 あおば支援 / 1", Shown(f))
+        ' One page, drawn into the preview also when the printer is chosen first.
+        CurrentPrinterName = ""
         Dim pages As Integer = 0
-        AddHandler f.PrintDocument1.PrintPage, Sub(s As Object, e As Drawing.Printing.PrintPageEventArgs) pages += If(e.HasMorePages, 10, 1)
+        AddHandler f.PrintDocument1.PrintPage, Sub(s As Object, e As Drawing.Printing.PrintPageEventArgs) pages += If(e.HasMorePages OrElse Not f.PrintDocument1.PrintController.IsPreview, 10, 1)
         AddHandler f.PrintDocument1.EndPrint, Sub() f.BeginInvoke(New MethodInvoker(AddressOf f.PrintPreviewDialog1.Close))
         f.Button114.PerformClick()
         Assert.Equal(1, pages)

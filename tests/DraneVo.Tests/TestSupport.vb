@@ -49,7 +49,7 @@ Public MustInherit Class ProgramTest
     Private Shared ReadOnly Answers As New Queue(Of DialogResult)
     Private WithEvents Watch As Timer
 
-    ''' <summary>Answers the next message boxes, one result each, in order; any other gets OK.</summary>
+    ''' <summary>Answers the next message boxes, one result each, in order; any other gets OK, as does the printer dialog.</summary>
     Public Shared Sub Answer(ParamArray results() As DialogResult)
         For Each r As DialogResult In results
             Answers.Enqueue(r)
@@ -62,6 +62,10 @@ Public MustInherit Class ProgramTest
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
                 f.Close()
+                Exit For
+            End If
+            If f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso f.Text = "Print" Then
+                f.AcceptButton.PerformClick()
                 Exit For
             End If
         Next
