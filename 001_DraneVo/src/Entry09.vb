@@ -199,16 +199,16 @@ Partial Public Class Entry09
         sz = e.Graphics.MeasureString(lineTitle, Font16)
         ' Centred using half the measured width. For example, a page 1169 wide and a title 400
         ' wide start at 584.5 - 200 = 384.5.
-        e.Graphics.DrawString(lineTitle, Font16, sr, CType((e.PageBounds.Width / 2) - (sz.Width / 2), Single), e.PageBounds.Top + 40)
+        e.Graphics.FillPath(sr, TextPath(e.Graphics, lineTitle, Font16, CType((e.PageBounds.Width / 2) - (sz.Width / 2), Single), e.PageBounds.Top + 40))
 
         Dim lineBuff2 As String = CStr(yy) & "年" & CStr(mm) & "月" & CStr(dd) & "日"
         sz = e.Graphics.MeasureString(lineBuff2, Font12)
         ' The date is right-aligned, so it ends 140 units short of the right edge whatever its
         ' width.
-        e.Graphics.DrawString(lineBuff2, Font12, sr, e.PageBounds.Width - sz.Width - 140, e.PageBounds.Top + 70)
+        e.Graphics.FillPath(sr, TextPath(e.Graphics, lineBuff2, Font12, e.PageBounds.Width - sz.Width - 140, e.PageBounds.Top + 70))
 
         Dim lineNo As String = "ページ  " & Page & " / " & maxPage
-        e.Graphics.DrawString(lineNo, Font10, sr, e.PageBounds.Width - 240, e.PageBounds.Height - 100)
+        e.Graphics.FillPath(sr, TextPath(e.Graphics, lineNo, Font10, e.PageBounds.Width - 240, e.PageBounds.Height - 100))
 
         ' Page counts up once per printed page and wraps to 1 after maxPage. Printing again from
         ' the preview therefore starts from page 1.
