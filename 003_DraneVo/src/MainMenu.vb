@@ -100,8 +100,14 @@ Public Class MainMenu
 
     Private Sub MenuButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim f As Form = CType(Activator.CreateInstance(CType(sender.Tag, Type)), Form)
-        ' The licence dialog is modal, as at the start, so its closing check runs before any screen opens.
-        If TypeOf f Is Mainte114 Then f.ShowDialog() Else f.Show()
+        If TypeOf f Is Mainte114 Then
+            ' The licence dialog is modal, as at the start, so its closing check runs before any
+            ' screen opens. It disposes itself as it closes, and Mono then leaves the menu disabled.
+            f.ShowDialog()
+            Me.Enabled = True
+        Else
+            f.Show()
+        End If
     End Sub
 
 End Class

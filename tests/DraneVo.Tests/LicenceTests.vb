@@ -70,10 +70,11 @@ Public Class LicenceTests
         menu.BeginInvoke(New MethodInvoker(Sub()
                                                Dim d As Mainte114 = Application.OpenForms.OfType(Of Mainte114)().First()
                                                modal = d.Modal
-                                               d.Close()
+                                               d.Button102.PerformClick()
                                            End Sub))
         menu.Controls.OfType(Of Button)().First(Function(b) b.Tag Is GetType(Mainte114)).PerformClick()
         Assert.True(modal)
+        Assert.True(menu.Enabled)
         Assert.Equal(-1, RunMode)
         menu.Controls.OfType(Of Button)().First(Function(b) b.Tag Is GetType(CarePrint01)).PerformClick()
         Dim f As CarePrint01 = Application.OpenForms.OfType(Of CarePrint01)().First()
