@@ -14,7 +14,6 @@ Public Class Demand01Tests
 
         ' The first preview asks for the printer.
         CurrentPrinterName = ""
-        AcceptPrinterDialog()
         Preview(f.Button104)
         Assert.NotEqual("", CurrentPrinterName)
         Assert.Equal({"1 " & Suzuki, "1 " & Yamada}, Pages)

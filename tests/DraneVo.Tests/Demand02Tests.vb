@@ -10,7 +10,6 @@ Public Class Demand02Tests
         ' 佐藤 (no data) comes first in kana order and gets no receipt. The first preview asks for
         ' the printer.
         CurrentPrinterName = ""
-        AcceptPrinterDialog()
         Preview(f.Button104)
         Assert.Equal({"1 " & Suzuki, "1 " & Yamada}, Pages)
         Assert.Equal("1/2", f.TextBox1.Text)

@@ -53,21 +53,6 @@ Public MustInherit Class BillingTest
         Pump()
     End Sub
 
-    ''' <summary>Presses the OK button of the next printer dialog.</summary>
-    Protected Shared Sub AcceptPrinterDialog()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each d As Form In Application.OpenForms
-                                   If d.GetType().Name = "DialogForm" AndAlso d.Visible AndAlso d.AcceptButton IsNot Nothing Then
-                                       t.Stop()
-                                       CType(d.AcceptButton, Button).PerformClick()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     Protected Shared Sub ClickToolBar(ByVal bar As ToolBar, ByVal b As ToolBarButton)
         bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(b)})
     End Sub
