@@ -157,8 +157,9 @@ Namespace Global.GrapeCity.Win.Input
     End Class
 
     ' A masked box. With a Format, Text is the whole mask with its literals and PromptChar in the
-    ' places not filled ("2024/03/  "), and Value the characters entered without the literals
-    ' ("202403"); setting either fills the places in order. Without a Format both are the plain text.
+    ' places not filled ("2024/03/  "), or "" while none is filled, and Value the characters entered
+    ' without the literals ("202403"); setting either fills the places in order. Without a Format
+    ' both are the plain text.
     Public Class Mask
         Inherits MaskedTextBox
         Implements System.ComponentModel.ISupportInitialize
