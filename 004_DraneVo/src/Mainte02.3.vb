@@ -437,6 +437,12 @@ ErrorHandle:
 
     End Sub
 
+    ' Every run of the document, the preview's print button's too, starts at the first page.
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        page = 1
+        PrtPos = 1
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim dataOffset As Single

@@ -145,6 +145,11 @@ Partial Public Class Mainte03
         End If
     End Sub
 
+    ' Every run of the document, the preview's print button's too, starts at the first page.
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        page = 1
+    End Sub
+
     ''' <summary>
     ''' Prints LINEMAX offices a page in the order on screen, two lines each: number, name,
     ''' telephone and fax; postal code, address and support number. The text goes through

@@ -70,11 +70,20 @@ Public Class Mainte03Tests
         Assert.Equal("2 あおば支援 / 1", Shown(f))
         ' One page, drawn into the preview also when the printer is chosen first.
         CurrentPrinterName = ""
+        ' The preview's print button then prints that page from the first.
         Dim pages As Integer = 0
-        AddHandler f.PrintDocument1.PrintPage, Sub(s As Object, e As Drawing.Printing.PrintPageEventArgs) pages += If(e.HasMorePages OrElse Not f.PrintDocument1.PrintController.IsPreview, 10, 1)
-        AddHandler f.PrintDocument1.EndPrint, Sub() f.BeginInvoke(New MethodInvoker(AddressOf f.PrintPreviewDialog1.Close))
+        Dim printed As New List(Of Object)
+        AddHandler f.PrintDocument1.PrintPage, Sub(s As Object, e As Drawing.Printing.PrintPageEventArgs)
+                                                   If f.PrintDocument1.PrintController.IsPreview Then pages += If(e.HasMorePages, 10, 1) Else printed.Add(f.GetType().GetField("page", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                               End Sub
+        AddHandler f.PrintDocument1.EndPrint, Sub() f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                         Dim bar As ToolBar = f.PrintPreviewDialog1.Controls.OfType(Of ToolBar)().First()
+                                                                                         If printed.Count = 0 Then bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                                                                         f.PrintPreviewDialog1.Close()
+                                                                                     End Sub))
         f.Button114.PerformClick()
         Assert.Equal(1, pages)
+        Assert.Equal(New Object() {2}, printed.ToArray())
         ' All is saved, so closing asks nothing.
         f.Close()
         Pump()
