@@ -174,8 +174,6 @@ Partial Public Class CarePrint11
         Ystep = 6
         YLineMax = 26
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
-        ' Ａ４横は横長の用紙として渡す（Mono はプレビューで Landscape を見ず、印刷では回してしまう）
-        PrintDocument1.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 1169, 827)
 
         GetCal(CurrentYear, NowMonth, 1)
         SetArray()
@@ -190,16 +188,14 @@ Partial Public Class CarePrint11
 
         Select Case sw
             Case 1
-                PreviewFlag = True
+                SetPrinter(PrintDocument1, True)
                 PrintPreviewControl1.InvalidatePreview()
             Case 2
                 If MsgBox("プリンターで印刷します。", 1 + 64, "印刷") = MsgBoxResult.Cancel Then
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                PreviewFlag = False
-                ' プレビューの後も印刷はプリンターへ
-                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                SetPrinter(PrintDocument1, False)
                 PrintDocument1.Print()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select

@@ -194,8 +194,6 @@ Partial Public Class CarePrint12
         Ystep = 4.6
         Yrange = Ystep * 33
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
-        ' Ａ４横は横長の用紙として渡す（Mono はプレビューで Landscape を見ず、印刷では回してしまう）
-        PrintDocument1.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 1169, 827)
 
         If StartHelper > EndHelper Then
             wReading = StartHelper
@@ -221,7 +219,7 @@ Partial Public Class CarePrint12
 
         Select Case sw
             Case 1
-                PreviewFlag = True
+                SetPrinter(PrintDocument1, True)
                 PrintPreviewControl1.InvalidatePreview()
             Case 2
                 If pageMax = 0 Then Exit Sub
@@ -229,9 +227,7 @@ Partial Public Class CarePrint12
                     Exit Sub
                 End If
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                PreviewFlag = False
-                ' プレビューの後も印刷はプリンターへ
-                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                SetPrinter(PrintDocument1, False)
                 PrintDocument1.Print()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select
