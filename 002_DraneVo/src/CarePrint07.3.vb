@@ -313,27 +313,14 @@ Partial Public Class CarePrint07
     Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number102.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindUserName(Number102, ComboBox103)
+            FindName(dsUser.利用者, "利用者名・漢字", Number102, ComboBox103)
         End If
     End Sub
     Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number104.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindUserName(Number104, ComboBox105)
+            FindName(dsUser.利用者, "利用者名・漢字", Number104, ComboBox105)
         End If
-    End Sub
-    ' 番号から利用者名を探してコンボに表示する（選択も移る）
-    Private Sub FindUserName(ByVal nb As GrapeCity.Win.Input.Number, ByVal cb As ComboBox)
-        Dim dr As DataRow = Nothing
-        If Not nb.Value Is Nothing Then
-            dr = Me.dsUser.利用者.Rows.Find(nb.Value)
-        End If
-        If dr Is Nothing Then
-            cb.Text = ""
-        Else
-            cb.Text = dr.Item("利用者名・漢字") & ""
-        End If
-        cb.Focus()
     End Sub
 
     Private Sub Number106_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number106.ValueChanged

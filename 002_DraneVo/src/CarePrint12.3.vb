@@ -313,27 +313,14 @@ Partial Public Class CarePrint12
     Private Sub Number102_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number102.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindHelperName(Number102, ComboBox103)
+            FindName(dsHelper.ヘルパー, "ヘルパー員漢字", Number102, ComboBox103)
         End If
     End Sub
     Private Sub Number104_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number104.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindHelperName(Number104, ComboBox105)
+            FindName(dsHelper.ヘルパー, "ヘルパー員漢字", Number104, ComboBox105)
         End If
-    End Sub
-    ' 番号からヘルパー員名を探してコンボに表示する（選択も移る）
-    Private Sub FindHelperName(ByVal nb As GrapeCity.Win.Input.Number, ByVal cb As ComboBox)
-        Dim dr As DataRow = Nothing
-        If Not nb.Value Is Nothing Then
-            dr = Me.dsHelper.ヘルパー.Rows.Find(nb.Value)
-        End If
-        If dr Is Nothing Then
-            cb.Text = ""
-        Else
-            cb.Text = dr.Item("ヘルパー員漢字") & ""
-        End If
-        cb.Focus()
     End Sub
 
     Private Sub Number106_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Number106.ValueChanged

@@ -34,26 +34,14 @@ Partial Public Class CarePrint14
     Private Sub Number103_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number103.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindUserName(Number103, ComboBox104)
+            FindName(dsUser.利用者, "利用者名・漢字", Number103, ComboBox104)
         End If
     End Sub
     Private Sub Number105_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Number105.KeyPress
         If e.KeyChar = vbCr Then
             e.Handled = True
-            FindUserName(Number105, ComboBox106)
+            FindName(dsUser.利用者, "利用者名・漢字", Number105, ComboBox106)
         End If
-    End Sub
-    Private Sub FindUserName(ByVal nb As GrapeCity.Win.Input.Number, ByVal cb As ComboBox)
-        Dim dr As DataRow = Nothing
-        If Not nb.Value Is Nothing Then
-            dr = Me.dsUser.利用者.Rows.Find(nb.Value)
-        End If
-        If dr Is Nothing Then
-            cb.Text = ""
-        Else
-            cb.Text = dr.Item("利用者名・漢字") & ""
-        End If
-        cb.Focus()
     End Sub
 
     ' 利用者名を選ぶとその番号を表示する

@@ -475,6 +475,23 @@ Module Module5
     End Function
 
     ''' <summary>
+    ''' Shows in cb the name (column name) of the row of table numbered as nb's value, or nothing
+    ''' when there is none, and moves to cb.
+    ''' </summary>
+    Public Sub FindName(ByVal table As DataTable, ByVal name As String, ByVal nb As GrapeCity.Win.Input.Number, ByVal cb As ComboBox)
+        Dim dr As DataRow = Nothing
+        If Not nb.Value Is Nothing Then
+            dr = table.Rows.Find(nb.Value)
+        End If
+        If dr Is Nothing Then
+            cb.Text = ""
+        Else
+            cb.Text = dr.Item(name) & ""
+        End If
+        cb.Focus()
+    End Sub
+
+    ''' <summary>
     ''' Reads a "yyyy/mm/dd" text into MakeYear, MakeMonth and MakeDay; a text that is no date leaves
     ''' them as they were.
     ''' </summary>
