@@ -59,7 +59,7 @@ Public MustInherit Class SlipTest
 
     ''' <summary>Clicks button n of the preview's toolbar.</summary>
     Protected Shared Sub Tool(ByVal bar As ToolBar, ByVal n As Integer)
-        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(n))})
+        Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(n)))
     End Sub
 
     ''' <summary>The pages of each job the document sends to the printer.</summary>

@@ -66,7 +66,7 @@ Public MustInherit Class CalendarTest
 
     ''' <summary>Presses Enter in the box c.</summary>
     Protected Shared Sub Enter(ByVal c As Control)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
+        Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>The colour drawn most in the box x, y (mm) w by h of page b, other than white and grey.</summary>

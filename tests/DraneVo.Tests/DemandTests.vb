@@ -54,7 +54,7 @@ Public MustInherit Class BillingTest
     End Sub
 
     Protected Shared Sub ClickToolBar(ByVal bar As ToolBar, ByVal b As ToolBarButton)
-        bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(b)})
+        Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(b))
     End Sub
 
     Protected Const Suzuki As String = "鈴木花子 身体介護１ 244x12=2928 2928/2928"

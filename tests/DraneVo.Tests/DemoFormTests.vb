@@ -18,7 +18,7 @@ Public Class DemoFormTests
         Dim expected As New List(Of String)
         For i As Integer = 1 To 13
             Dim link As LinkLabel = links(i - 1)
-            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+            Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
             expected.Add("demo" & Format(i, "00") & ".exe")
             Assert.Equal(expected.ToArray(), File.ReadAllLines("demo.log"))
         Next

@@ -23,7 +23,7 @@ Public Class Entry01Tests
 
     Private Shared Sub Press(ByVal f As Entry01, ByVal mrow As Integer, ByVal col As Integer, ByVal row As Integer)
         f.mrs101.ActivePosition = New GrapeCity.Win.ElTabelle.MPosition(mrow, col, row)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.mrs101, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(f.mrs101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>Types a value into a cell and leaves it, as LeaveCell then sees it.</summary>
@@ -221,7 +221,7 @@ Public Class Entry01Tests
         Dim f As Entry01 = Open()
         f.Button103.PerformClick()
         Assert.True(f.ListBox103.Visible)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.mrs101, New Object() {EventArgs.Empty})
+        Raise(f.mrs101, "OnClick", EventArgs.Empty)
         Assert.False(f.ListBox103.Visible)
         f.Button103.PerformClick()
         Assert.True(f.ListBox103.Visible)

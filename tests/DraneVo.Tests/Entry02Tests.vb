@@ -54,9 +54,9 @@ Public MustInherit Class VisitTest
 
     Protected Shared Sub Key(ByVal c As Control, ByVal k As Keys)
         If k = Keys.Enter Then
-            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {New KeyPressEventArgs(ChrW(13))})
+            Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Else
-            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {New KeyEventArgs(k)})
+            Raise(c, "OnKeyDown", New KeyEventArgs(k))
         End If
     End Sub
 

@@ -65,11 +65,6 @@ Public MustInherit Class MonthDataTest
         Return False
     End Function
 
-    ''' <summary>Raises a protected On... event method of c, as the user's action does.</summary>
-    Protected Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Picks day d in the month calendar.</summary>
     Protected Shared Sub Pick(ByVal c As MonthCalendar, ByVal d As Date)
         Raise(c, "OnDateSelected", New DateRangeEventArgs(d, d))

@@ -154,15 +154,14 @@ Public Class MailXferTests
     Public Sub DayAndMonthTakeEffectOnEnterAndOutOfRangeOnesAreRefused()
         Dim f As New MailXfer
         f.Show()
-        Dim enter As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         f.Edit102.Text = CStr(Today.Day Mod 28 + 1)
-        enter.Invoke(f.Edit102, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(f.Edit102, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(New String() {"1 田中太郎 08:00 ～ 09:00 身体介護１ 1"}, Rows(f))
         f.Edit102.Text = "32"
-        enter.Invoke(f.Edit102, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(f.Edit102, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(CStr(Today.Day Mod 28 + 1), f.Edit102.Text)
         f.Combo101.Text = "13"
-        enter.Invoke(f.Combo101, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(f.Combo101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(CStr(Today.Month), f.Combo101.Text)
         Assert.Equal(1, f.Sheet1.MaxRows)
     End Sub

@@ -33,10 +33,6 @@ Public Class Mainte01Tests
         Return fi.GetValue(f)
     End Function
 
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
-    End Sub
-
     Private Sub Dialogs_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dialogs.Tick
         For Each d As Form In Application.OpenForms
             If d.Visible AndAlso d.Text.EndsWith("名検索") Then

@@ -78,7 +78,7 @@ Public Class Mainte03Tests
                                                End Sub
         AddHandler f.PrintDocument1.EndPrint, Sub() f.BeginInvoke(New MethodInvoker(Sub()
                                                                                          Dim bar As ToolBar = f.PrintPreviewDialog1.Controls.OfType(Of ToolBar)().First()
-                                                                                         If printed.Count = 0 Then bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                                                                         If printed.Count = 0 Then Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(0)))
                                                                                          f.PrintPreviewDialog1.Close()
                                                                                      End Sub))
         f.Button114.PerformClick()

@@ -38,7 +38,7 @@ Public Class StartTests
         Dim pw As New InpPW
         pw.Show()
         pw.Edit101.Text = "wrong"
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pw.Edit101, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(pw.Edit101, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(New String() {"パスワードが間違っています！！"}, Messages.ToArray())
         Assert.True(pw.Visible)
 

@@ -112,6 +112,11 @@ Public MustInherit Class ProgramTest
         Return New List(Of Drawing.Bitmap)(Array.ConvertAll(pc.GetPreviewPageInfo(), Function(p) CType(p.Image, Drawing.Bitmap)))
     End Function
 
+    ''' <summary>Raises a protected On... event method of c, as the user's action does.</summary>
+    Protected Shared Sub Raise(ByVal c As Object, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     ''' <summary>Lets the forms handle their pending messages and events.</summary>
     Public Shared Sub Pump()
         For i As Integer = 1 To 5
