@@ -135,7 +135,6 @@ Partial Public Class Mainte03
         PrintDocument1.PrinterSettings.PrinterName = CurrentPrinterName
         PrintDocument1.DefaultPageSettings.Landscape = False
         pageMax = (DataView101.Count + LINEMAX - 1) \ LINEMAX
-        page = 1
         If sw = False Then
             ShowPreview(PrintPreviewDialog1)
         ElseIf MsgBox("プリンターで印刷します。", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "印刷") = MsgBoxResult.Ok Then
