@@ -213,6 +213,18 @@ Namespace Global.GrapeCity.Win.Input
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        ' Typing into an empty box, entered by key or click, starts at its first place; Mono's box
+        ' keeps the caret where the last typing ended or the click fell, and drops or scatters the keys.
+        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If Value = "" Then [Select](0, 0)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If Value = "" Then [Select](0, 0)
+        End Sub
+
         ' Mono's box takes each key itself once a mask is set and raises no KeyPress: the event
         ' comes first, and a key its handler takes goes no further.
         Public Shadows Event KeyPress As KeyPressEventHandler
