@@ -416,13 +416,13 @@ Partial Public Class Demand01
 
         NowUserCount = 1
         wUserMax = 0
-        ' This is a counting pass. DataCheck reads NowUserCount, and only clients with a positive
-        ' result are counted. PrintPage walks the positions up to the last client with data and
-        ' skips the others. Example: a range of 5 clients where the 1st, 2nd and 4th have data
-        ' gives PrintUserMax 4 and pageMax 3.
+        ' This is a counting pass. DataCheck and SetArray read NowUserCount, and only clients whose
+        ' bill has something to print are counted, as PrintPage prints them. PrintPage walks the
+        ' positions up to the last client with data and skips the others. Example: a range of 5
+        ' clients where the 1st, 2nd and 4th have data gives PrintUserMax 4 and pageMax 3.
         Do While NowUserCount <= PrintUserMax
             JigyosyoRec = DataCheck()
-            If JigyosyoRec > 0 Then
+            If JigyosyoRec > 0 AndAlso SetArray() > 0 Then
                 wUserMax = wUserMax + 1
                 wLastUser = NowUserCount
             End If

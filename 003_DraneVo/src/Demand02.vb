@@ -482,11 +482,12 @@ Partial Public Class Demand02
         NowUserCount = 1
         x = 0
 
-        ' Counts the users in the range for whom DataCheck returns a positive value. DataCheck is
-        ' called once per position as NowUserCount advances. wLast keeps the last such position.
+        ' Counts the users in the range for whom DataCheck and SetArray return a positive value, as
+        ' PrintPage prints them. They are called once per position as NowUserCount advances. wLast
+        ' keeps the last such position.
         While NowUserCount <= PrintUserMax
             i = DataCheck()
-            If i > 0 Then
+            If i > 0 AndAlso SetArray() > 0 Then
                 x = x + 1
                 wLast = NowUserCount
             End If

@@ -129,6 +129,29 @@ Public Class DemandTests
         Assert.NotEqual(Line(without(1), 3, LMargin + 155, 10), Line(withOther(1), 3, LMargin + 155, 10))
     End Sub
 
+    <Fact>
+    Public Sub AClientWithOnlyOtherChargesIsCountedOnlyWhileTheyArePrinted()
+        ' 佐藤's only visit is an uninsured charge, 500 once.
+        Sql("INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES (2026, 11, 3, 1, 0, 0, 500);" &
+            "INSERT INTO 利用者実績 (年, 月, 利用者番号, 番号, 実績合計) VALUES (2026, 11, 3, 1, 1);")
+        Dim b As New Demand01
+        Open(b, b.PrintDocument1, b.Combo101)
+        Dim r As New Demand02
+        Open(r, r.PrintDocument1, r.Combo101)
+        CountedOnlyWhilePrinted(b.Button104, b.Button1, b.CheckBox111, b.TextBox1)
+        CountedOnlyWhilePrinted(r.Button104, r.Button1, r.CheckBox110, r.TextBox1)
+    End Sub
+
+    Private Sub CountedOnlyWhilePrinted(ByVal look As Button, ByVal back As Button, ByVal other As CheckBox, ByVal pageBox As TextBox)
+        Preview(look)
+        Assert.Equal("1/3", pageBox.Text)
+        back.PerformClick()
+        other.Checked = False
+        Preview(look)
+        Assert.Equal("1/2", pageBox.Text)
+        Assert.Equal({"1 " & Suzuki, "1 " & Yamada}, Pages)
+    End Sub
+
     ''' <summary>The dark pixels of detail row i of page b, from x mm for w mm, as a number.</summary>
     Private Shared Function Line(ByVal b As Drawing.Bitmap, ByVal i As Integer, Optional ByVal x As Single = 0, Optional ByVal w As Single = 210) As Integer
         Dim k As Double = Drawing.Graphics.FromImage(b).DpiX / 25.4
