@@ -170,10 +170,13 @@ Namespace Global.GrapeCity.Win.Input
         Public Property TextVAlign As AlignVertical
         Public ReadOnly Property Shortcuts As New Shortcuts
 
+        ' A box with a Format has fixed places (dates, times, postal codes): a typed key takes the
+        ' place at the caret, as in a filled box that has no room to insert.
         Public WriteOnly Property Format As MaskFormat
             Set(ByVal v As MaskFormat)
                 mFormat = v
                 MyBase.Mask = v.ToMask()
+                InsertKeyMode = InsertKeyMode.Overwrite
             End Set
         End Property
 
