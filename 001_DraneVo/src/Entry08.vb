@@ -151,7 +151,7 @@ Partial Public Class Entry08
                     Kadou(MaxR - 1, kind - 1, 2) = Kadou(MaxR - 1, kind - 1, 2) + kadouh
                     Tanka(MaxR - 1, kind - 1, 2) = HelperPayment(2, kind - 1)
                     Kingaku(MaxR - 1, kind - 1, 2) = Kaisu(MaxR - 1, kind - 1, 2) * Tanka(MaxR - 1, kind - 1, 2) * rate
-                ElseIf hm2 >= Zone(1, 0) And tm2 <= Zone(1, 1) And (hm2 >= Zone(2, 0) And tm2 <= Zone(2, 1)) Then
+                ElseIf (hm2 >= Zone(1, 0) And tm2 <= Zone(1, 1)) Or (hm2 >= Zone(2, 0) And tm2 <= Zone(2, 1)) Then
                     Call TimeCalc(hm2, tm2, tm1, tm2, kadouh, rate)
                     Kaisu(MaxR - 1, kind - 1, 1) = Kaisu(MaxR - 1, kind - 1, 1) + jisseki
                     Kadou(MaxR - 1, kind - 1, 1) = Kadou(MaxR - 1, kind - 1, 1) + kadouh
