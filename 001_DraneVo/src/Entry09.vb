@@ -13,6 +13,7 @@ Partial Public Class Entry09
     Private maxPage As Integer
     Private wNarabekaeSW As Integer
     Private QuitFlag As Boolean            '高速化対応
+    Private BaseMgn As System.Drawing.Printing.Margins
 
     Friend WithEvents Label100 As System.Windows.Forms.Label
     Friend WithEvents Combo201 As GrapeCity.Win.Input.Combo
@@ -163,9 +164,12 @@ Partial Public Class Entry09
         PrintPreviewDialog1.Document.DefaultPageSettings.Landscape = True        '印刷の向きを横にする
         PrintPreviewDialog1.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen        '画面中央に設定
         PrintPreviewDialog1.BringToFront()                                       '最前面表示
-        LeftMgn = PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Left                      'プリント位置のデフォルト値をセットする
-        TopMgn = PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Top
-        ' The stored offsets are added on top of the document's current margins.
+        If BaseMgn Is Nothing Then
+            BaseMgn = PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Clone()
+        End If
+        LeftMgn = BaseMgn.Left                      'プリント位置のデフォルト値をセットする
+        TopMgn = BaseMgn.Top
+        ' The stored offsets are added on top of the document's original margins.
         PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Left = CInt(LeftMgn + LeftMargin)
         PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Top = CInt(TopMgn + TopMargin)
         PrintPreviewDialog1.Document.DefaultPageSettings.Margins.Right = 0
@@ -217,6 +221,11 @@ Partial Public Class Entry09
         If Page > maxPage Then
             Page = 1
         End If
+
+        Font10.Dispose()
+        Font12.Dispose()
+        Font16.Dispose()
+        sr.Dispose()
 
     End Sub
 
@@ -494,6 +503,8 @@ Partial Public Class Entry09
                             Else
                                 Code = DataView5(0).Item("介護種類")
                             End If
+                        Else
+                            Code = 0
                         End If
 
                         ' Units are grossed up by the co-payment fraction. For example, 単位数 100 at
@@ -654,6 +665,8 @@ Partial Public Class Entry09
                             Else
                                 Code = DataView5(0).Item("介護種類")
                             End If
+                        Else
+                            Code = 0
                         End If
                         Suuryou = CInt(Tannisuu / Wariai)                    'ヘルパー員給与計算用に
                         Uriage(1) += Suuryou * Zaihou
