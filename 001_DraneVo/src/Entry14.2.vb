@@ -258,7 +258,7 @@ Partial Public Class Entry14
                     Else
                         userNo = CInt(DataView1(i)("利用者番号"))
                     End If
-                    startValue = CInt(startTime)
+                    startValue = GridTime(CInt(startTime))
 
                     ' Keeps earlier lanes ordered by their last end time before first-fit
                     ' placement. With two lanes, num is 0 and nothing is reordered.
@@ -277,7 +277,7 @@ Partial Public Class Entry14
                                 endTimes(j, slotCount(j)) = endTime
                                 helperNos(j, slotCount(j)) = helperNo
                                 userNos(j, slotCount(j)) = userNo
-                                lastEnd(j) = CInt(endTime)
+                                lastEnd(j) = GridTime(CInt(endTime))
                                 slotCount(j) = slotCount(j) + 1
                                 placed = 1
                                 Exit For
@@ -289,7 +289,7 @@ Partial Public Class Entry14
                         endTimes(laneCount, slotCount(laneCount)) = endTime
                         helperNos(laneCount, slotCount(laneCount)) = helperNo
                         userNos(laneCount, slotCount(laneCount)) = userNo
-                        lastEnd(laneCount) = CInt(endTime)
+                        lastEnd(laneCount) = GridTime(CInt(endTime))
                         slotCount(laneCount) = slotCount(laneCount) + 1
                         laneCount = laneCount + 1
                     End If
@@ -572,6 +572,17 @@ Partial Public Class Entry14
         StartCal = Weekday(day, FirstDayOfWeek.Sunday)
         Me.DayMax = cal.getdaysinMonth(yy, mm)
     End Sub
+
+    ''' <summary>
+    ''' Returns an HHMM value on the grid's day, where times before 06:00 belong to the night after
+    ''' the day, so 0100 becomes 2500.
+    ''' </summary>
+    Private Function GridTime(ByVal hhmm As Integer) As Integer
+        If hhmm < 600 Then
+            Return hhmm + 2400
+        End If
+        Return hhmm
+    End Function
 
     ''' <summary>
     ''' A click on the form or the sheet closes the open month calendar.
