@@ -158,7 +158,7 @@ Partial Public Class Entry15
             itempass1 = 0
             itempass3 = 0
             Do
-                If IsDBNull(DataView2.Item(0).Item(itempass3 + 6)) Then
+                If IsDBNull(DataView2.Item(tbl_cnt).Item(itempass3 + 6)) Then
                     datacheck = 0
                 Else
                     datacheck = CInt(DataView2.Item(tbl_cnt).Item(itempass3 + 6))
@@ -411,7 +411,7 @@ Partial Public Class Entry15
             itempass1 = 0
             itempass3 = 0
             Do
-                If IsDBNull(DataView3.Item(0).Item(itempass3 + 6)) Then
+                If IsDBNull(DataView3.Item(tbl_cnt).Item(itempass3 + 6)) Then
                     datacheck = 0
                 Else
                     datacheck = CInt(DataView3.Item(tbl_cnt).Item(itempass3 + 6))
