@@ -392,6 +392,11 @@ Partial Public Class CarePrint07
         DrawMidStr(e, Youbi(5), x + (34 * 5), y, 0, 34, Ystep, 10, 0, 0)
         DrawMidStr(e, Youbi(6), x + (34 * 6), y, 0, 34, Ystep, 10, 1, 0)
 
+        myPen.Dispose()
+        myPen2.Dispose()
+        myBrush.Dispose()
+        myBackGround.Dispose()
+
     End Sub
 
     Private Sub DrawHeader(ByVal e As PrintPageEventArgs, ByVal x As Single, ByVal y As Single, _
