@@ -232,6 +232,9 @@ Partial Public Class CarePrint11
             ' Wrap after the seventh label so the weekday names cycle for the whole month.
             If j = 7 Then j = 0
         Next i
+        aPen.Dispose()
+        bPen.Dispose()
+        cPen.Dispose()
     End Sub
     Private Sub DrawData(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal x As Single, ByVal y As Single, ByVal Lcnt As Integer)
         Dim i As Integer
