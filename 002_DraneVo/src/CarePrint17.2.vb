@@ -27,7 +27,7 @@ Partial Public Class CarePrint17
         Dim t As Integer
         Dim totalrow As Integer
 
-        ' Holds at most 51 distinct client numbers, at indexes 0 to 50, for one helper.
+        ' Starts with room for 51 distinct client numbers for one helper, and grows when more are found.
         Dim usercolumn(50) As String
         Dim j As Integer = 0
         Dim wUsercnt As Integer
@@ -95,6 +95,9 @@ Partial Public Class CarePrint17
                                     End If
                                 Next t
                                 If rFlg = 0 Then
+                                    If wUsercount > UBound(usercolumn) Then
+                                        ReDim Preserve usercolumn(wUsercount * 2)
+                                    End If
                                     usercolumn(wUsercount) = UserNum
                                     wUsercount = wUsercount + 1
                                     j = UserNum
