@@ -661,5 +661,9 @@ Module Module2
             Ystart = y + p * Ystep + 57.0F + 4.5F
             DrawMidStr(e, jisseki, Xstart, Ystart, Margin, h, var, StartRow, StartWYouby, 0)      '実績
         Next
+
+        Pn.Dispose()
+        PnW.Dispose()
+        Pnd.Dispose()
     End Sub
 End Module
