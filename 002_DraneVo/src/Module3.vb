@@ -603,6 +603,9 @@ Module Module3
         x1 = x + 68
         DrawMidStr(e, txt, x1, y1, deg, line_long, x2, fs, dgun, 0)
 
+        ps1.Dispose()
+        ps2.Dispose()
+
     End Sub
 
 End Module
