@@ -147,6 +147,9 @@ Module Module4
             hh = 10
             e.Graphics.DrawRectangle(p16p, x1, y1, ww, hh)
         End If
+        p16.Dispose()
+        p16b.Dispose()
+        p16p.Dispose()
 
 
         Dim Title As String
