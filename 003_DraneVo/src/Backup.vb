@@ -51,7 +51,7 @@ Public Class Backup
         Cursor.Current = Cursors.WaitCursor
         src = "DATA\*.*"
         dst = SaveFolderName & "\DATA"
-        MkDir(dst)
+        If Not System.IO.Directory.Exists(dst) Then MkDir(dst)
         dst = dst & "\*.*"
         ' For folder E:\Bk this gives "Xcopy" DATA\*.* "E:\Bk\DATA\*.*" /S /Y, copying subfolders
         ' and overwriting without asking; DATA is relative to the current directory.
@@ -64,9 +64,10 @@ Public Class Backup
         Exit Sub
 
 L0:
-        ' Any error resumes at the next statement, so an existing DATA folder at MkDir does not
-        ' stop the copy.
-        Resume Next
+        ' An existing DATA folder is reused; any other error ends the backup and is reported.
+        Cursor.Current = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "バックアップ")
+        Exit Sub
     End Sub
 
     Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
@@ -75,7 +76,9 @@ L0:
 
     Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
 
-        SaveFolderName = SetFolderSub()
+        Dim wFolder As String = SetFolderSub()
+        If wFolder = "" Then Exit Sub
+        SaveFolderName = wFolder
         DataBackupPath = SaveFolderName
         Edit1.Text = DataBackupPath
     End Sub
