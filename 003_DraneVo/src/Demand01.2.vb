@@ -548,9 +548,9 @@ Partial Public Class Demand01
                             DrawDetail(e, TempX, TempY, NowLineCount - 1)
                         End If
 
-                        ' At the last row of a page, the row number is moved forward before
-                        ' leaving. The next call then starts on a header row.
-                        If (NowLineCount - 1) Mod YLineMax = YLineMax - 1 Then
+                        ' At the last row of a page, unless it is the client's last row, the row number is moved
+                        ' forward before leaving. The next call then starts on a header row.
+                        If (NowLineCount - 1) Mod YLineMax = YLineMax - 1 AndAlso NowLineCount < LineCount Then
                             NowLineCount = NowLineCount + 1
                             fistFlag = 1
                             e.HasMorePages = True
