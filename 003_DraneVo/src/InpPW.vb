@@ -28,6 +28,7 @@ Public Class InpPW
             TextBox101.Focus()
 
         Else
+            QuitFlag = True
             Me.Close()
 
         End If
@@ -47,8 +48,7 @@ Public Class InpPW
     '終了処理（サブルーチン）
     Private Sub QuitSub()
 
-        ' Unless QuitFlag is True, InputPassWord is cleared on every close, including the Closed
-        ' event after a match.
+        ' Unless QuitFlag is True, InputPassWord is cleared on every close.
         If QuitFlag = True Then
             Exit Sub
         End If
@@ -75,6 +75,7 @@ Public Class InpPW
                     TextBox101.Focus()
 
                 Else
+                    QuitFlag = True
                     Me.Close()
 
                 End If
