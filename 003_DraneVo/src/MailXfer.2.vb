@@ -688,6 +688,7 @@ Err_SMgr0801013:
 
         intKazu3 = Me.DataView3.Count
         If intKazu3 = 0 Then
+            MaxData = 0
             Me.Sheet1.MaxRows = 0
             Exit Sub
         End If
@@ -696,7 +697,7 @@ Err_SMgr0801013:
 
         ' Rows are written by index up to this bound. MaxRows is trimmed to the real row count at
         ' the end.
-        Me.Sheet1.MaxRows = 200
+        Me.Sheet1.MaxRows = MaxData
 
         If MaxData > 0 Then
             gridRIndex = 0
