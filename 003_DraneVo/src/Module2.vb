@@ -843,6 +843,9 @@ Module Module2
             dy = y + i * Ystep + 57 + 4.5
             Call DrawMidStr(e, SyufunNOW, w1, dy, w2, w3, w4, FontSize, Font, 0)
         Next i
+        myPen.Dispose()
+        myHPen.Dispose()
+        myKeyPen.Dispose()
         ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 	End Sub
 	
