@@ -764,5 +764,7 @@ Module Module3
         tx = x + 68
         '********************************************************
         DrawMidStr(e, wk, tx, ty, tw, cx, cy, size, mode, 0)
+        pn.Dispose()
+        pb.Dispose()
     End Sub
 End Module
