@@ -234,6 +234,9 @@ Module Module4
             DrawMidStr(e, head, hx, hy, rotate, length, wy, fontSize, fontStyle, 1)
         End If
 
+        hp.Dispose()
+        vp.Dispose()
+        gryp.Dispose()
     End Sub
 
 End Module
