@@ -156,7 +156,7 @@ Module Module1
         Dim nm As String
     End Structure
 
-    Public NENGOMEI() As String = {"明治", "大正", "昭和", "平成"}       '年号
+    Public NENGOMEI() As String = {"明治", "大正", "昭和", "平成", "令和"}       '年号
 
     ''' <summary>
     ''' 2 x 4 x 2 = 16 strings. SysSave writes them as eight lines of two comma-separated values.

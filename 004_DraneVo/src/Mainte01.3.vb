@@ -52,10 +52,13 @@ Partial Public Class Mainte01
 
         Exit Sub
 ErrorHandle:
-        ' Only error 5 keeps the form open with an error message. Any other error ends the sub
-        ' without disposing anything.
+        ' Any error keeps the form open with an error message.
         If Err.Number = 5 Then
             DupIndex()
+            QuitFlag = False
+            ErrFlag = True
+        Else
+            MsgBox(Err.Description, 16, "エラー！！")
             QuitFlag = False
             ErrFlag = True
         End If
@@ -802,6 +805,8 @@ ECode:
                 '２００６年末　官報告示資料を基に訂正
 
                 bYear = bYear - 1988
+            Case 5
+                bYear = bYear - 2018
 
         End Select
 
