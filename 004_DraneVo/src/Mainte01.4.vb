@@ -433,7 +433,7 @@ L0:
         Else
             If DataErrorCheck = 0 Then DataErrorCheck = 2
         End If
-        If Mask113.Value = "" Or Mask113.Value = "00000000" Then
+        If Mask113.Value = "" Or Mask113.Value = "00000000" Or Mask113.Value = "00000101" Then
             If DataErrorCheck = 0 Then DataErrorCheck = 2
         End If
 
@@ -445,8 +445,8 @@ L0:
         If Number117.Value = 0 Then DataErrorCheck = 1
         If Edit118.TextLength = 0 Then DataErrorCheck = 1
         If Edit120.TextLength = 0 Then DataErrorCheck = 1
-        If Mask122.Value = "" Or Mask122.Value = "000000" Then DataErrorCheck = 1
-        If Mask124.Value = "" Or Mask124.Value = "000000" Then DataErrorCheck = 1
+        If Mask122.Value = "" Or Mask122.Value = "000000" Or Mask122.Value = "000001" Then DataErrorCheck = 1
+        If Mask124.Value = "" Or Mask124.Value = "000000" Or Mask124.Value = "000001" Then DataErrorCheck = 1
         Dim bi As Boolean = False
         For ix = 0 To 6
             If ComboBox126.Text = hkItem(ix) Then bi = True : Exit For
