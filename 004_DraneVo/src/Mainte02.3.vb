@@ -138,6 +138,7 @@ Partial Public Class Mainte02
                     Input(1, saveVal(dspage, dspos))
                 Next dspos
             Next dspage
+            wcond = 0
 
             BindingContext(DataView101).AddNew()
 
@@ -229,6 +230,7 @@ ErrorHandle:
                 saveVal(dspage, dspos) = 0
                 Resume Next
             Case Else
+                FileClose(1)
                 RtCode = MsgBox("データに問題があり変換ができません！！", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "エラー！")
                 Cursor.Current = Cursors.Default
 
@@ -314,7 +316,7 @@ ErrorHandle:
 
 ErrorHandle:
         ' Error 5 during the save is reported as a wrong helper number and skips the disposal. Any
-        ' other error ends QuitSub without a message.
+        ' other error is shown with its description and also skips the disposal.
         Select Case Err.Number
             Case 5
                 DupIndex()
@@ -323,6 +325,10 @@ ErrorHandle:
                 Exit Sub
 
             Case Else
+                RtCode = MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "エラー！")
+                QuitFlag = False
+                ErrFlag = True
+                Exit Sub
 
         End Select
 
