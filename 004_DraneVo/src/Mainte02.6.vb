@@ -89,9 +89,9 @@ Partial Public Class Mainte02
               Microsoft.VisualBasic.Right("00" & CStr(d), 2)        '日付を再設定
             wError = 1
         End If
-        ' Only the range 1 to 31 is checked here. A day such as 31 in a 30-day month passes, and
-        ' WarekiConv then returns an empty string because the Date constructor throws.
-        If (d < 1) Or (d > 31) Then                           '日のエラーチェック
+        ' The day is checked against the length of the given month, so a day such as 31 in a
+        ' 30-day month is reset to 1. A year of 0 is the blank case and is checked only for 1 to 31.
+        If (d < 1) Or (d > 31) Or ((y > 0) AndAlso (d > Date.DaysInMonth(y, m))) Then   '日のエラーチェック
             d = 1
             Mask111.Text = _
               Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & _
@@ -295,6 +295,10 @@ ErrorHandler:
         ' DateDiff by Year counts calendar-year boundaries crossed. It is the current year minus
         ' the birth year, so a birth on 1975/12/31 counts as 50 on the first day of 2025.
         age = DateDiff(DateInterval.Year, ageDate, nowDate)                     '年数の差を求める
+        ' One year is taken off while this year's birthday has not yet come.
+        If nowDate < DateAdd(DateInterval.Year, age, ageDate) Then
+            age = age - 1
+        End If
 
 
         Return age
@@ -745,6 +749,7 @@ ErrorHandler:
         y = wy + 10
         xx = wx + Xrange
         e.Graphics.DrawLine(PenBlack, x, y, xx, y)
+        PenBlack.Dispose()
     End Sub
 
 End Class
