@@ -121,6 +121,9 @@ Partial Public Class Mainte02
 
         '罫線
         e.Graphics.DrawLine(bodyPen, wx, wy + 80, wx + Xrange, wy + 80)
+        bodyPen.Dispose()
+        fontBrush.Dispose()
+        fontB.Dispose()
 
     End Sub
 
@@ -382,8 +385,8 @@ Partial Public Class Mainte02
         If Edit108.TextLength = 0 AndAlso errflag = 0 Then errflag = 2
         If Edit109.TextLength = 0 AndAlso errflag = 0 Then errflag = 2
 
-        If (Mask111.Value = "" Or Mask111.Value = "00000000") AndAlso errflag = 0 Then errflag = 2
-        If Mask114.Value = "" Or Mask114.Value = "00000000" Then errflag = 1
+        If (Mask111.Value = "" Or Mask111.Value = "00000000" Or Mask111.Value = "00000101") AndAlso errflag = 0 Then errflag = 2
+        If Mask114.Value = "" Or Mask114.Value = "00000000" Or Mask114.Value = "00000101" Then errflag = 1
         wval = Number117.Value
         If wval < 1 Or wval > 3 Then errflag = 1
         cateid = Number118.Value
