@@ -117,6 +117,8 @@ Partial Public Class Mainte111
     Private Sub Mask128_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mask128.Leave
         Dim Year, Month, Day, Wrong As Integer
 
+        If Mask128.Value = "" Or Mask128.Value = "00000000" Then Exit Sub
+
         ' Prefixing "0" lets an empty or short piece of the text convert to 0 instead of failing;
         ' the slices assume a yyyy/MM/dd layout, with the month at characters 6 and 7.
         Year = CInt("0" & Microsoft.VisualBasic.Left(Mask128.Text, 4))
