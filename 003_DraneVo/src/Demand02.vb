@@ -621,10 +621,9 @@ Partial Public Class Demand02
                         End If
 
 
-                        ' When a line fills the block, the page ends here and the next call
-                        ' continues with the following line. The last-line check below is not
-                        ' reached for that line.
-                        If ((NowLineCount - 1) Mod YLineMax) = (YLineMax - 1) Then
+                        ' When a line fills the block, unless it is the user's last line, the page
+                        ' ends here and the next call continues with the following line.
+                        If ((NowLineCount - 1) Mod YLineMax) = (YLineMax - 1) AndAlso NowLineCount < LineCount Then
                             NowLineCount = NowLineCount + 1
                             i = 1
 
