@@ -232,7 +232,7 @@ Partial Public Class Mainte02
         ' whatever the thread calendar is.
         Bd = New Date(y, m, d, New System.Globalization.GregorianCalendar)
 
-        era = jcal.GetEra(Bd)       '年号計算 (1 明治 2 大正 3 昭和 4 平成)
+        era = jcal.GetEra(Bd)       '年号計算 (1 明治 2 大正 3 昭和 4 平成 5 令和)
 
 
         ' Year of era = Western year minus the offset. For example, 1975 in era 3 gives 1975 -
@@ -246,6 +246,8 @@ Partial Public Class Mainte02
                 y = y - 1925
             Case 4
                 y = y - 1988
+            Case 5
+                y = y - 2018
         End Select
 
         Select Case sw
