@@ -175,8 +175,8 @@ Partial Public Class Entry13
             Mask201.Text = Microsoft.VisualBasic.Right("0000" & y4, 4) & "/" & Microsoft.VisualBasic.Right("00" & m2, 2) & "/" & Microsoft.VisualBasic.Right("00" & d2, 2)
             x = 1
         End If
-        ' Only the range 1 to 31 is checked here, not the length of the month.
-        If d2 < 1 Or d2 > 31 Then
+        ' The day is checked against the length of the month.
+        If d2 < 1 Or d2 > 31 Or (y4 > 0 AndAlso d2 > Date.DaysInMonth(y4, m2)) Then
             d2 = 1
             Mask201.Text = Microsoft.VisualBasic.Right("0000" & y4, 4) & "/" & Microsoft.VisualBasic.Right("00" & m2, 2) & "/" & Microsoft.VisualBasic.Right("00" & d2, 2)
             x = 1

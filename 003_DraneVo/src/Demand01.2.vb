@@ -754,8 +754,8 @@ Combo101Err:
                          & Strings.Right("00" & wDate1D, 2)
             Flag = 1
         End If
-        ' The day is checked against 1–31 only, not against the length of the chosen month.
-        If wDate1D < 1 Or wDate1D > 31 Then
+        ' The day is checked against the length of the chosen month.
+        If wDate1D < 1 Or wDate1D > 31 Or (wDate1Y > 0 AndAlso wDate1D > Date.DaysInMonth(wDate1Y, wDate1M)) Then
             wDate1D = 1
             Mask106.Text = Strings.Right("0000" & wDate1Y, 4) & "/" _
                          & Strings.Right("00" & wDate1M, 2) & "/" _

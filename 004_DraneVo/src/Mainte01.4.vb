@@ -291,9 +291,9 @@ L0:
             Mask113.Text = Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & Microsoft.VisualBasic.Right("00" & CStr(m), 2) & "/" & Microsoft.VisualBasic.Right("00" & CStr(d), 2)
             eflg = 1
         End If
-        ' Only 1 to 31 is checked, not the length of the given month; "2024/13/40" becomes
+        ' The day is checked against the length of the given month; "2024/13/40" becomes
         ' "2024/01/01" and focus returns here.
-        If d < 1 Or d > 31 Then
+        If d < 1 Or d > 31 Or (y > 0 AndAlso d > Date.DaysInMonth(y, m)) Then
             d = 1
             Mask113.Text = Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & Microsoft.VisualBasic.Right("00" & CStr(m), 2) & "/" & Microsoft.VisualBasic.Right("00" & CStr(d), 2)
             eflg = 1
@@ -355,7 +355,7 @@ L0:
             Mask128.Text = Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & Microsoft.VisualBasic.Right("00" & CStr(m), 2) & "/" & Microsoft.VisualBasic.Right("00" & CStr(d), 2)
             eflg = 1
         End If
-        If d < 1 Or d > 31 Then
+        If d < 1 Or d > 31 Or (y > 0 AndAlso d > Date.DaysInMonth(y, m)) Then
             d = 1
             Mask128.Text = Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & Microsoft.VisualBasic.Right("00" & CStr(m), 2) & "/" & Microsoft.VisualBasic.Right("00" & CStr(d), 2)
             eflg = 1

@@ -148,7 +148,7 @@ Partial Public Class Mainte02
               Microsoft.VisualBasic.Right("00" & CStr(d), 2)        '日付を再設定
             wError = 1
         End If
-        If (d < 1) Or (d > 31) Then                           '日のエラーチェック
+        If (d < 1) Or (d > 31) Or ((y > 0) AndAlso (d > Date.DaysInMonth(y, m))) Then   '日のエラーチェック
             d = 1
             Mask114.Text = _
               Microsoft.VisualBasic.Right("0000" & CStr(y), 4) & "/" & _

@@ -134,8 +134,8 @@ Partial Public Class Mainte111
             Wrong = 1
         End If
         ' This rebuild runs after the month fix and uses the corrected Month, so a bad month and a
-        ' bad day are both repaired; the day is checked against 1 to 31 alone.
-        If Day < 1 Or Day > 31 Then
+        ' bad day are both repaired; the day is checked against the length of the month.
+        If Day < 1 Or Day > 31 Or (Year > 0 AndAlso Day > Date.DaysInMonth(Year, Month)) Then
             Day = 1
             Mask128.Text = Microsoft.VisualBasic.Right("0000" & CStr(Year), 4) & "/" & Microsoft.VisualBasic.Right("00" & CStr(Month), 2) & "/" & Microsoft.VisualBasic.Right("00" & CStr(Day), 2)
             Wrong = 1
