@@ -443,8 +443,10 @@ ErrorHandler:
 ErrorHandle:
         If Err.Number = 5 Then
             MsgBox("番号に誤りがあります！！", MsgBoxStyle.Critical, "エラー！！")
-            ErrFlag = True
+        Else
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "エラー！！")
         End If
+        ErrFlag = True
     End Sub
 
 End Class
