@@ -27,6 +27,13 @@ Public Class BackupTests
         b.Button104.PerformClick()
         answer.Dispose()
         Assert.Equal(target, b.Edit1.Text)
+        ' Cancelling the dialog keeps the folder.
+        Dim cancel As New Timer With {.Interval = 50}
+        AddHandler cancel.Tick, Sub() If dialog.Visible Then dialog.DialogResult = DialogResult.Cancel
+        cancel.Start()
+        b.Button104.PerformClick()
+        cancel.Dispose()
+        Assert.Equal(target, b.Edit1.Text)
 
         b.Button101.PerformClick()
         Assert.Equal(New String() {"指定したフォルダーへ全てのデータをバックアップします。", "バックアップが終了しました。"}, Messages.ToArray())

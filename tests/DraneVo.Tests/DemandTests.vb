@@ -152,6 +152,25 @@ Public Class DemandTests
         Assert.Equal({"1 " & Suzuki, "1 " & Yamada}, Pages)
     End Sub
 
+    <Fact>
+    Public Sub AClientWhoseLinesFillAPageIsFollowedByTheNextClient()
+        ' 鈴木 has 13 services, as many lines as a page holds.
+        Dim rows As New List(Of String)
+        For n As Integer = 2 To 13
+            rows.Add("INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES (2026, 11, 2, " & n & ", 11, 1111, 244);" &
+                     "INSERT INTO 利用者実績 (年, 月, 利用者番号, 番号, 実績合計) VALUES (2026, 11, 2, " & n & ", 1)")
+        Next
+        Sql(String.Join(";", rows))
+        Dim b As New Demand01
+        Open(b, b.PrintDocument1, b.Combo101)
+        Preview(b.Button104)
+        Assert.Equal({"1 " & Yamada}, Pages.Skip(1))
+        Dim r As New Demand02
+        Open(r, r.PrintDocument1, r.Combo101)
+        Preview(r.Button104)
+        Assert.Equal({"1 " & Yamada}, Pages.Skip(1))
+    End Sub
+
     ''' <summary>The dark pixels of detail row i of page b, from x mm for w mm, as a number.</summary>
     Private Shared Function Line(ByVal b As Drawing.Bitmap, ByVal i As Integer, Optional ByVal x As Single = 0, Optional ByVal w As Single = 210) As Integer
         Dim k As Double = Drawing.Graphics.FromImage(b).DpiX / 25.4

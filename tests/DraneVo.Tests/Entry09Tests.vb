@@ -125,6 +125,8 @@ Public Class Entry09Tests
         Dim sql As New List(Of String) From {"INSERT INTO 利用者 (利用者番号, [利用者名・漢字], [利用者名・カナ]) VALUES (3, '田中', 'タナカ')"}
         Visits(sql, 12, 3, 1, 1211, 387, "0730", "0830", 1, 6, {5}, {})
         Visits(sql, 12, 3, 2, 1211, 387, "2130", "2230", 1, 6, {6}, {})
+        ' Line 3's service has no row in 介護給付費, so its visit is paid nothing.
+        Visits(sql, 12, 3, 3, 9999, 100, "0900", "1000", 1, 6, {7}, {})
         ProgramTest.Sql(String.Join(";", sql))
         Dim f As New Entry09, mode As Integer = RunMode
         RunMode = -1
