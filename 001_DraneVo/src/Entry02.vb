@@ -56,7 +56,7 @@ Partial Public Class Entry02
 		Dim UserStartTime As String
 		Dim UserEndTime As String
 		Dim PlanKind, PlanItem As Integer
-		Dim TukinomatourakuPlan As Integer
+		Dim LineNumber As Integer
 		Dim i3 As Integer
 		Dim i4 As Integer
 		
@@ -149,11 +149,11 @@ Partial Public Class Entry02
 		For i = 0 To MaxMrow - 1
 			' 番号
 			If IsDBNull(DataView1(i).Item("番号")) Then
-				TukinomatourakuPlan = 0
+				LineNumber = 0
 			Else
-				TukinomatourakuPlan = CInt(DataView1(i).Item("番号"))
+				LineNumber = CInt(DataView1(i).Item("番号"))
 			End If
-			mrs101(i, 0, 0).Value = TukinomatourakuPlan
+			mrs101(i, 0, 0).Value = LineNumber
 			
 			' 種類
 			If IsDBNull(DataView1(i).Item("種類")) Then
@@ -245,7 +245,7 @@ Partial Public Class Entry02
 			
 			
 			' 実績データが利用者単位にあればセットする
-			dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & TukinomatourakuPlan
+			dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & LineNumber
 			DataView2.RowFilter = dSQL
 			i4 = DataView2.Count
 			
@@ -273,7 +273,7 @@ Partial Public Class Entry02
 				mrs101.GetMRow(i).SetRowHeight(2 + j, 0)
 			Next 
 			
-			dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & TukinomatourakuPlan
+			dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & LineNumber
 			DataView3.RowFilter = dSQL
 			i3 = DataView3.Count
 			
@@ -507,7 +507,7 @@ Partial Public Class Entry02
 		
 		Dim ActivePos As New MPosition
 		Dim dSQL As String
-		Dim TukinomatourakuPlan As Integer
+		Dim LineNumber As Integer
 		' This local MaxMrow shadows the field, so the form's service-line count is not changed
 		' here.
 		Dim MaxMrow As Integer
@@ -531,12 +531,12 @@ Partial Public Class Entry02
 			End If
 			
 			' 番号
-			TukinomatourakuPlan = CInt(mrs101(MRow, 0, 0).Value)
+			LineNumber = CInt(mrs101(MRow, 0, 0).Value)
 			
 			If Column > 6 Then
 				If Plan(MRow, Column - 7, Row - 2) <> 0 Then
 					' Column - 6 is the day number of the cell.
-					dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & TukinomatourakuPlan & " And 日 = " & Column - 6 & " And ヘルパー員番号 = " & PlanHelperNum(MRow, Column - 7, Row - 2) & " And 開始時間 = '" & PlanStartTime(MRow, Column - 7, Row - 2) & "'"
+					dSQL = "年 = " & NowYear & " And 月 = " & NowMonth & " And 利用者番号 = " & UserNum & " And 番号 = " & LineNumber & " And 日 = " & Column - 6 & " And ヘルパー員番号 = " & PlanHelperNum(MRow, Column - 7, Row - 2) & " And 開始時間 = '" & PlanStartTime(MRow, Column - 7, Row - 2) & "'"
 					DataView3.RowFilter = dSQL
 					MaxMrow = DataView3.Count
 					If MaxMrow > 0 Then
