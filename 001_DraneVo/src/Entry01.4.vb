@@ -85,14 +85,13 @@ Partial Public Class Entry01
         End If
     End Sub
     Private Sub CheckKindSub()
-        Dim JCalendar As Object = New System.Globalization.JapaneseCalendar
+        Dim JCalendar As Object = New System.Globalization.GregorianCalendar
         Dim RowCnt As Integer
         Dim RowNum As Integer
         Dim ColumnCnt As Integer
         Dim Kind As Integer '種類
         Dim ChageFlag As Integer '変更区分　0なし１あり
 
-        ' JapaneseCalendar reads NowYear as a year of the current era, not a Gregorian year.
         DayMax = JCalendar.getdaysinMonth(NowYear, NowMonth)
         RowCnt = DataView1.Count
         'データーがあるか判断

@@ -308,9 +308,8 @@ Partial Public Class Entry08
 
     Private Sub GetDayMax(ByVal yy As Integer, ByVal mm As Integer, ByVal dd As Integer)
         ' Declared as Object, so GetDaysInMonth is bound at run time.
-        Dim JCal As Object = New JapaneseCalendar()
+        Dim JCal As Object = New GregorianCalendar()
         Dim dt As DateTime = DateSerial(yy, mm, dd)
-        ' JapaneseCalendar reads yy as a year of the current Japanese era, not a Gregorian year.
         Me.DayMax = JCal.getdaysinMonth(yy, mm)
         ' The end year and month come from StartYear and StartMonth, not from yy and mm. Only
         ' DayMax depends on the arguments.

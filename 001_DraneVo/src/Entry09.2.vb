@@ -350,7 +350,7 @@ Partial Public Class Entry09
 
     '対象期間の月日をとり、末日をゲット
     Private Sub GetDayMax(ByVal yy As Integer, ByVal mm As Integer, ByVal dd As Integer)
-        Dim jc As Object = New System.Globalization.JapaneseCalendar
+        Dim jc As Object = New System.Globalization.GregorianCalendar
 
         Dim wd As DateTime = DateSerial(yy, mm, dd)
         '日付をDateTime構造体を使用：月の末日をゲット

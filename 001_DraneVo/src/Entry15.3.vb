@@ -95,14 +95,13 @@ Partial Public Class Entry15
 
         ReDim intTYPE(1)
         ReDim intNAIYOU(1)
-        work_itm = New JapaneseCalendar
+        work_itm = New GregorianCalendar
 
         ' DataView2の該当データをセット
         ' 該当データが無い場合は、なにもしない。
         date_y = arrayYY(ss)
         date_m = arrayMM(ss)
         intunum = arrayUN(ss)
-        ' The two-argument GetDaysInMonth reads date_y as a year of the current Japanese era.
         ' The call is late-bound through Object.
         DayMax = work_itm.getdaysinMonth(date_y, date_m)
 
@@ -357,7 +356,7 @@ Partial Public Class Entry15
 
         ReDim intTYPE(1)
         ReDim intNAIYOU(1)
-        work_itm = New JapaneseCalendar
+        work_itm = New GregorianCalendar
 
         ' DataView2の該当データをセット
         ' 該当データが無い場合は、なにもしない。

@@ -537,7 +537,7 @@ Partial Public Class Demand01
     End Sub
 
     Private Sub GetCal(ByVal yy As Integer, ByVal mm As Integer, ByVal dd As Integer)
-        Dim Cal As Object = New JapaneseCalendar
+        Dim Cal As Object = New GregorianCalendar
         Dim StartDate As Date = DateSerial(yy, mm, dd)
         ' StartCal is 1 for Sunday through 7 for Saturday, for the day given.
         Module1.StartCal = Weekday(StartDate, FirstDayOfWeek.Sunday)

@@ -597,7 +597,7 @@ Partial Public Class Demand02
     Private Sub GetCal(ByVal yy As Integer, ByVal mm As Integer, ByVal dd As Integer)
 
         ' Declared as Object, so the getdaysinMonth call below is late-bound.
-        Dim uCal As Object = New System.Globalization.JapaneseCalendar
+        Dim uCal As Object = New System.Globalization.GregorianCalendar
         Dim myDate As Date
 
         '日付処理

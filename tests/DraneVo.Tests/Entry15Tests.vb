@@ -4,7 +4,11 @@ Public Class Entry15Tests
     <Fact>
     Public Sub TotalsOfTheMonthAreRecomputedFromTheDailyCounts()
         Sql("UPDATE 利用者予定 SET 予定3 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1; UPDATE 利用者実績 SET 実績22 = 1 WHERE 月 = 12 AND 利用者番号 = 1 AND 番号 = 1;" &
-             "UPDATE 利用者予定 SET 予定9 = 0 WHERE 月 = 12 AND 利用者番号 = 2 AND 番号 = 1; UPDATE 利用者予定 SET 予定5 = 1 WHERE 月 = 1")
+             "UPDATE 利用者予定 SET 予定9 = 0 WHERE 月 = 12 AND 利用者番号 = 2 AND 番号 = 1; UPDATE 利用者予定 SET 予定5 = 1 WHERE 月 = 1; INSERT INTO 利用者予定データ (年, 月, 利用者番号, 番号, 種類, 項目, 単位数) VALUES (2028, 2, 1, 1, 11, 1211, 387)")
+        For Each t As String In {"予定", "実績"}
+            Sql("INSERT INTO 利用者" & t & " (年, 月, 利用者番号, 番号, " & String.Join(", ", Enumerable.Range(1, 31).Select(Function(d) t & d)) & ", " & t & "合計) VALUES (2028, 2, 1, 1, " &
+                String.Join(", ", Enumerable.Range(1, 31).Select(Function(d) If(d = 29, 1, 0))) & ", 0)")
+        Next
         Dim f As New Entry15
         f.Show()
         f.Button101.PerformClick()
@@ -13,6 +17,10 @@ Public Class Entry15Tests
         ' Only the month of the settings.
         Assert.Equal("2,1", String.Join(",", Rows("SELECT 予定合計 FROM 利用者予定 WHERE 月 = 1 ORDER BY 利用者番号")))
         Assert.Equal(New String() {"2人の予定合計・実績合計を再計算しました。"}, Messages.ToArray())
+        ' February of a leap year has its 29th.
+        CurrentYear = 2028 : CurrentMonth = 2
+        f.Button101.PerformClick()
+        Assert.Equal("1|1", Rows("SELECT 予定合計, 実績合計 FROM 利用者予定 JOIN 利用者実績 USING (年, 月) WHERE 年 = 2028")(0))
     End Sub
 
     <Fact>
