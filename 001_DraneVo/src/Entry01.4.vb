@@ -21,7 +21,8 @@ Partial Public Class Entry01
         '一覧で表示しているので全ての変更処理を行う
         For ArrayCnt = 0 To ChangeNumMax - 1
             ' Column 1 holds the number stored in DataView1 and column 2 the number typed in the
-            ' grid. Every row carrying the old number is moved to the new one in all four views.
+            ' grid. Every row carrying the old number is moved to the new one in all four views,
+            ' from the last, as each renamed row leaves the filtered view.
             pDay = ChangeNum(ArrayCnt, 1)
             pH_Num = ChangeNum(ArrayCnt, 2)
             '変更前の番号の処理
@@ -31,7 +32,7 @@ Partial Public Class Entry01
             DataView2.RowFilter = pFormerNum
             ValueCnt = DataView2.Count
             If ValueCnt > 0 Then
-                For ii = 0 To ValueCnt - 1
+                For ii = ValueCnt - 1 To 0 Step -1
                     DataView2(ii)("番号") = pH_Num
                 Next
             End If
@@ -41,7 +42,7 @@ Partial Public Class Entry01
             DataView3.RowFilter = pFormerNum
             ValueCnt = DataView3.Count
             If ValueCnt > 0 Then
-                For ii = 0 To ValueCnt - 1
+                For ii = ValueCnt - 1 To 0 Step -1
                     DataView3(ii)("番号") = pH_Num
                 Next
             End If
@@ -50,7 +51,7 @@ Partial Public Class Entry01
             DataView4.RowFilter = pFormerNum
             ValueCnt = DataView4.Count
             If ValueCnt > 0 Then
-                For ii = 0 To ValueCnt - 1
+                For ii = ValueCnt - 1 To 0 Step -1
                     DataView4(ii)("番号") = pH_Num
                 Next
             End If
@@ -59,7 +60,7 @@ Partial Public Class Entry01
             DataView5.RowFilter = pFormerNum
             ValueCnt = DataView5.Count
             If ValueCnt > 0 Then
-                For ii = 0 To ValueCnt - 1
+                For ii = ValueCnt - 1 To 0 Step -1
                     DataView5(ii)("番号") = pH_Num
                 Next
             End If
