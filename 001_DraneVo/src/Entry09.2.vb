@@ -184,7 +184,7 @@ Partial Public Class Entry09
                     Else
                         value4 = 0
                     End If
-                ElseIf baitan >= _time(1, 0) And tm2 <= _time(1, 1) And baitan >= _time(2, 0) And tm2 <= _time(2, 1) Then
+                ElseIf baitan >= _time(1, 0) And tm2 <= _time(1, 1) Or baitan >= _time(2, 0) And tm2 <= _time(2, 1) Then
                     Call TimeCalc(baitan, tm2, tm1, tm2, value2, value5)
                     value3 = value2
                     If kind > 0 And kind < 7 Then
