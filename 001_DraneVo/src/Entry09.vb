@@ -182,9 +182,9 @@ Partial Public Class Entry09
 
     Private Sub Sheet1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Sheet1.PrintPage
 
-        Dim Font10 As New System.Drawing.Font("MS UI Gothinc", 10)
-        Dim Font12 As New System.Drawing.Font("MS UI Gothinc", 12)
-        Dim Font16 As New System.Drawing.Font("MS UI Gothinc", 16)
+        Dim Font10 As New System.Drawing.Font("MS UI Gothic", 10)
+        Dim Font12 As New System.Drawing.Font("MS UI Gothic", 12)
+        Dim Font16 As New System.Drawing.Font("MS UI Gothic", 16)
         Dim sz As New System.Drawing.SizeF()                 'ストリングサイズ
         Dim sr As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
 

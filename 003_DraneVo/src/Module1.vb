@@ -362,7 +362,7 @@ Module Module1
         sb = New SolidBrush(FontColor(c))
         Dim fontName As String
         If f = 0 Then
-            fontName = "MS UI Gothinc"
+            fontName = "MS UI Gothic"
         Else
             fontName = "ＭＳ 明朝"
         End If
@@ -394,7 +394,7 @@ Module Module1
         sz = New SizeF
         Sb = New SolidBrush(FontColor(c))
         If f = 0 Then
-            fontName = "MS UI Gothinc"
+            fontName = "MS UI Gothic"
         Else
             fontName = "ＭＳ 明朝"
         End If
@@ -425,7 +425,7 @@ Module Module1
         sz = New SizeF
         Sb = New SolidBrush(FontColor(c))
         If f = 0 Then
-            fontName = "MS UI Gothinc"
+            fontName = "MS UI Gothic"
         Else
             fontName = "ＭＳ 明朝"
         End If
@@ -457,7 +457,7 @@ Module Module1
         sz = New SizeF
         Sb = New SolidBrush(FontColor(c))
         If f = 0 Then
-            fontName = "MS UI Gothinc"
+            fontName = "MS UI Gothic"
         Else
             fontName = "ＭＳ 明朝"
         End If
