@@ -142,8 +142,8 @@ Module Module1
     Public CurrentPositionX As Integer      '現在プロットX座標
     Public CurrentPositionY As Integer      '現在プロットY座標
     ''' <summary>
-    ''' SysSave adds the entry at the same position to each password character. With only six
-    ''' entries, a password longer than six characters raises IndexOutOfRangeException.
+    ''' SysSave adds the entry at the same position to each password character; past the sixth
+    ''' character the entries start again from the first.
     ''' </summary>
     Public CONVSTR() As Integer = {18, 14, 13, 15, 17, 12}  'パスワードコンバート用
 
@@ -187,7 +187,7 @@ Module Module1
         'パスワードのキャラクタを変換する
         cnt = Len(PassWord)
         For i = 1 To cnt
-            pwd = pwd & Chr(Asc(Mid(PassWord, i, 1)) + CONVSTR(i - 1))
+            pwd = pwd & Chr(Asc(Mid(PassWord, i, 1)) + CONVSTR((i - 1) Mod CONVSTR.Length))
         Next
         ' OpenMode.Output replaces any existing file. If the DATA\SYSDATA folder does not exist,
         ' FileOpen throws.
@@ -267,7 +267,7 @@ Module Module1
         pwd = SysLine()
         PassWord = ""
         For i = 1 To Len(pwd)
-            PassWord = PassWord & Chr(Asc(Mid(pwd, i, 1)) - CONVSTR(i - 1))
+            PassWord = PassWord & Chr(Asc(Mid(pwd, i, 1)) - CONVSTR((i - 1) Mod CONVSTR.Length))
         Next
         Shouhizei = CSng(Val(SysLine()))
         ShouhizeiSekou = SysLine()

@@ -10,6 +10,7 @@ Public Class Mainte111Tests
         Sql("INSERT INTO 介護事業所 VALUES (1, 'さくら介護', 'ｻｸﾗ', '160-0022', '東京都新宿区新宿', '1-2', '03-1111-2222', '03-1111-2223', '1370000001')," &
              " (2, 'あおば支援', 'ｱｵﾊﾞ', '100-0001', '東京都千代田区千代田', '2-2', '03-3333-4444', '', '1370000002');" &
              "INSERT INTO 介護事業所社員 VALUES (1, '山田花子', 'ﾔﾏﾀﾞ', 2), (2, '佐藤一郎', 'ｻﾄｳ', 1);")
+        PassWord = "sunflower"
         Dim f As New Mainte111
         f.Show()
         Pump()
@@ -36,8 +37,9 @@ Public Class Mainte111Tests
 
         KaishaJigyouNum = 0 : KaishaName = "" : KaishaFax = "x" : KaishaTantouNum = 0 : WorkTimeTable(1, 3, 1) = ""
         TimeCalcUnit = 0 : TimeCalcRound = 0 : KinmukeitaiOutputFlag = 0 : NarabekaeSW = 0 : AddRule = 0
-        KaishaSMTP = "" : KaishaMailSubject = "" : Shouhizei = 0
+        KaishaSMTP = "" : KaishaMailSubject = "" : Shouhizei = 0 : PassWord = ""
         SysLoad()
+        Assert.Equal("sunflower", PassWord)
         Assert.Equal("2 あおば支援 100-0001  1 山田花子", KaishaJigyouNum & " " & KaishaName & " " & MailNumber & " " & KaishaFax & " " & KaishaTantouNum & " " & KaishaTantouName)
         Assert.Equal("1700 0500 15 1 1 1 1", WorkTimeTable(0, 0, 1) & " " & WorkTimeTable(1, 3, 1) & " " & TimeCalcUnit & " " & TimeCalcRound & " " & KinmukeitaiOutputFlag & " " & NarabekaeSW & " " & AddRule)
         Assert.Equal("localhost office@example.jp 訪問予定 あおば支援 0.1", KaishaSMTP & " " & KaishaMailNumber & " " & KaishaMailSubject & " " & KaishaMailFooter & " " & Shouhizei)
