@@ -440,10 +440,10 @@ Partial Public Class Entry13
                         efm = 45
                     End If
 
-                    ' A visit is drawn only if it starts and ends within hours 6 to 22 and does
-                    ' not start after it ends. A null time, read as "0000", never passes this
-                    ' test.
-                    If sfh > 5 And sfh < 23 And efh > 5 And efh < 23 And sfh <= efh Then
+                    ' A visit is drawn only if it lies within 06:00 to 22:00, the last column being
+                    ' 65, and does not start after it ends. A null time, read as "0000", never
+                    ' passes this test.
+                    If sfh > 5 And sfh < 22 And efh > 5 And (efh < 22 Or efh = 22 And efm = 0) And sfh <= efh Then
                         ' Columns count quarter hours from 06:00: (hour-6)*4 + minute\15 + 2. So
                         ' 06:00 is column 2 and 09:30 is 3*4+2+2 = 16. The end column is one less
                         ' than the end time's own slot, so a 09:00–10:30 visit fills columns 14 to

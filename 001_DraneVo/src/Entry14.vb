@@ -316,9 +316,10 @@ Partial Public Class Entry14
                                     EYear = 45
                                 End If
 
-                                ' Only visits starting and ending between hours 6 and 22 are
-                                ' shaded.
-                                If HourS1 > 5 And HourS1 < 23 And SYear > 5 And SYear < 23 And HourS1 <= SYear Then
+                                ' Only visits within 06:00 to 22:00 are shaded; HourB stays 0 for
+                                ' the others.
+                                HourB(j, k) = 0
+                                If HourS1 > 5 And HourS1 < 22 And SYear > 5 And (SYear < 22 Or SYear = 22 And EYear = 0) And HourS1 <= SYear Then
                                     ' The start column is the quarter in which the visit begins.
                                     ' The end column is the last quarter before the end,
                                     ' inclusive. A visit from 9:30 to 11:00 shades columns 16 to
@@ -338,8 +339,8 @@ Partial Public Class Entry14
                                 End If
                             Next k
                             For k = 0 To ColCount(j) - 1
-                                ' Visits starting at 22:00 or later get no label.
-                                If CInt(HourS(j, k)) < 2200 Then
+                                ' Visits without a bar get no label.
+                                If HourB(j, k) > 0 Then
                                     HelperNo = HelperNo2(j, k)
                                     UserNo = UserNo2(j, k)
                                     ' A user or helper that cannot be found leaves its part of the

@@ -5,11 +5,13 @@ Public Class Entry13Tests
 
     <Fact>
     Public Sub OneHelpersVisitsOverAPeriodAcrossMonthEndsInBothViewsAndPrinted()
+        Sql("INSERT INTO ヘルパー員予定 (年, 月, 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間) VALUES (2026, 12, 2, 2, 5, 1, '2130', '2230')")
         Dim f As New Entry13
         f.Show()
         ' 鈴木's December from 06:00 to 22:00: a quarter hour a column from column 2, each client in
-        ' a colour of its own; the visit at 22:00 shows in the 24-hour view only.
+        ' a colour of its own; the visits at 21:30 and 22:00 show in the 24-hour view only.
         Assert.Equal(31, f.Sheet1.MaxRows)
+        Assert.Equal(66, f.Sheet1.ColumnCount)
         Assert.Equal("山田太郎", f.Sheet1(14, 0).Value)
         Assert.Equal("佐藤花子", f.Sheet1(18, 1).Value)
         Assert.NotEqual(f.Sheet1.Rows(0).Cells(14).Style.BackColor, f.Sheet1.Rows(1).Cells(18).Style.BackColor)

@@ -5,10 +5,13 @@ Public Class Entry14Tests
 
     <Fact>
     Public Sub AllHelpersVisitsPerDayWithOverlapsInLanesOfTheirOwnAndPrinted()
+        Sql("INSERT INTO ヘルパー員予定 (年, 月, 利用者番号, 番号, 日, ヘルパー員番号, 開始時間, 終了時間) VALUES (2026, 12, 1, 3, 1, 2, '2130', '2300'), (2026, 12, 2, 3, 2, 2, '2130', '2230')")
         Dim f As New Entry14
         f.Show()
-        ' The first week of December: three rows a lane, one lane on each day with visits.
+        ' The first week of December: three rows a lane, one lane on each day with visits. Visits
+        ' past 22:00 get neither bar nor label there.
         Assert.Equal(9, f.Sheet1.MaxRows)
+        Assert.Equal("12/ 1||鈴木一郎→山田太郎|66", f.Sheet1(0, 0).Value & "|" & f.Sheet1(0, 1).Value & "|" & f.Sheet1(14, 0).Value & "|" & f.Sheet1.ColumnCount)
         f.Button101.PerformClick()
         Pick(f.MonthCalendar1, #12/1/2026#)
         Pick(f.MonthCalendar1, #12/8/2026#)
