@@ -380,13 +380,12 @@ Partial Public Class Mainte01
         Exit Sub
 
 ErrorHandler:
-        ' Error number 5 goes to DupIndex. Any other error resumes at the next statement, so the
-        ' remaining steps still run.
+        ' Error number 5 goes to DupIndex. Any other error is shown and the save stops there.
         If Err.Number = 5 Then
             Call DupIndex()
             Exit Sub
         Else
-            Resume Next
+            MsgBox(Err.Description, 16, "エラー！！")
         End If
 
     End Sub
@@ -668,6 +667,7 @@ ErrorHandler:
             End If
             ErrPoint = 7
             Input(1, KaigoKubun)
+            ErrPoint = 0
 
             '------------------------------------------------------------------------
             Me.BindingContext.Item(DataView101).AddNew()            ' 新規データ行を追加
@@ -733,8 +733,8 @@ ErrorHandler:
 
 ErrorHandler:
         ' From ErrPoint 1 on, a failed numeric read gets a default (HokenNo 1, the rest 0) and
-        ' reading resumes at the next statement. At ErrPoint 0 the import stops, but rows already
-        ' added stay in the view.
+        ' reading resumes at the next statement. At ErrPoint 0 (the first eleven fields, or adding
+        ' the row) the import stops, but rows already added stay in the view.
         Select Case ErrPoint
             Case 1
                 UserSex = 0

@@ -557,7 +557,7 @@ MyErrorHandler:
             Exit Sub
         End If
 
-        Resume Next
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "エラー！！")
     End Sub
 
     ''' <summary>
